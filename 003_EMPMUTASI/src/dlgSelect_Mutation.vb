@@ -402,6 +402,7 @@ Public Class dlgSelect_Mutation
         Else
             obj_status_id.Enabled = False
             obj_statusdetail_id.Enabled = False
+            obj_Company_id.Enabled = True
             obj_Office_id.Enabled = True
             obj_Division_id.Enabled = True
             obj_Department_id.Enabled = True

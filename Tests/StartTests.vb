@@ -1,0 +1,18 @@
+Public Class StartTests
+    <Fact>
+    Public Sub MainWindowOffersTheJoinedParts()
+        Ui.Run(Sub()
+                   Using main As New HRMS.frmMain
+                       main.Show()
+                       Dim entries As New List(Of String)
+                       For Each menu As ToolStripMenuItem In main.MainMenuStrip.Items
+                           For Each item As ToolStripItem In menu.DropDownItems
+                               entries.Add(item.Text)
+                           Next
+                       Next
+                       Assert.Contains("Employee Movement", entries)
+                       Assert.Contains("Employee List", entries)
+                   End Using
+               End Sub)
+    End Sub
+End Class
