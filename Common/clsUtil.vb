@@ -14,7 +14,7 @@ Public Module clsUtil
         For Each row As DataRow In dt.Rows
             If row.RowState = DataRowState.Deleted Then Continue For
             For Each value As Object In row.ItemArray
-                size = size * 31 + Convert.ToString(value).GetHashCode
+                size = (size * 31 + Convert.ToString(value).GetHashCode) Mod 2147483647L
             Next
         Next
         Return size

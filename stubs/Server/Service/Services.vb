@@ -1,0 +1,23 @@
+' Stand-ins for the four HRMS web services the screens call (wsHRMS02.asmx, wsSalsummary.asmx,
+' wsSlipGaji02.asmx, wsPegawai.asmx). A report screen sends its fills to its own service's URL, so each
+' answers the fill operations of FillService; their own record and report methods come later.
+
+<WebService(Namespace:="http://tempuri.org/")> _
+Public Class wsHRMS02
+    Inherits FillService
+End Class
+
+<WebService(Namespace:="http://tempuri.org/")> _
+Public Class wsSalsummary
+    Inherits FillService
+End Class
+
+<WebService(Namespace:="http://tempuri.org/")> _
+Public Class wsSlipGaji02
+    Inherits FillService
+End Class
+
+<WebService(Namespace:="http://tempuri.org/")> _
+Public Class wsPegawai
+    Inherits FillService
+End Class
