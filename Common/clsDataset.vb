@@ -26,4 +26,37 @@ Public Module clsDataset
             "employee_entrydate, employee_outdate, employee_dateofbirth, employee_createdate, employee_modifydate", _
             "employee_jamsostekflag, employee_deleted")
     End Function
+
+    ''' <summary>
+    ''' The company list and the company's edit record. The id defaults to "", so a new record
+    ''' goes to the save as an empty id, which the server replaces.
+    ''' </summary>
+    Public Function CreateTblMstCompany() As DataTable
+        Dim dt As DataTable = CreateTable("tbl_MstCompany", _
+            "company_id, company_name, company_description, company_number, company_city, company_telp1, company_telp2, " & _
+            "company_telp3, company_fax, company_createby, company_modifyby", _
+            "company_createdate, company_modifydate", _
+            "company_isdisabled")
+        dt.Columns.Add("company_level", GetType(Integer))
+        dt.Columns("company_id").DefaultValue = ""
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The office list and the office's edit record; company_name comes with the list.
+    ''' </summary>
+    Public Function CreateTblMstOffice() As DataTable
+        Dim dt As DataTable = CreateTable("tbl_MstOffice", "office_id, company_id, office_name, company_name")
+        dt.Columns("office_id").DefaultValue = ""
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The groups of an office.
+    ''' </summary>
+    Public Function CreateTblMstGroupcompany() As DataTable
+        Return CreateTable("tbl_MstGroupcompany", _
+            "group_id, group_name, office_id, group_createby, group_modifyby", _
+            "group_createdate, group_modifydate")
+    End Function
 End Module

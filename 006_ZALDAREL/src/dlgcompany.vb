@@ -76,6 +76,8 @@ Public Class dlgcompany
         Dt.Columns.Add(New DataColumn("division_id", GetType(String)))
         Dt.Columns.Add(New DataColumn("company_id", GetType(String)))
         Dt.Columns.Add(New DataColumn("office_id", GetType(String)))
+        Dt.Columns.Add(New DataColumn("group_id", GetType(String)))
+        Dt.Columns.Add(New DataColumn("groupcompany_id", GetType(String)))
         Dt.Columns.Add(New DataColumn("division_name", GetType(String)))
         Dt.Columns.Add(New DataColumn("division_description", GetType(String)))
         Dt.Columns.Add(New DataColumn("division_address", GetType(String)))
@@ -93,6 +95,8 @@ Public Class dlgcompany
         Dt.Columns("division_id").DefaultValue = ""
         Dt.Columns("company_id").DefaultValue = ""
         Dt.Columns("office_id").DefaultValue = ""
+        Dt.Columns("group_id").DefaultValue = ""
+        Dt.Columns("groupcompany_id").DefaultValue = ""
         Dt.Columns("division_name").DefaultValue = ""
         Dt.Columns("division_description").DefaultValue = ""
         Dt.Columns("division_address").DefaultValue = ""
@@ -462,7 +466,6 @@ Public Class dlgcompany
         Dim myoffice_id As New Object
         Dim mygroup_id As New Object
         Dim mygroupcompany_name As New Object
-        Dim mydivision_id As New Object
         Dim mycompany_id As New Object
         Dim mymodifyby As New Object
         Dim i As Integer = 0
@@ -500,16 +503,12 @@ Public Class dlgcompany
 
                 If Not wsDataset.uiMstDivisiondetil_Save(dsTemp, CStr(myoffice_id), CStr(mygroup_id), CStr(mygroupcompany_name), CStr(mymodifyby)) Then
                     Throw New Exception("Cannot Save Data")
-                Else
-                    For i = 0 To tbl_MstDivision.Rows.Count - 1
-                        If tbl_MstDivision.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstDivision.Rows(i)("division_id") = mydivision_id
-                        End If
-                    Next
                 End If
                 MessageBox.Show("Data Saved", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' This reloads only the group table. Division rows keep their change states.
-                dlgTrnUom_Load()
+                ' Reloading the divisions of the group shows the ids the server gave and clears the
+                ' change states, so a second save does not send the same rows again.
+                tbl_MstDivision.Clear()
+                frmUI.DataFill(tbl_MstDivision, "gcMstDivision_Selectdlg", mcompanygroup_id)
 
             Catch ex As Exception
                 MessageBox.Show("Data Cannot Be Saved" & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -486,6 +486,13 @@ Partial Public Class uiMstCompany
         cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_modifyby", OleDb.OleDbType.VarWChar, 40, "Company_modifyby"))
         cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_modifydate", OleDb.OleDbType.DBTimeStamp, 8, "Company_modifydate"))
         cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_createby", OleDb.OleDbType.VarWChar, 40, "Company_createby"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_number", OleDb.OleDbType.VarWChar, 50, "Company_number"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_city", OleDb.OleDbType.VarWChar, 50, "Company_city"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_telp1", OleDb.OleDbType.VarWChar, 50, "Company_telp1"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_telp2", OleDb.OleDbType.VarWChar, 50, "Company_telp2"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_telp3", OleDb.OleDbType.VarWChar, 50, "Company_telp3"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_fax", OleDb.OleDbType.VarWChar, 50, "Company_fax"))
+        cmdInsert.Parameters.Add(New OleDb.OleDbParameter("@Company_isdisabled", OleDb.OleDbType.Boolean, 1, "Company_isdisabled"))
 
         'Set Update Command
         Dim cmdUpdate As New OleDb.OleDbCommand("gcMstCompany_Update", dbConn)
@@ -498,6 +505,13 @@ Partial Public Class uiMstCompany
         cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_modifyby", OleDb.OleDbType.VarWChar, 40, "Company_modifyby"))
         cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_modifydate", OleDb.OleDbType.DBTimeStamp, 8, "Company_modifydate"))
         cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_createby", OleDb.OleDbType.VarWChar, 40, "Company_createby"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_number", OleDb.OleDbType.VarWChar, 50, "Company_number"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_city", OleDb.OleDbType.VarWChar, 50, "Company_city"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_telp1", OleDb.OleDbType.VarWChar, 50, "Company_telp1"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_telp2", OleDb.OleDbType.VarWChar, 50, "Company_telp2"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_telp3", OleDb.OleDbType.VarWChar, 50, "Company_telp3"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_fax", OleDb.OleDbType.VarWChar, 50, "Company_fax"))
+        cmdUpdate.Parameters.Add(New OleDb.OleDbParameter("@Company_isdisabled", OleDb.OleDbType.Boolean, 1, "Company_isdisabled"))
 
         ' A command on a connection with an open transaction must carry that transaction, or OleDb
         ' refuses to run it.
@@ -614,7 +628,7 @@ Partial Public Class uiMstCompany
         Me.Cursor = Cursors.Arrow
     End Function
     Private Function uiMstCompany_DeleteRow(ByVal rowIndex As Integer) As Boolean
-        Dim Company_id As String = DgvMstcompany.Rows(rowIndex).Cells("Company_id").Value
+        Dim Company_id As String = DgvMstcompany.Rows(rowIndex).Cells("company_id").Value
 
         Dim OncellRow As Integer
 
@@ -670,7 +684,7 @@ Partial Public Class uiMstCompany
 
         'Declarations
         Dim dbConn As New OleDb.OleDbConnection(DSN)
-        Dim Company_id As String = DgvMstcompany.Rows(rowIndex).Cells("Company_id").Value
+        Dim Company_id As String = DgvMstcompany.Rows(rowIndex).Cells("company_id").Value
         Me.Cursor = Cursors.WaitCursor
 
         'Raise this event before open row
@@ -1095,7 +1109,7 @@ Partial Public Class uiMstCompany
         bnRefresh.Enabled = True
 
         ' A page of 0 is shown as 1, the first page.
-        If bnList.Items("bnPage").Text = 0 Then bnList.Items("bnPage").Text = 1
+        If bnList.Items("bnpage").Text = 0 Then bnList.Items("bnpage").Text = 1
         ' Next and Last are disabled on the last page, and Previous and First are enabled only
         ' past page 1. A blank page or total makes CInt throw.
         If CInt(bntotalPages.Text) = CInt(bnpage.Text) Then
@@ -1236,4 +1250,41 @@ Partial Public Class uiMstCompany
     End Sub
     Private Sub chkDepartment_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
+    ''' <summary>
+    ''' Loads the company into the edit table, unchanged, and takes a new size snapshot, so the
+    ''' save-before-move check sees only what the user changes after this. The record is read on a
+    ''' clsThread_OpenRowCompany thread while this thread keeps the screen painted; dbConn is not
+    ''' used, the record comes from the service.
+    ''' </summary>
+    Private Function uiMstCompany_OpenRowMaster(ByVal Company_id As String, ByVal dbConn As OleDb.OleDbConnection) As Boolean
+        Dim ds As New DataSet
+        fLoadingIndicator.SetMessage("Loading Open Data Master")
+        fLoadingIndicator.Refresh()
+
+        tbl_MstCompany_Temp.Clear()
+        Try
+            objThreadClass = New clsThread_OpenRowCompany(ds, wsDataset.Url, Me, Company_id)
+            objNewThread = New System.Threading.Thread(AddressOf objThreadClass.OpenRow)
+            objNewThread.IsBackground = True
+            objNewThread.Start()
+
+            ' receiveThread ends the wait.
+            While worker
+                Application.DoEvents()
+                If finish = True Then
+                    worker = False
+                End If
+            End While
+            worker = True
+            finish = False
+
+            If mdataset Is Nothing Then Throw New Exception(objThreadClass.ErrorMessage)
+            tbl_MstCompany_Temp.Merge(mdataset.Tables("tbl_Company_Temp"))
+            tbl_MstCompany_Temp.AcceptChanges()
+            tbl_MstCompany_Temp_Size = clsUtil.GetDataTableSize(tbl_MstCompany_Temp)
+        Catch ex As Exception
+            Throw New Exception("Master Company: uiMstCompany_OpenRowMaster()" & vbNewLine & ex.Message)
+        End Try
+        Return True
+    End Function
 End Class

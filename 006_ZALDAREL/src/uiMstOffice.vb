@@ -387,31 +387,13 @@ Partial Public Class uiMstOffice
         dbCmdInsertMaster.CommandType = CommandType.StoredProcedure
         dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@office_id", OleDbType.VarWChar, 20, "office_id"))
         dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@company_id", OleDbType.VarWChar, 10, "company_id"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@office_id", OleDbType.VarWChar, 100, "office_id"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_name", OleDbType.VarWChar, 50, "division_name"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_description", OleDbType.VarWChar, 200, "division_description"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_address", OleDbType.VarWChar, 200, "division_address"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_city", OleDbType.VarWChar, 50, "division_city"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_ext", OleDbType.VarWChar, 50, "division_ext"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_createby", OleDbType.VarWChar, 50, "division_createby"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_createdate", OleDbType.DBTimeStamp, 8, "division_createdate"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_modifyby", OleDbType.VarWChar, 50, "division_modifyby"))
-        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@division_modifydate", OleDbType.DBTimeStamp, 8, "division_modifydate"))
+        dbCmdInsertMaster.Parameters.Add(New OleDbParameter("@office_name", OleDbType.VarWChar, 50, "office_name"))
 
         Dim dbCmdUpdateMaster As New OleDbCommand("gcMstOffice_Update", dbConn)
         dbCmdUpdateMaster.CommandType = CommandType.StoredProcedure
         dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@office_id", OleDbType.VarWChar, 20, "office_id"))
         dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@company_id", OleDbType.VarWChar, 10, "company_id"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@office_id", OleDbType.VarWChar, 100, "office_id"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_name", OleDbType.VarWChar, 50, "division_name"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_description", OleDbType.VarWChar, 200, "division_description"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_address", OleDbType.VarWChar, 200, "division_address"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_city", OleDbType.VarWChar, 50, "division_city"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_ext", OleDbType.VarWChar, 50, "division_ext"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_createby", OleDbType.VarWChar, 50, "division_createby"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_createdate", OleDbType.DBTimeStamp, 8, "division_createdate"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_modifyby", OleDbType.VarWChar, 50, "division_modifyby"))
-        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@division_modifydate", OleDbType.DBTimeStamp, 8, "division_modifydate"))
+        dbCmdUpdateMaster.Parameters.Add(New OleDbParameter("@office_name", OleDbType.VarWChar, 50, "office_name"))
 
         dbCmdInsertMaster.Transaction = dbTrans
         dbCmdUpdateMaster.Transaction = dbTrans
@@ -731,7 +713,7 @@ Partial Public Class uiMstOffice
             Else
                 objFormError.SetError(obj_office_name, "")
             End If
-            If obj_Company_id.SelectedValue = "" Then
+            If obj_Company_id.SelectedValue = "0" Then
                 strError = "Company Name Can't be Empty!!!"
                 objFormError.SetError(obj_Company_id, strError)
                 Throw New Exception(strError)
@@ -876,8 +858,8 @@ Partial Public Class uiMstOffice
         bntotalPages.Enabled = True
         bnRefresh.Enabled = True
 
-        If bnList.Items("bnPage").Text = 0 Then
-            bnList.Items("bnPage").Text = 1
+        If bnList.Items("bnpage").Text = 0 Then
+            bnList.Items("bnpage").Text = 1
         End If
 
 
@@ -1054,4 +1036,41 @@ Partial Public Class uiMstOffice
     End Function
 #End Region
 
+    ''' <summary>
+    ''' Loads the office into the edit table, unchanged, and takes a new size snapshot, so the
+    ''' save-before-move check sees only what the user changes after this. The record is read on a
+    ''' clsThread_OpenRowoffice thread while this thread keeps the screen painted; dbConn is not
+    ''' used, the record comes from the service.
+    ''' </summary>
+    Private Function uiMstOffice_OpenRowMaster(ByVal office_id As String, ByVal dbConn As OleDbConnection) As Boolean
+        Dim ds As New DataSet
+        fLoadingIndicator.SetMessage("Loading Open Data Master")
+        fLoadingIndicator.Refresh()
+
+        tbl_MstOffice_Temp.Clear()
+        Try
+            objThreadClass = New clsThread_OpenRowoffice(ds, wsDataset.Url, Me, office_id)
+            objNewThread = New Threading.Thread(AddressOf objThreadClass.OpenRow)
+            objNewThread.IsBackground = True
+            objNewThread.Start()
+
+            ' receiveThread ends the wait.
+            While worker
+                Application.DoEvents()
+                If finish Then
+                    worker = False
+                End If
+            End While
+            worker = True
+            finish = False
+
+            If mdataset Is Nothing Then Throw New Exception(objThreadClass.ErrorMessage)
+            tbl_MstOffice_Temp.Merge(mdataset.Tables("tbl_MstOffice_Temp"))
+            tbl_MstOffice_Temp.AcceptChanges()
+            tbl_MstOffice_Temp_Size = GetDataTableSize(tbl_MstOffice_Temp)
+        Catch Ex As Exception
+            Throw New Exception("Master Office: uiMstOffice_OpenRowMaster()" & vbNewLine & Ex.Message)
+        End Try
+        Return True
+    End Function
 End Class

@@ -39,5 +39,77 @@ Namespace wsHRMS
             dataset = CType(results(1), System.Data.DataSet)
             Return CType(results(0), Boolean)
         End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstcompany_OpenRowHeader", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstcompany_OpenRowHeader(ByRef ds As System.Data.DataSet, ByVal company_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstcompany_OpenRowHeader", New Object() {ds, company_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstcompany_Save", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstcompany_Save(ByRef ds As System.Data.DataSet, ByRef company_id As String, ByVal username As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstcompany_Save", New Object() {ds, company_id, username})
+            ds = CType(results(1), System.Data.DataSet)
+            company_id = CType(results(2), String)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstcompany_DeleteRow", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstcompany_DeleteRow(ByVal company_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstcompany_DeleteRow", New Object() {company_id})
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstoffice_OpenRowHeader", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstoffice_OpenRowHeader(ByRef ds As System.Data.DataSet, ByVal office_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstoffice_OpenRowHeader", New Object() {ds, office_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstoffice_Save", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstoffice_Save(ByRef ds As System.Data.DataSet, ByRef office_id As String, ByVal username As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstoffice_Save", New Object() {ds, office_id, username})
+            ds = CType(results(1), System.Data.DataSet)
+            office_id = CType(results(2), String)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstoffice_DeleteRow", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstoffice_DeleteRow(ByVal office_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstoffice_DeleteRow", New Object() {office_id})
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstgroupcompany_OpenRow", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstgroupcompany_OpenRow(ByRef ds As System.Data.DataSet, ByVal office_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstgroupcompany_OpenRow", New Object() {ds, office_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstGroupcompany_Save", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstGroupcompany_Save(ByRef ds As System.Data.DataSet, ByVal group_id As String, ByVal username As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstGroupcompany_Save", New Object() {ds, group_id, username})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstDivisiondetil_Save", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstDivisiondetil_Save(ByRef ds As System.Data.DataSet, ByVal office_id As String, ByVal group_id As String, ByVal groupcompany_id As String, ByVal modifyby As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstDivisiondetil_Save", New Object() {ds, office_id, group_id, groupcompany_id, modifyby})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
     End Class
 End Namespace
