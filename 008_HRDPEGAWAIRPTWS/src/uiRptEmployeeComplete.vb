@@ -96,7 +96,7 @@ Public Class uiRptEmployeeComplete
                 And Me.obj_Division.SelectedValue <> "0" And Me.obj_department.SelectedValue <> "0" _
                 And Me.obj_unit.SelectedValue <> "0" Then
                 criteria = " office_id='" & obj_office.SelectedValue & _
-                    "' and group_id=' " & _
+                    "' and group_id='" & _
                     obj_group.SelectedValue & "' and groupcompany_id ='" & _
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
                      obj_Division.SelectedValue & " ' and department_id ='" & _
@@ -305,7 +305,7 @@ Public Class uiRptEmployeeComplete
                     .fingerid = IsDbNull(oDataView(i).Item("employee_fingerid"), "")
                     .ktp = IsDbNull(oDataView(i).Item("employee_idno"), "")
                     .address1 = IsDbNull(oDataView(i).Item("employee_address1"), "")
-                    .address2 = IsDbNull(oDataView(i).Item("employee_address1"), "")
+                    .address2 = IsDbNull(oDataView(i).Item("employee_address2"), "")
                     .telp1 = IsDbNull(oDataView(i).Item("employee_notelp1"), "")
                     .telp2 = IsDbNull(oDataView(i).Item("employee_notelp2"), "")
                     .npwp = IsDbNull(oDataView(i).Item("employee_npwp"), "")
