@@ -22,6 +22,9 @@ Partial Class frmMain
         Me.mnuMain = New System.Windows.Forms.MenuStrip
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMaster = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuCompany = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuOffice = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDialogs = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMutation = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEmployeeList = New System.Windows.Forms.ToolStripMenuItem
@@ -30,7 +33,7 @@ Partial Class frmMain
         '
         'mnuMain
         '
-        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuDialogs})
+        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuMaster, Me.mnuDialogs})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
         Me.mnuMain.Name = "mnuMain"
         Me.mnuMain.Size = New System.Drawing.Size(800, 24)
@@ -46,6 +49,22 @@ Partial Class frmMain
         '
         Me.mnuExit.Name = "mnuExit"
         Me.mnuExit.Text = "E&xit"
+        '
+        'mnuMaster
+        '
+        Me.mnuMaster.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCompany, Me.mnuOffice})
+        Me.mnuMaster.Name = "mnuMaster"
+        Me.mnuMaster.Text = "&Master"
+        '
+        'mnuCompany
+        '
+        Me.mnuCompany.Name = "mnuCompany"
+        Me.mnuCompany.Text = "Master Company"
+        '
+        'mnuOffice
+        '
+        Me.mnuOffice.Name = "mnuOffice"
+        Me.mnuOffice.Text = "Master Office"
         '
         'mnuDialogs
         '
@@ -82,6 +101,9 @@ Partial Class frmMain
     Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCompany As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOffice As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDialogs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMutation As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEmployeeList As System.Windows.Forms.ToolStripMenuItem

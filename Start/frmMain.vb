@@ -69,6 +69,12 @@ Public Class frmMain
     End Function
 
 #Region "Menu"
+    Private Sub mnuCompany_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCompany.Click
+        OpenScreen(New ZALDAREL.uiMstCompany, "wsHRMS02.asmx", "Master Company")
+    End Sub
+    Private Sub mnuOffice_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOffice.Click
+        OpenScreen(New ZALDAREL.uiMstOffice, "wsHRMS02.asmx", "Master Office")
+    End Sub
     Private Sub mnuMutation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMutation.Click
         OpenDialog(New EMPMUTASI.dlgSelect_Mutation, New EMPMUTASI.uiBase)
     End Sub

@@ -31,9 +31,8 @@ Public Class DialogTests
         Ui.Run(Sub()
                    Dim main As HRMS.frmMain = Server.Main()
                    Ui.WhenOpen(Function(f) TypeOf f Is EMPMUTASI.dlgSelect_Mutation, steps)
-                   Dim shown As Func(Of String) = Ui.WhenMessage()
                    result = main.OpenDialog(New EMPMUTASI.dlgSelect_Mutation, New EMPMUTASI.uiBase)
-                   Assert.NotNull(shown())
+                   Assert.Equal(HRMS.frmMain.Describe(result), Ui.Messages.Last)
                End Sub)
         Return result
     End Function
@@ -122,7 +121,6 @@ Public Class DialogTests
             Server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid, employee_entrydate, company_id, office_id, division_id, department_id, unit_id, grade_id, position_id, employeetype_id) " &
                         "VALUES (?, ?, ?, '2020-01-02', 'C1', 'O1', 'D1', 'DP1', 'U1', 'GR1', 'P1', 'T1')", id, "Name " & id, "NIK-" & id)
         Next
-        Dim shown As Func(Of String) = Nothing
         Dim result As Object = OpenPicker(
             Sub(dlg)
                 Dim grid As DataGridView = Ui.Find(Of DataGridView)(dlg, "DgvEmployee")
@@ -130,7 +128,6 @@ Public Class DialogTests
                 Assert.Equal(2, grid.Rows.Count)
                 Dim row As Integer = If(CStr(grid.Rows(0).Cells("employee_id").Value) = "E2", 0, 1)
                 Ui.Click(grid, row)
-                shown = Ui.WhenMessage()
                 Ui.Find(Of Button)(dlg, "OK_Button").PerformClick()
             End Sub)
         Dim picked As Collection = CType(result, Collection)
@@ -141,14 +138,11 @@ Public Class DialogTests
 
     <Fact>
     Public Sub PickerOkOnAnEmptyGridWarnsAndReturnsNothing()
-        Dim warning As Func(Of String) = Nothing
         Dim result As Object = OpenPicker(
             Sub(dlg)
-                warning = Ui.WhenMessage()
                 Ui.Find(Of Button)(dlg, "OK_Button").PerformClick()
-                Ui.WhenMessage()
+                Assert.Single(Ui.Messages)
             End Sub)
-        Assert.NotNull(warning())
         Assert.Null(result)
     End Sub
 End Class

@@ -54,10 +54,28 @@ Public Class StandInHost
     End Sub
 
     ''' <summary>
-    ''' The program's main window, its settings pointed at this server and store.
+    ''' Reads one value from the store; values are bound to the ? of the query in order.
+    ''' </summary>
+    Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using conn As SqliteConnection = StandIn.Store.Open(StorePath)
+            Using cmd As New SqliteCommand(sql, conn)
+                For Each value As Object In values
+                    cmd.Parameters.Add(New SqliteParameter With {.Value = value})
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The program's main window with the program's settings, pointed at this server and store.
     ''' </summary>
     Public Function Main() As HRMS.frmMain
         Dim frm As New HRMS.frmMain
+        Dim settings As System.Configuration.KeyValueConfigurationCollection = System.Configuration.ConfigurationManager.OpenExeConfiguration(Path.Combine(Root, "Start", "bin", "HRMS.exe")).AppSettings.Settings
+        For Each key As String In settings.AllKeys
+            frm.Settings(key) = settings(key).Value
+        Next
         frm.Settings("ServiceBaseUrl") = "http://127.0.0.1:" & Port & "/webservice/"
         frm.Settings("SptServer") = "http://127.0.0.1:" & Port
         frm.Settings("DSN") = "Data Source=" & StorePath

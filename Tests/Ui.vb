@@ -24,9 +24,12 @@ Public Module Ui
             UiThread.Start()
         End If
         Failure = Nothing
+        Messages.Clear()
+        Answers.Clear()
         Dim done As New ManualResetEventSlim
         Work.Add(Sub()
                      Try
+                         AnswerMessages()
                          body()
                      Catch ex As Exception
                          If Failure Is Nothing Then Failure = ex
@@ -66,17 +69,26 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Answers the next message box; returns a function that gives its text once it was shown.
+    ''' The texts of the message boxes shown during the work; each was answered with the next of
+    ''' Answers, or closed when none is left.
     ''' </summary>
-    Public Function WhenMessage() As Func(Of String)
-        Dim text As String = Nothing
-        WhenOpen(Function(f) f.GetType().Name = "MessageBoxForm",
-                 Sub(f)
-                     text = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                     f.Close()
-                 End Sub)
-        Return Function() text
-    End Function
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+
+    Private Sub AnswerMessages()
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f.Visible AndAlso f.GetType().Name = "MessageBoxForm" AndAlso Not f.IsDisposed Then
+                                           Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                           Dim answer As DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.None)
+                                           Dim button As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer.ToString)
+                                           If button IsNot Nothing Then button.PerformClick() Else f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
 
     Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True).Single(), T)
@@ -90,7 +102,22 @@ Public Module Ui
         Return (From item As DataRowView In combo.Items Select Convert.ToString(item(combo.ValueMember))).ToList()
     End Function
 
-    Public Sub Click(ByVal grid As DataGridView, ByVal row As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(1, row)})
+    Public Sub Click(ByVal grid As DataGridView, ByVal row As Integer, Optional ByVal column As Integer = 1)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a button of one of a screen's tool strips (the toolbar is "tbMain").
+    ''' </summary>
+    Public Sub Press(ByVal screen As Control, ByVal strip As String, ByVal button As String)
+        Find(Of ToolStrip)(screen, strip).Items(button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Types into a box as a user does: the box has the focus, and nothing else moves it on.
+    ''' </summary>
+    Public Sub Type(ByVal box As Control, ByVal text As String)
+        box.Focus()
+        box.Text = text
     End Sub
 End Module

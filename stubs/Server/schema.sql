@@ -2,14 +2,15 @@
 -- stand-in server (stubs/Server) makes on first start and the OLE DB stand-in (stubs/OleDb.vb) writes to.
 --  * Text columns use the collation RTRIMNOCASE (registered by both through Mono.Data.Sqlite): it ignores
 --    letter case and trailing blanks, as the original database did.
---  * Ids are text; the procedures give a new record the next number when its id comes blank.
+--  * Ids are text; the procedures give a new record the next number when its id comes blank, the web
+--    services' saves give every new record the next number.
 --  * Flags named isdisabled are integers (criteria compare isdisabled='0' and isdisabled=0); the other
 --    flags are BOOLEAN (0/1, read back as Boolean).
 --  * One view per procedure name the screens pass to DataFill/DataFillPage (names ignore case); table
 --    fillkey names the column a bare criteria value is compared with.
 --  * Table storedprocedure holds the SQL of the procedures run through OLE DB; ?1, ?2... are the
 --    parameters in the order they were added.
---  * Reference rows only: general lists, settings, channel. No business data.
+--  * Reference rows only: general lists, payroll components, settings, channel. No business data.
 
 -- Organisation
 CREATE TABLE company (
@@ -303,6 +304,51 @@ CREATE TABLE employeerekening (
     PRIMARY KEY (employee_id, employeerekening_id)
 );
 
+-- Payroll: one payroll per employee and month (with the days present), one line per component paid.
+-- The reports of wsSalsummary pivot the lines by component_id.
+CREATE TABLE component (
+    component_id   TEXT COLLATE RTRIMNOCASE PRIMARY KEY,
+    component_name TEXT COLLATE RTRIMNOCASE
+);
+
+CREATE TABLE payroll (
+    payroll_id    TEXT COLLATE RTRIMNOCASE PRIMARY KEY,
+    employee_id   TEXT COLLATE RTRIMNOCASE,
+    payroll_month INTEGER,
+    payroll_year  INTEGER,
+    payroll_hdr   INTEGER DEFAULT 0
+);
+
+CREATE TABLE payrollhistory (
+    payroll_id            TEXT COLLATE RTRIMNOCASE,
+    component_id          TEXT COLLATE RTRIMNOCASE,
+    payrollhistory_amount DECIMAL,
+    PRIMARY KEY (payroll_id, component_id)
+);
+
+-- Incentives: one record per employee and month, the number of tasks and the amount.
+CREATE TABLE incentive (
+    incentive_id          TEXT COLLATE RTRIMNOCASE PRIMARY KEY,
+    employee_id           TEXT COLLATE RTRIMNOCASE,
+    incentive_month       INTEGER,
+    incentive_year        INTEGER,
+    incentive_tasks       DECIMAL,
+    incentive_amount      DECIMAL,
+    incentive_description TEXT COLLATE RTRIMNOCASE
+);
+
+-- Overtime: one record per employee and day, its hours, whether the day is a holiday and whether
+-- the day earns the overtime meal (setting overtime_mealrate).
+CREATE TABLE overtime (
+    overtime_id          TEXT COLLATE RTRIMNOCASE PRIMARY KEY,
+    employee_id          TEXT COLLATE RTRIMNOCASE,
+    overtime_date        DATETIME,
+    overtime_hours       DECIMAL,
+    overtime_isholiday   BOOLEAN NOT NULL DEFAULT 0,
+    overtime_meal        BOOLEAN NOT NULL DEFAULT 0,
+    overtime_description TEXT COLLATE RTRIMNOCASE
+);
+
 -- Settings: the general ones, their values per program, the channels (report name and address)
 CREATE TABLE setting (
     setting_id    TEXT COLLATE RTRIMNOCASE PRIMARY KEY,
@@ -509,6 +555,18 @@ INSERT INTO general (general_type, general_code, general_name) VALUES
     ('Mutasi', '1', 'Permanent'), ('Mutasi', '2', 'Promotion'), ('Mutasi', '3', 'Rotation'),
     ('Mutasi', '4', 'Demotion');
 
-INSERT INTO setting (setting_id, setting_value) VALUES ('page', '20');
+-- The payroll components, by the names the payroll summary report gives their columns.
+INSERT INTO component (component_id, component_name) VALUES
+    ('upah', 'Upah'), ('Uang_Lembur', 'Uang Lembur'), ('Uang_Transport', 'Uang Transport'),
+    ('Tunj_Jabatan', 'Tunjangan Jabatan'), ('Tunjangan_Kemahalan', 'Tunjangan Kemahalan'),
+    ('Fixed_Over_Time', 'Fixed Over Time'), ('Lain_lain_penambah', 'Lain-lain Penambah'),
+    ('insentif', 'Insentif'), ('Kerajinan', 'Kerajinan'), ('iuran_koperasi', 'Iuran Koperasi'),
+    ('koperasi_wajib', 'Koperasi Wajib'), ('pinjaman', 'Pinjaman'), ('potongan_lain', 'Potongan Lain'),
+    ('Uang_makan', 'Uang Makan'), ('THR', 'THR'), ('Uang_Makan_Lembur', 'Uang Makan Lembur'),
+    ('Upah_Tidak_Dibayar', 'Upah Tidak Dibayar'), ('Other_Allowance', 'Other Allowance'),
+    ('rapel_upah', 'Rapel Upah');
+
+-- page: rows per page of the lists; overtime_mealrate: the overtime meal per eligible day.
+INSERT INTO setting (setting_id, setting_value) VALUES ('page', '20'), ('overtime_mealrate', '20000');
 
 INSERT INTO channel (channel_id, channel_namereport, channel_address) VALUES ('BR', 'BR', '');

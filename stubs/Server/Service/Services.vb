@@ -1,14 +1,15 @@
 ' Stand-ins for the four HRMS web services the screens call (wsHRMS02.asmx, wsSalsummary.asmx,
 ' wsSlipGaji02.asmx, wsPegawai.asmx). A report screen sends its fills to its own service's URL, so each
-' answers the fill operations of FillService; their own record and report methods come later.
+' answers the fill operations of FillService. The record operations of wsHRMS02 are in wsHRMS02.vb,
+' the reports of wsSalsummary in wsSalsummary.vb.
 
 <WebService(Namespace:="http://tempuri.org/")> _
-Public Class wsHRMS02
+Partial Public Class wsHRMS02
     Inherits FillService
 End Class
 
 <WebService(Namespace:="http://tempuri.org/")> _
-Public Class wsSalsummary
+Partial Public Class wsSalsummary
     Inherits FillService
 End Class
 

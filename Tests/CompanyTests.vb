@@ -1,0 +1,176 @@
+''' <summary>
+''' The company and office screens and the company-group dialog (006), opened from the start
+''' program's menu entries against the stand-in server.
+''' </summary>
+Public Class CompanyTests
+    Implements IClassFixture(Of StandInHost)
+    Private ReadOnly Server As StandInHost
+
+    Public Sub New(ByVal server As StandInHost)
+        Me.Server = server
+    End Sub
+
+    ''' <summary>
+    ''' Opens the screen as the start program does and runs the steps on it.
+    ''' </summary>
+    Private Sub OnScreen(ByVal screen As Control, ByVal steps As Action(Of Control))
+        Ui.Run(Sub()
+                   Server.Main().OpenScreen(screen, "wsHRMS02.asmx", screen.GetType().Name)
+                   steps(screen)
+               End Sub)
+    End Sub
+
+    Private Function Company(ByVal column As String, ByVal name As String) As Object
+        Return Server.Scalar("SELECT " & column & " FROM company WHERE company_name = ?", name)
+    End Function
+
+    <Fact>
+    Public Sub CompanyListPagesAndSearches()
+        For i As Integer = 1 To 25
+            Server.Exec("INSERT INTO company (company_id, company_name) VALUES (?, ?)", String.Format("L{0:00}", i), String.Format("List {0:00}", i))
+        Next
+        OnScreen(New ZALDAREL.uiMstCompany,
+                 Sub(screen)
+                     Dim grid As DataGridView = Ui.Find(Of DataGridView)(screen, "DgvMstcompany")
+                     Ui.Press(screen, "tbMain", "tbtnLoad")
+                     Assert.Equal(20, grid.Rows.Count)
+                     Assert.Equal("2", Ui.Find(Of ToolStrip)(screen, "bnList").Items("bntotalPages").Text)
+                     Ui.Press(screen, "bnList", "bnMoveNextItem")
+                     Assert.Equal(CInt(Server.Scalar("SELECT count(*) FROM company")) - 20, grid.Rows.Count)
+
+                     Ui.Press(screen, "tbMain", "tbtnQuery")
+                     Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
+                     Dim category As ComboBox = Ui.Find(Of ComboBox)(screen, "cboCategories")
+                     category.SelectedItem = "ID"
+                     Ui.Find(Of TextBox)(screen, "txtSearchID").Text = "L03;l07 "
+                     Ui.Press(screen, "bnList", "bnMoveFirstItem")
+                     Assert.Equal({"L03", "L07"}, (From r As DataGridViewRow In grid.Rows Select CStr(r.Cells("company_id").Value)).OrderBy(Function(x) x))
+                     category.SelectedItem = "NAME"
+                     Ui.Find(Of TextBox)(screen, "txtSearchID").Text = "st 1"
+                     Ui.Press(screen, "tbMain", "tbtnLoad")
+                     Assert.Equal(10, grid.Rows.Count)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewCompanyIsSavedListedEditedAndDeleted()
+        OnScreen(New ZALDAREL.uiMstCompany,
+                 Sub(screen)
+                     Dim grid As DataGridView = Ui.Find(Of DataGridView)(screen, "DgvMstcompany")
+                     Ui.Press(screen, "tbMain", "tbtnNew")
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_name"), "Gamma")
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Bandung")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.Equal("Bandung", Company("company_city", "Gamma"))
+                     Assert.Equal("admin", Company("company_createby", "Gamma"))
+                     Assert.Contains("Gamma", From r As DataGridViewRow In grid.Rows Select CStr(r.Cells("company_name").Value))
+                     Assert.Equal(Company("company_id", "Gamma"), Ui.Find(Of TextBox)(screen, "obj_Company_id").Text)
+
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Bogor")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.Equal("Bogor", Company("company_city", "Gamma"))
+
+                     Ui.Answers.Enqueue(DialogResult.Yes)
+                     Ui.Press(screen, "tbMain", "tbtnDel")
+                     Assert.Null(Company("company_id", "Gamma"))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveBeforeMoveWritesOnYesAndStaysOnCancel()
+        Server.Exec("INSERT INTO company (company_id, company_name, company_city) VALUES ('M1', 'Move One', 'Solo'), ('M2', 'Move Two', 'Solo')")
+        OnScreen(New ZALDAREL.uiMstCompany,
+                 Sub(screen)
+                     Ui.Press(screen, "tbMain", "tbtnQuery")
+                     Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
+                     Ui.Find(Of ComboBox)(screen, "cboCategories").SelectedItem = "ID"
+                     Ui.Find(Of TextBox)(screen, "txtSearchID").Text = "M1;M2"
+                     Ui.Press(screen, "tbMain", "tbtnLoad")
+                     Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 1
+                     Dim id As TextBox = Ui.Find(Of TextBox)(screen, "obj_Company_id")
+                     Dim first As String = id.Text
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Depok")
+
+                     Ui.Answers.Enqueue(DialogResult.Cancel)
+                     Ui.Press(screen, "tbMain", "tbtnNext")
+                     Assert.Equal(first, id.Text)
+                     Assert.Equal("Solo", Server.Scalar("SELECT company_city FROM company WHERE company_id = ?", first))
+
+                     Ui.Answers.Enqueue(DialogResult.Yes)
+                     Ui.Press(screen, "tbMain", "tbtnNext")
+                     Assert.Equal("Depok", Server.Scalar("SELECT company_city FROM company WHERE company_id = ?", first))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CompanyWithoutNameIsRefused()
+        OnScreen(New ZALDAREL.uiMstCompany,
+                 Sub(screen)
+                     Ui.Press(screen, "tbMain", "tbtnNew")
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Nameless")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.Single(Ui.Messages)
+                     Assert.Null(Server.Scalar("SELECT company_id FROM company WHERE company_city = 'Nameless'"))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OfficeIsSavedWithItsCompanyAndGroups()
+        Server.Exec("INSERT INTO company (company_id, company_name) VALUES ('OC', 'Office Company')")
+        OnScreen(New ZALDAREL.uiMstOffice,
+                 Sub(screen)
+                     Ui.Press(screen, "tbMain", "tbtnNew")
+                     Dim company As ComboBox = Ui.Find(Of ComboBox)(screen, "obj_Company_id")
+                     Dim offices As Object = Server.Scalar("SELECT count(*) FROM office")
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_office_name"), "Head Office")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.Equal(offices, Server.Scalar("SELECT count(*) FROM office"))
+                     company.Focus()
+                     company.SelectedValue = "OC"
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_office_name"), "Head Office")
+                     Ui.Press(screen, "tbMain", "tbtnRowAdd")
+                     Dim groups As DataGridView = Ui.Find(Of DataGridView)(screen, "DgvMstGroupcompany")
+                     groups.Rows(0).Cells("group_name").Value = "Group A"
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Dim office As Object = Server.Scalar("SELECT office_id FROM office WHERE office_name = 'Head Office' AND company_id = 'OC'")
+                     Assert.True(office IsNot Nothing, String.Join("|", Ui.Messages))
+                     Assert.Equal(office, Server.Scalar("SELECT office_id FROM groupcompany WHERE group_name = 'Group A'"))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CompanyGroupDialogSavesGroupCompaniesAndDivisions()
+        Server.Exec("INSERT INTO company (company_id, company_name) VALUES ('DC', 'Dialog Company')")
+        Server.Exec("INSERT INTO office (office_id, company_id, office_name) VALUES ('DO', 'DC', 'Dialog Office')")
+        Server.Exec("INSERT INTO groupcompany (group_id, office_id, group_name) VALUES ('DG', 'DO', 'Dialog Group')")
+        OnScreen(New ZALDAREL.uiMstOffice,
+                 Sub(screen)
+                     Ui.Press(screen, "tbMain", "tbtnQuery")
+                     Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
+                     Ui.Find(Of ComboBox)(screen, "cboCategories").SelectedItem = "ID"
+                     Ui.Find(Of TextBox)(screen, "txtSearchID").Text = "DO"
+                     Ui.Press(screen, "tbMain", "tbtnLoad")
+                     Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 1
+                     Dim groups As DataGridView = Ui.Find(Of DataGridView)(screen, "DgvMstGroupcompany")
+                     Assert.Equal("DG", groups.Rows(0).Cells("group_id").Value)
+                     Ui.WhenOpen(Function(f) TypeOf f Is ZALDAREL.dlgcompany,
+                                 Sub(dlg)
+                                     Ui.Press(dlg, "ToolStrip1", "tbtnRowAdd")
+                                     Dim detail As DataGridView = Ui.Find(Of DataGridView)(dlg, "DgvMstcompanydetil")
+                                     detail.Rows(0).Cells("groupcompany_name").Value = "Group Company A"
+                                     Ui.Press(dlg, "ToolStrip1", "tbtnSave")
+                                     Assert.Equal("DG", Server.Scalar("SELECT group_id FROM groupcompanydetil WHERE groupcompany_name = 'Group Company A'"))
+                                     Ui.Click(detail, 0)
+                                     Ui.Find(Of Button)(dlg, "cmd_add").PerformClick()
+                                     Dim divisions As DataGridView = Ui.Find(Of DataGridView)(dlg, "DgvMstDivision")
+                                     divisions.Rows(0).Cells("division_name").Value = "Division A"
+                                     Ui.Press(dlg, "ToolStrip1", "tbtnSave")
+                                     Ui.Find(Of Button)(dlg, "btncancel").PerformClick()
+                                 End Sub)
+                     Ui.Click(groups, 0, groups.Columns("btnUnit").Index)
+                     Dim groupcompany As Object = Server.Scalar("SELECT groupcompany_id FROM groupcompanydetil WHERE groupcompany_name = 'Group Company A'")
+                     Assert.Equal("DO|DG|" & CStr(groupcompany) & "|DC",
+                                  Server.Scalar("SELECT office_id || '|' || group_id || '|' || groupcompany_id || '|' || company_id FROM division WHERE division_name = 'Division A'"))
+                 End Sub)
+    End Sub
+End Class
