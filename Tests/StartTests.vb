@@ -10,8 +10,7 @@ Public Class StartTests
                                entries.Add(item.Text)
                            Next
                        Next
-                       Assert.Contains("Employee Movement", entries)
-                       Assert.Contains("Employee List", entries)
+                       Assert.Equal({"Exit", "Master Company", "Master Office", "Employee Movement", "Employee List"}, entries)
                    End Using
                End Sub)
     End Sub
