@@ -42,13 +42,7 @@ Public Class uiRptBase
         Dim list As ArrayList
         Dim rds As New Microsoft.Reporting.WinForms.ReportDataSource
 
-        ' When the channels cannot be read, the channel parameters stay blank.
-        If tbl_MstChannel.Rows.Count = 0 Then
-            Try
-                DataFill(tbl_MstChannel, "gcMstChannel_Select", "")
-            Catch ex As Exception
-            End Try
-        End If
+        If tbl_MstChannel.Rows.Count = 0 Then DataFill(tbl_MstChannel, "gcMstChannel_Select", "")
 
         With objReportViewer
             .Reset()
@@ -64,13 +58,7 @@ Public Class uiRptBase
                 New Microsoft.Reporting.WinForms.ReportParameter("periode")})
         End With
 
-        ' A screen's RetrieveReport may throw (a period it cannot read); the report then shows no
-        ' rows.
-        Try
-            list = RetrieveReport()
-        Catch ex As Exception
-            list = New ArrayList
-        End Try
+        list = RetrieveReport()
 
         rds.Name = DataSourceName
         rds.Value = list

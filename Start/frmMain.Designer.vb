@@ -25,6 +25,10 @@ Partial Class frmMain
         Me.mnuMaster = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuCompany = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuOffice = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuReports = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuRekapGaji = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuInsentif = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuLembur = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDialogs = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMutation = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEmployeeList = New System.Windows.Forms.ToolStripMenuItem
@@ -33,7 +37,7 @@ Partial Class frmMain
         '
         'mnuMain
         '
-        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuMaster, Me.mnuDialogs})
+        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuMaster, Me.mnuReports, Me.mnuDialogs})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
         Me.mnuMain.Name = "mnuMain"
         Me.mnuMain.Size = New System.Drawing.Size(800, 24)
@@ -65,6 +69,27 @@ Partial Class frmMain
         '
         Me.mnuOffice.Name = "mnuOffice"
         Me.mnuOffice.Text = "Master Office"
+        '
+        'mnuReports
+        '
+        Me.mnuReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRekapGaji, Me.mnuInsentif, Me.mnuLembur})
+        Me.mnuReports.Name = "mnuReports"
+        Me.mnuReports.Text = "&Reports"
+        '
+        'mnuRekapGaji
+        '
+        Me.mnuRekapGaji.Name = "mnuRekapGaji"
+        Me.mnuRekapGaji.Text = "Payroll Summary"
+        '
+        'mnuInsentif
+        '
+        Me.mnuInsentif.Name = "mnuInsentif"
+        Me.mnuInsentif.Text = "Incentive Report"
+        '
+        'mnuLembur
+        '
+        Me.mnuLembur.Name = "mnuLembur"
+        Me.mnuLembur.Text = "Overtime Recap"
         '
         'mnuDialogs
         '
@@ -104,6 +129,10 @@ Partial Class frmMain
     Friend WithEvents mnuMaster As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCompany As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuOffice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRekapGaji As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsentif As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLembur As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDialogs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMutation As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEmployeeList As System.Windows.Forms.ToolStripMenuItem

@@ -75,6 +75,15 @@ Public Class frmMain
     Private Sub mnuOffice_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOffice.Click
         OpenScreen(New ZALDAREL.uiMstOffice, "wsHRMS02.asmx", "Master Office")
     End Sub
+    Private Sub mnuRekapGaji_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuRekapGaji.Click
+        OpenScreen(New HRDSALRPTWS.uiRptRekapGaji, "wsSalsummary.asmx", "Payroll Summary")
+    End Sub
+    Private Sub mnuInsentif_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuInsentif.Click
+        OpenScreen(New HRDSALRPTWS.uiRptInsentif, "wsSalsummary.asmx", "Incentive Report")
+    End Sub
+    Private Sub mnuLembur_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuLembur.Click
+        OpenScreen(New HRDSALRPTWS.uiRptRekapLemburAll, "wsSalsummary.asmx", "Overtime Recap")
+    End Sub
     Private Sub mnuMutation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMutation.Click
         OpenDialog(New EMPMUTASI.dlgSelect_Mutation, New EMPMUTASI.uiBase)
     End Sub

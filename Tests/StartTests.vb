@@ -10,7 +10,7 @@ Public Class StartTests
                                entries.Add(item.Text)
                            Next
                        Next
-                       Assert.Equal({"E&xit", "Master Company", "Master Office", "Employee Movement", "Employee List"}, entries)
+                       Assert.Equal({"E&xit", "Master Company", "Master Office", "Payroll Summary", "Incentive Report", "Overtime Recap", "Employee Movement", "Employee List"}, entries)
                    End Using
                End Sub)
     End Sub
