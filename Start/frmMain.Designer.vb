@@ -23,12 +23,15 @@ Partial Class frmMain
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMaster = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuEmployee = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuCompany = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuOffice = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuReports = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuRekapGaji = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuInsentif = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuLembur = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuEmployeeComplete = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSlipGaji = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDialogs = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMutation = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEmployeeList = New System.Windows.Forms.ToolStripMenuItem
@@ -56,9 +59,14 @@ Partial Class frmMain
         '
         'mnuMaster
         '
-        Me.mnuMaster.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCompany, Me.mnuOffice})
+        Me.mnuMaster.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEmployee, Me.mnuCompany, Me.mnuOffice})
         Me.mnuMaster.Name = "mnuMaster"
         Me.mnuMaster.Text = "&Master"
+        '
+        'mnuEmployee
+        '
+        Me.mnuEmployee.Name = "mnuEmployee"
+        Me.mnuEmployee.Text = "Master Employee"
         '
         'mnuCompany
         '
@@ -72,7 +80,7 @@ Partial Class frmMain
         '
         'mnuReports
         '
-        Me.mnuReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRekapGaji, Me.mnuInsentif, Me.mnuLembur})
+        Me.mnuReports.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRekapGaji, Me.mnuInsentif, Me.mnuLembur, Me.mnuEmployeeComplete, Me.mnuSlipGaji})
         Me.mnuReports.Name = "mnuReports"
         Me.mnuReports.Text = "&Reports"
         '
@@ -90,6 +98,16 @@ Partial Class frmMain
         '
         Me.mnuLembur.Name = "mnuLembur"
         Me.mnuLembur.Text = "Overtime Recap"
+        '
+        'mnuEmployeeComplete
+        '
+        Me.mnuEmployeeComplete.Name = "mnuEmployeeComplete"
+        Me.mnuEmployeeComplete.Text = "Employee Report"
+        '
+        'mnuSlipGaji
+        '
+        Me.mnuSlipGaji.Name = "mnuSlipGaji"
+        Me.mnuSlipGaji.Text = "Payslip"
         '
         'mnuDialogs
         '
@@ -127,12 +145,15 @@ Partial Class frmMain
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmployee As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCompany As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuOffice As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReports As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuRekapGaji As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuInsentif As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuLembur As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmployeeComplete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSlipGaji As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDialogs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMutation As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEmployeeList As System.Windows.Forms.ToolStripMenuItem

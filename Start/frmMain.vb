@@ -68,7 +68,17 @@ Public Class frmMain
         Return text.ToString
     End Function
 
+    ''' <summary>
+    ''' The screens read and write dates in the program's culture (their pickers show dd/MM/yyyy).
+    ''' </summary>
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo(Setting("Culture"))
+    End Sub
+
 #Region "Menu"
+    Private Sub mnuEmployee_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEmployee.Click
+        OpenScreen(New EMP01HR.uiMstEmployee, "wsHRMS02.asmx", "Master Employee")
+    End Sub
     Private Sub mnuCompany_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCompany.Click
         OpenScreen(New ZALDAREL.uiMstCompany, "wsHRMS02.asmx", "Master Company")
     End Sub
@@ -83,6 +93,12 @@ Public Class frmMain
     End Sub
     Private Sub mnuLembur_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuLembur.Click
         OpenScreen(New HRDSALRPTWS.uiRptRekapLemburAll, "wsSalsummary.asmx", "Overtime Recap")
+    End Sub
+    Private Sub mnuEmployeeComplete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEmployeeComplete.Click
+        OpenScreen(New HRDPEGAWAIRPTWS.uiRptEmployeeComplete, "wsPegawai.asmx", "Employee Report")
+    End Sub
+    Private Sub mnuSlipGaji_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSlipGaji.Click
+        OpenScreen(New HRDEMAILRPTWS.uiRptSlipGajiJt, "wsSlipGaji02.asmx", "Payslip")
     End Sub
     Private Sub mnuMutation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMutation.Click
         OpenDialog(New EMPMUTASI.dlgSelect_Mutation, New EMPMUTASI.uiBase)

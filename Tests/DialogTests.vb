@@ -10,22 +10,6 @@ Public Class DialogTests
         Me.Server = server
     End Sub
 
-    Private Sub SeedStructure()
-        Server.Exec("INSERT OR IGNORE INTO company (company_id, company_name) VALUES ('C1', 'Alpha'), ('C2', 'Beta')")
-        ' Ids as another letter case and with trailing blanks: the criteria must still find them.
-        Server.Exec("INSERT OR IGNORE INTO office (office_id, company_id, office_name) VALUES ('O1', 'c1 ', 'Office One'), ('O2', 'C2', 'Office Two')")
-        Server.Exec("INSERT OR IGNORE INTO groupcompany (group_id, office_id, group_name) VALUES ('G1', 'O1', 'Group One'), ('G2', 'O2', 'Group Two')")
-        Server.Exec("INSERT OR IGNORE INTO groupcompanydetil (groupcompany_id, group_id, groupcompany_name) VALUES ('GC1', 'g1 ', 'Company One'), ('GC2', 'G2', 'Company Two')")
-        Server.Exec("INSERT OR IGNORE INTO division (division_id, office_id, group_id, groupcompany_id, division_name, isdisabled) VALUES " &
-                    "('D1', 'O1', 'G1', 'GC1', 'Division One', 0), ('D2', 'O1', 'G1', 'GC1', 'Division Off', 1), ('D3', 'O2', 'G2', 'GC2', 'Division Three', 0)")
-        Server.Exec("INSERT OR IGNORE INTO department (department_id, division_id, department_name, isdisabled) VALUES ('DP1', 'D1', 'Department One', 0), ('DP3', 'D3', 'Department Three', 0)")
-        Server.Exec("INSERT OR IGNORE INTO unit (unit_id, department_id, unit_name, isdisabled) VALUES ('U1', 'DP1', 'Unit One', NULL), ('U3', 'DP3', 'Unit Three', 0)")
-        Server.Exec("INSERT OR IGNORE INTO grade (grade_id, grade_name) VALUES ('GR1', 'Grade One'), ('GR2', 'Grade Two')")
-        Server.Exec("INSERT OR IGNORE INTO position (position_id, grade_id, position_name) VALUES ('P1', 'GR1', 'Position One'), ('P2', 'GR2', 'Position Two')")
-        Server.Exec("INSERT OR IGNORE INTO employeetype (employeetype_id, employeetype_name) VALUES ('T1', 'Contract'), ('T2', 'Permanent')")
-        Server.Exec("INSERT OR IGNORE INTO employeetypedetail (employeetypedetail_id, employeetype_id, employeetypedetail_name) VALUES ('TD1', 'T1', 'Year one'), ('TD2', 'T2', 'Staff')")
-    End Sub
-
     Private Function OpenMutation(ByVal steps As Action(Of Form)) As Object
         Dim result As Object = Nothing
         Ui.Run(Sub()
@@ -39,7 +23,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub MovementCascadesAndReturnsTheStructure()
-        SeedStructure()
+        Server.SeedStructure()
         Dim result As Object = OpenMutation(
             Sub(dlg)
                 Ui.Find(Of ComboBox)(dlg, "obj_Company_id").SelectedValue = "C1"
@@ -78,7 +62,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub PermanentReturnsTheStatusAndLeavesCompanyUsableAfterwards()
-        SeedStructure()
+        Server.SeedStructure()
         Dim result As Object = OpenMutation(
             Sub(dlg)
                 Dim mutation As ComboBox = Ui.Find(Of ComboBox)(dlg, "obj_mutation")

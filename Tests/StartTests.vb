@@ -2,7 +2,7 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindowOffersTheJoinedParts()
         Ui.Run(Sub()
-                   Using main As New HRMS.frmMain
+                   Using main As HRMS.frmMain = StandInHost.MainWindow()
                        main.Show()
                        Dim entries As New List(Of String)
                        For Each menu As ToolStripMenuItem In main.MainMenuStrip.Items
@@ -10,7 +10,7 @@ Public Class StartTests
                                entries.Add(item.Text)
                            Next
                        Next
-                       Assert.Equal({"E&xit", "Master Company", "Master Office", "Payroll Summary", "Incentive Report", "Overtime Recap", "Employee Movement", "Employee List"}, entries)
+                       Assert.Equal({"E&xit", "Master Employee", "Master Company", "Master Office", "Payroll Summary", "Incentive Report", "Overtime Recap", "Employee Report", "Payslip", "Employee Movement", "Employee List"}, entries)
                    End Using
                End Sub)
     End Sub

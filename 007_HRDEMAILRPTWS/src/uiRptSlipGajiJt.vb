@@ -268,8 +268,9 @@ Public Class uiRptSlipGajiJt
     End Sub
 
     ''' <summary>
-    ''' Builds one protected PDF per employee in D:\temp, named by NIK, for the chosen period and
-    ''' filters. Send Mail attaches these files later, so this must run first.
+    ''' Builds one protected PDF per employee in D:\temp, named by the NIK without its dots, for
+    ''' the chosen period and filters. Send Mail attaches these files later, so this must run
+    ''' first.
     ''' </summary>
     Private Sub obj_pdf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles obj_pdf.Click
         'Declarasi Variable
@@ -396,18 +397,13 @@ Public Class uiRptSlipGajiJt
                 If F_NIK Is Nothing Or F_NIK = "" Then
                     F_NIK = ""
                 End If
-                ' Same NIK as the previous row: the line joins the current group. On the last row
-                ' the group is saved here, because no NIK change will follow to trigger it.
+                ' Same NIK as the previous row: the line joins the current group.
                 If namakaryawan = F_NIK Then
                     listOfDataSource.Add(obj_clspdf)
-                    If ii = tbl.DefaultView.Count - 1 Then
-                        savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
-                    End If
                 Else
-                    ' And binds tighter than Or. At a NIK change after the first group, the
-                    ' previous group is saved under the previous NIK before a new list starts with
-                    ' this row.
-                    If namakaryawan <> F_NIK And namakaryawan <> "" Or ii = tbl.DefaultView.Count - 1 Then
+                    ' At a NIK change after the first group, the previous group is saved under the
+                    ' previous NIK before a new list starts with this row.
+                    If namakaryawan <> "" Then
                         savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
                     End If
                     rptDataSource = New ReportDataSource
@@ -430,6 +426,12 @@ Public Class uiRptSlipGajiJt
                     tgl_masuk = "00000000/" + IsDbNull(dp(ii).Item("employee_dateofbirth"), "")
                 ElseIf dp(ii).Item("employee_entrydate") Is DBNull.Value = False And dp(ii).Item("employee_dateofbirth") Is DBNull.Value = False Then
                     tgl_masuk = IsDbNull(dp(ii).Item("employee_entrydate"), "") + "/" + IsDbNull(dp(ii).Item("employee_dateofbirth"), "")
+                End If
+
+                ' No NIK change follows the last row, so the group it belongs to, whether it
+                ' joined the group before or started a new one, is saved here.
+                If ii = tbl.DefaultView.Count - 1 Then
+                    savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
                 End If
 
             Next
@@ -492,15 +494,18 @@ Public Class uiRptSlipGajiJt
 
                 Dim m_arrFileBytes As Byte() = .LocalReport.Render("PDF", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
 
+                ' The file is named by the NIK without its dots, the name Send Mail attaches and
+                ' deletes.
+                Dim strFile As String = "D:\temp\" + Replace(nik2, ".", "") + ".pdf"
                 ' FileMode.Create overwrites an existing file for the same NIK. D:\temp must
                 ' exist; otherwise the exception is caught below and no file is written.
-                Dim output As New System.IO.FileStream("D:\temp\" + nik2 + ".pdf", System.IO.FileMode.Create)
+                Dim output As New System.IO.FileStream(strFile, System.IO.FileMode.Create)
                 output.Write(m_arrFileBytes, 0, m_arrFileBytes.Length)
                 output.Close()
-                Dim font As New PdfSharp.Drawing.XFont("Times New Roman", 18, PdfSharp.Drawing.XFontStyle.Bold)
+                Dim font As New PdfSharp.Drawing.XFont("Times New Roman", 18, PdfSharp.Drawing.XFontStyleEx.Bold)
                 ' The rendered file is reopened for modification. The second argument is passed as
                 ' the open password.
-                Dim document As PdfSharp.Pdf.PdfDocument = PdfSharp.Pdf.IO.PdfReader.Open("D:\temp\" + nik2 + ".pdf", "ok")
+                Dim document As PdfSharp.Pdf.PdfDocument = PdfSharp.Pdf.IO.PdfReader.Open(strFile, "ok")
                 Dim security As PdfSharp.Pdf.Security.PdfSecuritySettings = document.SecuritySettings
                 Dim page As PdfSharp.Pdf.PdfPage = document.Pages(0)
                 ' Prepend places the new drawing beneath the page's existing content, so the
@@ -513,8 +518,9 @@ Public Class uiRptSlipGajiJt
                 Dim pen As PdfSharp.Drawing.XPen = New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColor.FromArgb(128, 128, 128, 0), 2)
                 gfx.DrawPath(pen, gp)
                 ' These flags are set before Save so they go into the saved file. Printing and
-                ' content extraction are denied; editing and form filling are allowed.
-                security.PermitAccessibilityExtractContent = False
+                ' content extraction are denied; editing and form filling are allowed. PDFsharp 6
+                ' has no flag of its own for extraction in support of accessibility (PDF 2.0 drops
+                ' it); PermitExtractContent is the one served.
                 security.PermitAnnotations = False
                 security.PermitAssembleDocument = False
                 security.PermitExtractContent = False
@@ -523,7 +529,7 @@ Public Class uiRptSlipGajiJt
                 security.PermitModifyDocument = True
                 security.PermitPrint = False
                 ' Saves over the same path, replacing the unstamped render.
-                document.Save("D:\temp\" + nik2 + ".pdf")
+                document.Save(strFile)
             Catch ex As Exception
 
             End Try

@@ -111,5 +111,99 @@ Namespace wsHRMS
             ds = CType(results(1), System.Data.DataSet)
             Return CType(results(0), Boolean)
         End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowHeader", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowHeader(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowHeader", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowDetil", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowDetil(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowDetil", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowTrainingExp", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowTrainingExp(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowTrainingExp", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowFamily", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowFamily(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowFamily", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowWorkExp", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowWorkExp(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowWorkExp", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowRelation", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowRelation(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowRelation", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowContract", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowContract(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowContract", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowMutation", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowMutation(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowMutation", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_OpenRowrekening", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_OpenRowrekening(ByRef ds As System.Data.DataSet, ByVal employee_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_OpenRowrekening", New Object() {ds, employee_id})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_Save", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_Save(ByRef ds As System.Data.DataSet, ByVal employee_id As String, ByVal username As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_Save", New Object() {ds, employee_id, username})
+            ds = CType(results(1), System.Data.DataSet)
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/uiMstEmployee_DeleteRow", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function uiMstEmployee_DeleteRow(ByVal employee_id As String, ByVal username As String) As Boolean
+            Dim results() As Object = Me.Invoke("uiMstEmployee_DeleteRow", New Object() {employee_id, username})
+            Return CType(results(0), Boolean)
+        End Function
+
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/UploadFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function UploadFile(<System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal data() As Byte, ByVal fileName As String, ByVal employee_id As String) As String
+            Dim results() As Object = Me.Invoke("UploadFile", New Object() {data, fileName, employee_id})
+            Return CType(results(0), String)
+        End Function
     End Class
 End Namespace

@@ -474,6 +474,20 @@ CREATE VIEW gcMstRace_Select AS
 CREATE VIEW empMstEmployee_Select AS
     SELECT * FROM employee;
 
+-- The employee list of the employee screen, also its edit record: the place of birth and race come as ''
+-- rather than NULL.
+CREATE VIEW empMstEmployee_SelectWS AS
+    SELECT employee_id, employee_name, employee_personalid, IFNULL(employee_placeofbirthid, '') AS employee_placeofbirthid,
+           employee_gender, employee_religion, employee_maritalstatus, employee_bloodtype, employee_citizenship,
+           employee_height, employee_weight, employee_jamsostek, employee_fingerid, employee_idno,
+           employee_address1, employee_address2, employee_notelp1, employee_notelp2, employee_npwp, employee_photo,
+           employee_costcenter, company_id, office_id, group_id, groupcompany_id, division_id, department_id, unit_id,
+           grade_id, position_id, IFNULL(race_id, '') AS race_id, employeetype_id, employeetypedetail_id, ptkp_id,
+           employee_createby, employee_modifyby, employee_kkno, employee_mail, employee_cug, bpjs_kesehatan_no,
+           employee_entrydate, employee_outdate, employee_dateofbirth, employee_createdate, employee_modifydate,
+           employee_jamsostekflag, employee_deleted, bpjs_kesehatan
+    FROM employee;
+
 -- The settings behind GetSetting and MergeProgramSetting, and the channels of the report screens.
 CREATE VIEW gcMstSetting_Select AS
     SELECT setting_id, setting_value FROM setting;
@@ -566,7 +580,9 @@ INSERT INTO component (component_id, component_name) VALUES
     ('Upah_Tidak_Dibayar', 'Upah Tidak Dibayar'), ('Other_Allowance', 'Other Allowance'),
     ('rapel_upah', 'Rapel Upah');
 
--- page: rows per page of the lists; overtime_mealrate: the overtime meal per eligible day.
-INSERT INTO setting (setting_id, setting_value) VALUES ('page', '20'), ('overtime_mealrate', '20000');
+-- page: rows per page of the lists; overtime_mealrate: the overtime meal per eligible day; mail_address,
+-- smtp_client, password_mail: the sender, mail server and password of the payslip mails.
+INSERT INTO setting (setting_id, setting_value) VALUES ('page', '20'), ('overtime_mealrate', '20000'),
+    ('mail_address', 'payroll@localhost'), ('smtp_client', '127.0.0.1'), ('password_mail', '');
 
 INSERT INTO channel (channel_id, channel_namereport, channel_address) VALUES ('BR', 'BR', '');

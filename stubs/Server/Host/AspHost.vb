@@ -1,6 +1,7 @@
 ' Stand-in for the web server's request loop (IIS in the original): lives in the ASP.NET application
 ' domain that ApplicationHost makes for the site, takes requests from an HttpListener on 127.0.0.1 and
-' hands them to ASP.NET; /TransientStorage/<file> is answered from the photo folder.
+' hands them to ASP.NET; /TransientStorage/<file> is answered from the photo folder, which the services
+' find in the domain's data (the employee photo upload writes to it).
 
 ''' <summary>
 ''' Made by ApplicationHost.CreateApplicationHost; Start runs in the site's application domain.
@@ -14,6 +15,7 @@ Public Class AspHost
     ''' <summary>Starts taking requests; returns once the listener is open.</summary>
     Public Sub Start(ByVal port As Integer, ByVal storePath As String, ByVal photoFolder As String)
         AppDomain.CurrentDomain.SetData(Store.StorePathKey, storePath)
+        AppDomain.CurrentDomain.SetData(wsHRMS02.PhotoFolderKey, photoFolder)
         mPhotoFolder = photoFolder
         mListener = New HttpListener
         mListener.Prefixes.Add("http://127.0.0.1:" & port & "/")

@@ -3,7 +3,8 @@
 ' procedures' SQL and the reference rows) the first time the server starts without it.
 
 ''' <summary>
-''' Opens and creates the store. The path comes from the host (AppDomain data "StandIn.StorePath").
+''' Opens and creates the store and reads its rows into typed tables. The path comes from the host
+''' (AppDomain data "StandIn.StorePath").
 ''' </summary>
 Public Module Store
     Public Const StorePathKey As String = "StandIn.StorePath"
@@ -53,6 +54,39 @@ Public Module Store
         End Using
         File.Move(newPath, path)
     End Sub
+
+    ''' <summary>
+    ''' The rows the command selects, as a table named tableName: a column named in types has that
+    ''' type, any other is String.
+    ''' </summary>
+    Public Function ReadTable(ByVal cmd As SqliteCommand, ByVal tableName As String, ByVal types As Dictionary(Of String, Type)) As Data.DataTable
+        Dim table As New Data.DataTable(tableName)
+        Using reader As SqliteDataReader = cmd.ExecuteReader()
+            For i As Integer = 0 To reader.FieldCount - 1
+                Dim type As Type = GetType(String)
+                If types.ContainsKey(reader.GetName(i)) Then type = types(reader.GetName(i))
+                table.Columns.Add(reader.GetName(i), type)
+            Next
+            While reader.Read()
+                Dim row As Data.DataRow = table.NewRow()
+                For i As Integer = 0 To reader.FieldCount - 1
+                    If Not reader.IsDBNull(i) Then row(i) = Convert.ChangeType(reader.GetValue(i), table.Columns(i).DataType)
+                Next
+                table.Rows.Add(row)
+            End While
+        End Using
+        table.AcceptChanges()
+        Return table
+    End Function
+
+    ''' <summary>The column types of a table: types (a new one when Nothing) with each of names as type.</summary>
+    Public Function ColumnTypes(ByVal type As Type, ByVal names() As String, Optional ByVal types As Dictionary(Of String, Type) = Nothing) As Dictionary(Of String, Type)
+        If types Is Nothing Then types = New Dictionary(Of String, Type)
+        For Each name As String In names
+            types(name) = type
+        Next
+        Return types
+    End Function
 
     ' Requests come on several threads; the collation is registered once per application domain.
     Private Sub RegisterCollation()

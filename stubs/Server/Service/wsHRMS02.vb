@@ -219,16 +219,23 @@ Partial Public Class wsHRMS02
 #End Region
 
 #Region "Store"
-    ''' <summary>The rows the SQL selects for the id, as the one table of a DataSet, unchanged.</summary>
-    Private Shared Function OpenRows(ByVal tableName As String, ByVal sql As String, ByVal id As String) As Data.DataSet
+    ''' <summary>
+    ''' The rows the SQL selects for the id, as the one table of a DataSet, unchanged: in the store's
+    ''' column types, or, with types, in those (Store.ReadTable).
+    ''' </summary>
+    Private Shared Function OpenRows(ByVal tableName As String, ByVal sql As String, ByVal id As String, Optional ByVal types As Dictionary(Of String, Type) = Nothing) As Data.DataSet
         Using conn As SqliteConnection = Store.Open(Store.StorePath)
             Using cmd As SqliteCommand = conn.CreateCommand()
                 cmd.CommandText = sql
                 cmd.Parameters.Add(New SqliteParameter("@id", id))
                 Dim table As New Data.DataTable(tableName)
-                Using adapter As New SqliteDataAdapter(cmd)
-                    adapter.Fill(table)
-                End Using
+                If types Is Nothing Then
+                    Using adapter As New SqliteDataAdapter(cmd)
+                        adapter.Fill(table)
+                    End Using
+                Else
+                    table = Store.ReadTable(cmd, tableName, types)
+                End If
                 Dim result As New Data.DataSet
                 result.Tables.Add(table)
                 Return result
@@ -238,18 +245,24 @@ Partial Public Class wsHRMS02
 
     ''' <summary>
     ''' Writes a changed row of a screen's table to the store table: an added row is inserted with the
-    ''' next number as its id, a modified row is updated, a deleted row is deleted by its original id.
-    ''' The row's columns that the store table has are written, parents (column, value) in place of the
-    ''' row's own, except the id and the columns prefix_createby/_createdate/_modifyby/_modifydate, which
-    ''' take username and now. The record as readSql selects it is then written into the row, in the
-    ''' row's column types. Returns the id.
+    ''' next number as its id (with keepId, the id it comes with when that is not blank), a modified row
+    ''' is updated, a deleted row is deleted by its original id. When the id is unique only within a
+    ''' parent record, scope names the parent's column, whose value is in parents: the row is then looked
+    ''' for, and numbered, among that parent's rows. The row's columns that the store table has are
+    ''' written, parents (column, value) in place of the row's own, except the id and the columns
+    ''' prefix_createby/_createdate/_modifyby/_modifydate, which take username and now where the store
+    ''' table has them. The record as readSql selects it (@id) is then written into the row, in the row's
+    ''' column types; with no readSql the row is left as sent. Returns the id.
     ''' </summary>
-    Private Shared Function SaveRow(ByVal conn As SqliteConnection, ByVal row As Data.DataRow, ByVal table As String, ByVal key As String, ByVal prefix As String, ByVal username As String, ByVal parents As Dictionary(Of String, Object), ByVal readSql As String) As String
+    Private Shared Function SaveRow(ByVal conn As SqliteConnection, ByVal row As Data.DataRow, ByVal table As String, ByVal key As String, ByVal prefix As String, ByVal username As String, ByVal parents As Dictionary(Of String, Object), ByVal readSql As String, Optional ByVal scope As String = Nothing, Optional ByVal keepId As Boolean = False) As String
         Dim id As String
+        Dim scopeWhere As String = ""
+        If scope IsNot Nothing Then scopeWhere = " AND " & scope & " = @scope"
         Using cmd As SqliteCommand = conn.CreateCommand()
+            If scope IsNot Nothing Then cmd.Parameters.Add(New SqliteParameter("@scope", parents(scope)))
             If row.RowState = Data.DataRowState.Deleted Then
                 id = Convert.ToString(row(key, Data.DataRowVersion.Original))
-                cmd.CommandText = "DELETE FROM " & table & " WHERE " & key & " = @id"
+                cmd.CommandText = "DELETE FROM " & table & " WHERE " & key & " = @id" & scopeWhere
                 cmd.Parameters.Add(New SqliteParameter("@id", id))
                 cmd.ExecuteNonQuery()
                 Return id
@@ -257,10 +270,16 @@ Partial Public Class wsHRMS02
 
             ' Column names come from the store table itself, never from the sent DataSet.
             Dim stamps() As String = {prefix & "_createby", prefix & "_createdate", prefix & "_modifyby", prefix & "_modifydate"}
+            Dim stampValues() As String = {"@username", "datetime('now', 'localtime')", "@username", "datetime('now', 'localtime')"}
             Dim names As New List(Of String)
+            Dim stamped As New List(Of Integer)
             For Each name As String In StoreColumns(conn, table)
-                If String.Equals(name, key, StringComparison.OrdinalIgnoreCase) OrElse _
-                    Array.IndexOf(stamps, name.ToLowerInvariant()) >= 0 Then Continue For
+                If String.Equals(name, key, StringComparison.OrdinalIgnoreCase) Then Continue For
+                Dim stamp As Integer = Array.IndexOf(stamps, name.ToLowerInvariant())
+                If stamp >= 0 Then
+                    stamped.Add(stamp)
+                    Continue For
+                End If
                 Dim value As Object
                 If parents IsNot Nothing AndAlso parents.ContainsKey(name) Then
                     value = parents(name)
@@ -273,31 +292,41 @@ Partial Public Class wsHRMS02
                 names.Add(name)
             Next
             cmd.Parameters.Add(New SqliteParameter("@username", If(CObj(username), DBNull.Value)))
+            cmd.Parameters.Add(New SqliteParameter("@id", Convert.ToString(row(key))))
 
             If row.RowState = Data.DataRowState.Added Then
-                Dim columns As String = key
-                Dim values As String = "(SELECT CAST(IFNULL(MAX(CAST(" & key & " AS INTEGER)), 0) + 1 AS TEXT) FROM " & table & ")"
+                Dim nextId As String = "(SELECT CAST(IFNULL(MAX(CAST(" & key & " AS INTEGER)), 0) + 1 AS TEXT) FROM " & table
+                If scope IsNot Nothing Then nextId &= " WHERE " & scope & " = @scope"
+                nextId &= ")"
+                Dim columns As New List(Of String)(New String() {key})
+                Dim values As New List(Of String)(New String() {nextId})
+                If keepId Then values(0) = "CASE WHEN LENGTH(TRIM(@id)) > 0 THEN @id ELSE " & nextId & " END"
                 For i As Integer = 0 To names.Count - 1
-                    columns &= ", " & names(i)
-                    values &= ", @p" & i
+                    columns.Add(names(i))
+                    values.Add("@p" & i)
                 Next
-                cmd.CommandText = "INSERT INTO " & table & " (" & columns & ", " & String.Join(", ", stamps) & ")" & _
-                    " VALUES (" & values & ", @username, datetime('now', 'localtime'), @username, datetime('now', 'localtime'))" & _
-                    " RETURNING " & key
+                For Each stamp As Integer In stamped
+                    columns.Add(stamps(stamp))
+                    values.Add(stampValues(stamp))
+                Next
+                cmd.CommandText = "INSERT INTO " & table & " (" & String.Join(", ", columns) & ")" & _
+                    " VALUES (" & String.Join(", ", values) & ") RETURNING " & key
             Else
-                Dim assignments As String = ""
+                Dim assignments As New List(Of String)
                 For i As Integer = 0 To names.Count - 1
-                    assignments &= names(i) & " = @p" & i & ", "
+                    assignments.Add(names(i) & " = @p" & i)
                 Next
-                cmd.CommandText = "UPDATE " & table & " SET " & assignments & _
-                    stamps(2) & " = @username, " & stamps(3) & " = datetime('now', 'localtime')" & _
-                    " WHERE " & key & " = @id RETURNING " & key
-                cmd.Parameters.Add(New SqliteParameter("@id", Convert.ToString(row(key))))
+                For Each stamp As Integer In stamped
+                    If stamp >= 2 Then assignments.Add(stamps(stamp) & " = " & stampValues(stamp))
+                Next
+                cmd.CommandText = "UPDATE " & table & " SET " & String.Join(", ", assignments) & _
+                    " WHERE " & key & " = @id" & scopeWhere & " RETURNING " & key
             End If
             Dim stored As Object = cmd.ExecuteScalar()
             If stored Is Nothing Then Throw New Data.DataException(table & " " & Convert.ToString(row(key)) & " does not exist")
             id = Convert.ToString(stored)
         End Using
+        If readSql Is Nothing Then Return id
 
         Using cmd As SqliteCommand = conn.CreateCommand()
             cmd.CommandText = readSql

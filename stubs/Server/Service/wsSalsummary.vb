@@ -1,6 +1,6 @@
 ' Stand-in for the report operations of the wsSalsummary web service that the payroll reports (009) call:
 ' the payroll summary, the incentives and the overtime recap of a period, computed from the store's
-' payroll, incentive and overtime tables (stubs/Server/schema.sql).
+' payroll, incentive and overtime tables (stubs/Server/schema.sql) with the joins and Report of Reports.vb.
 
 ''' <summary>
 ''' Each report takes the screen's criteria (a WHERE fragment over the employee's columns, applied as
@@ -16,13 +16,6 @@ Partial Public Class wsSalsummary
         "Lain_lain_penambah", "insentif", "Kerajinan", "iuran_koperasi", "koperasi_wajib", "pinjaman", _
         "potongan_lain", "Uang_makan", "THR", "Uang_Makan_Lembur", "Upah_Tidak_Dibayar", "Other_Allowance", _
         "rapel_upah"}
-
-    ' The names of the employee's place in the organisation, joined to the employees e.
-    Private Const Names As String = _
-        " LEFT JOIN division d ON d.division_id = e.division_id" & _
-        " LEFT JOIN department dp ON dp.department_id = e.department_id" & _
-        " LEFT JOIN unit u ON u.unit_id = e.unit_id" & _
-        " LEFT JOIN position p ON p.position_id = e.position_id"
 
     ' An overtime record o lies in the period.
     Private Const OvertimePeriod As String = _
@@ -51,17 +44,12 @@ Partial Public Class wsSalsummary
             " FROM " & Employees(criteria) & " e" & _
             " JOIN payroll y ON y.employee_id = e.employee_id" & _
             " LEFT JOIN payrollhistory h ON h.payroll_id = y.payroll_id" & _
-            Names & _
-            " LEFT JOIN employeerekening r ON r.employee_id = e.employee_id AND r.employeerekening_id =" & _
-            " (SELECT MIN(r2.employeerekening_id) FROM employeerekening r2" & _
-            " WHERE r2.employee_id = e.employee_id AND IFNULL(r2.isdisabled, 0) = 0)" & _
+            Names & Account & _
             " LEFT JOIN bank bk ON bk.bank_id = r.bank_id" & _
-            " WHERE (@month IS NULL OR y.payroll_month = @month) AND (@year IS NULL OR y.payroll_year = @year)" & _
+            " WHERE " & PayrollPeriod & _
             " GROUP BY e.employee_id ORDER BY e.employee_personalid"
-        Dim decimals As New List(Of String)(Components)
-        decimals.Add("hdr")
-        decimals.Add("jmljamlembur")
-        Return Report("RetrieveReportRekap", dataset, sql, criteria, month, year, decimals, Nothing)
+        Return Report("RetrieveReportRekap", dataset, sql, criteria, month, year, _
+            ColumnTypes(GetType(Decimal), Components, ColumnTypes(GetType(Decimal), {"hdr", "jmljamlembur"})))
     End Function
 
     ''' <summary>
@@ -80,7 +68,7 @@ Partial Public Class wsSalsummary
             " WHERE (@year IS NULL OR i.incentive_year = @year)" & _
             " ORDER BY e.employee_personalid, i.incentive_year, i.incentive_month"
         Return Report("RetrieveReportInsentif", dataset, sql, criteria, "0", year, _
-            New List(Of String)(New String() {"jml_tugas", "insentif"}), New List(Of String)(New String() {"bulan", "tahun"}))
+            ColumnTypes(GetType(Decimal), {"jml_tugas", "insentif"}, ColumnTypes(GetType(Integer), {"bulan", "tahun"})))
     End Function
 
     ''' <summary>
@@ -119,57 +107,6 @@ Partial Public Class wsSalsummary
             Names & _
             " GROUP BY e.employee_id ORDER BY e.employee_personalid"
         Return Report("RetrieveReportLemburAll", dataset, sql, criteria, month, year, _
-            New List(Of String)(New String() {"hkx1", "hkx2", "hlx2", "hlx3", "hlx4", "jmljamlembur", "rplembur", "jamuml", "uangmknlembur"}), Nothing)
-    End Function
-
-    ''' <summary>The employees that meet the criteria, every employee when it is blank, under the alias b.</summary>
-    Private Shared Function Employees(ByVal criteria As String) As String
-        If criteria Is Nothing OrElse criteria.Trim() = "" Then Return "employee"
-        Return "(SELECT * FROM employee b WHERE " & criteria & vbLf & ")"
-    End Function
-
-    ''' <summary>
-    ''' Runs the report's SQL with @month (Nothing for "0" or blank) and @year (Nothing for blank) and
-    ''' returns its rows as the DataSet's one table, named after the operation: the columns named in
-    ''' decimals are Decimal, those in integers Int32, the others String.
-    ''' </summary>
-    Private Shared Function Report(ByVal operation As String, ByRef dataset As Data.DataSet, ByVal sql As String, ByVal criteria As String, ByVal month As String, ByVal year As String, ByVal decimals As List(Of String), ByVal integers As List(Of String)) As Boolean
-        Try
-            Dim table As New Data.DataTable(operation)
-            Using conn As SqliteConnection = Store.Open(Store.StorePath)
-                Using cmd As SqliteCommand = conn.CreateCommand()
-                    cmd.CommandText = sql
-                    Dim monthValue As Object = DBNull.Value
-                    If month IsNot Nothing AndAlso month.Trim() <> "" AndAlso CInt(month) <> 0 Then monthValue = CInt(month)
-                    Dim yearValue As Object = DBNull.Value
-                    If year IsNot Nothing AndAlso year.Trim() <> "" Then yearValue = CInt(year)
-                    cmd.Parameters.Add(New SqliteParameter("@month", monthValue))
-                    cmd.Parameters.Add(New SqliteParameter("@year", yearValue))
-                    Using reader As SqliteDataReader = cmd.ExecuteReader()
-                        For i As Integer = 0 To reader.FieldCount - 1
-                            Dim type As Type = GetType(String)
-                            If decimals IsNot Nothing AndAlso decimals.Contains(reader.GetName(i)) Then type = GetType(Decimal)
-                            If integers IsNot Nothing AndAlso integers.Contains(reader.GetName(i)) Then type = GetType(Integer)
-                            table.Columns.Add(reader.GetName(i), type)
-                        Next
-                        While reader.Read()
-                            Dim row As Data.DataRow = table.NewRow()
-                            For i As Integer = 0 To reader.FieldCount - 1
-                                If Not reader.IsDBNull(i) Then row(i) = Convert.ChangeType(reader.GetValue(i), table.Columns(i).DataType)
-                            Next
-                            table.Rows.Add(row)
-                        End While
-                    End Using
-                End Using
-            End Using
-            table.AcceptChanges()
-            dataset = New Data.DataSet
-            dataset.Tables.Add(table)
-            Return True
-        Catch ex As Exception
-            Console.Error.WriteLine(operation & "(" & criteria & ", " & month & ", " & year & "): " & ex.Message)
-            dataset = New Data.DataSet
-            Return False
-        End Try
+            ColumnTypes(GetType(Decimal), {"hkx1", "hkx2", "hlx2", "hlx3", "hlx4", "jmljamlembur", "rplembur", "jamuml", "uangmknlembur"}))
     End Function
 End Class
