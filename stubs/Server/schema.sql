@@ -471,6 +471,9 @@ CREATE VIEW empMstPlaceofbirth_Name AS
 CREATE VIEW gcMstRace_Select AS
     SELECT race_id, race_name FROM race;
 
+CREATE VIEW gcMstBank_Select AS
+    SELECT bank_id, bank_name FROM bank;
+
 CREATE VIEW empMstEmployee_Select AS
     SELECT * FROM employee;
 
