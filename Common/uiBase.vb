@@ -196,11 +196,9 @@ Public Class uiBase
     End Function
 
     ''' <summary>
-    ''' The general settings are read once; the settings of the program then replace those of the
-    ''' same id.
+    ''' The settings of the program replace the general ones of the same id.
     ''' </summary>
     Public Sub MergeProgramSetting(ByVal progid As String)
-        If tbl_MstSetting.Rows.Count = 0 Then DataFill(tbl_MstSetting, "gcMstSetting_Select", "")
         If Not DataFill(tbl_MstSettingProgram, "gcMstSettingProgram_Select", "") Then Exit Sub
         For Each row As DataRow In tbl_MstSettingProgram.Rows
             If String.Equals(Convert.ToString(row("program_id")), progid, StringComparison.OrdinalIgnoreCase) Then
@@ -215,8 +213,14 @@ Public Class uiBase
         Next
         tbl_MstSetting.AcceptChanges()
     End Sub
-    Public Function GetSetting(ByVal setting_id As String) As String
+    ''' <summary>
+    ''' The general settings are there when the screen's own Load runs.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         If tbl_MstSetting.Rows.Count = 0 Then DataFill(tbl_MstSetting, "gcMstSetting_Select", "")
+        MyBase.OnLoad(e)
+    End Sub
+    Public Function GetSetting(ByVal setting_id As String) As String
         Dim setting As DataRow = FindSetting(setting_id)
         If setting Is Nothing Then Return ""
         Return Convert.ToString(setting("setting_value"))
