@@ -86,7 +86,7 @@ Public Class uiBase
         End Set
     End Property
     ''' <summary>
-    ''' A screen puts a warning here; the host shows it.
+    ''' A screen puts a warning here, which is shown to the user.
     ''' </summary>
     Public Property WarningMessage() As String
         Get
@@ -94,6 +94,7 @@ Public Class uiBase
         End Get
         Set(ByVal Value As String)
             mWarningMessage = Value
+            If Value <> "" Then MessageBox.Show(Value)
         End Set
     End Property
 #End Region

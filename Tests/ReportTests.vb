@@ -79,19 +79,7 @@ Public Class ReportTests
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".csv")
         Preview(Server, New HRDSALRPTWS.uiRptRekapGaji, more:=
                 Sub(screen)
-                    Ui.WhenOpen(Function(f) f.Text = "Save File As",
-                                Sub(dlg)
-                                    Dim controls As New List(Of Control)
-                                    Dim walk As Action(Of Control) = Sub(c)
-                                                                         For Each k As Control In c.Controls
-                                                                             controls.Add(k)
-                                                                             walk(k)
-                                                                         Next
-                                                                     End Sub
-                                    walk(dlg)
-                                    controls.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".csv") AndAlso Not c.Text.Contains("(")).Text = file
-                                    controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
-                                End Sub)
+                    Ui.WhenFileDialog("Save File As", file, "Save")
                     Ui.Find(Of Button)(screen, "Button1").PerformClick()
                 End Sub)
         Dim lines() As String = IO.File.ReadAllLines(file)

@@ -90,6 +90,33 @@ Public Module Ui
         timer.Start()
     End Sub
 
+    Public Function AllControls(ByVal parent As Control) As List(Of Control)
+        Dim list As New List(Of Control)
+        For Each c As Control In parent.Controls
+            list.Add(c)
+            list.AddRange(AllControls(c))
+        Next
+        Return list
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file dialog of that title with the file's full path and the button.
+    ''' Mono's file dialog opens in the folder it was last left in and makes thumbnails of its
+    ''' images on a thread that holds a lock while it waits for the UI thread; the button takes
+    ''' that lock, so pressing it while thumbnails are made hangs both. The dialog is therefore
+    ''' sent to an empty folder first.
+    ''' </summary>
+    Public Sub WhenFileDialog(ByVal title As String, ByVal file As String, ByVal button As String)
+        Dim empty As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "hrms-empty")).FullName
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue").Invoke(Nothing, New Object() {"FileDialog", "LastFolder", empty})
+        WhenOpen(Function(f) f.Text = title,
+                 Sub(dlg)
+                     Dim controls As List(Of Control) = AllControls(dlg)
+                     controls.OfType(Of ComboBox).Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                     controls.OfType(Of Button).Single(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                 End Sub)
+    End Sub
+
     Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True).Single(), T)
     End Function
