@@ -2,11 +2,12 @@
 ''' Fetches the payroll summary of a month on a thread of its own, so the screen stays responsive:
 ''' it calls RetrieveReportRekap of the wsSalsummary service at the given URL and hands the
 ''' DataSet back through the screen's ReceiveThread, exactly once: Nothing when the call failed.
+''' The incentive and overtime reports' threads are the same but for the operation they call.
 ''' </summary>
 Public Class clsThreadRekap
     Private mDataset As DataSet
     Private mUrl As String
-    Private mFrm As uiRptRekapGaji
+    Private mFrm As Object
     Private mCriteria As String
     Private mMonth As String
     Private mYear As String
@@ -23,7 +24,7 @@ Public Class clsThreadRekap
     ''' its text. flag is 0 from every screen. With proxy set, the call goes through
     ''' proxyip:proxyport with the given user and password.
     ''' </summary>
-    Public Sub New(ByVal ds As DataSet, ByVal url As String, ByVal frm As uiRptRekapGaji, ByVal criteria As String, ByVal month As String, ByVal year As String, ByVal channel_id As String, ByVal flag As Integer, ByVal proxy As Boolean, ByVal proxyip As String, ByVal proxyport As Integer, ByVal UserNameweb As String, ByVal UserPassword As String)
+    Public Sub New(ByVal ds As DataSet, ByVal url As String, ByVal frm As Object, ByVal criteria As String, ByVal month As String, ByVal year As String, ByVal channel_id As String, ByVal flag As Integer, ByVal proxy As Boolean, ByVal proxyip As String, ByVal proxyport As Integer, ByVal UserNameweb As String, ByVal UserPassword As String)
         mDataset = ds
         mUrl = url
         mFrm = frm
@@ -48,11 +49,18 @@ Public Class clsThreadRekap
                 ws.Proxy = New System.Net.WebProxy(mProxyIp, mProxyPort)
                 ws.Proxy.Credentials = New System.Net.NetworkCredential(mUserNameweb, mUserPassword)
             End If
-            If ws.RetrieveReportRekap(mDataset, mCriteria, mMonth, mYear, mChannel) Then result = mDataset
+            If Retrieve(ws, mDataset, mCriteria, mMonth, mYear, mChannel) Then result = mDataset
         Catch ex As Exception
             result = Nothing
         Finally
             mFrm.ReceiveThread(result, True, False)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The report's operation of the service.
+    ''' </summary>
+    Protected Overridable Function Retrieve(ByVal ws As wsSalsummary.wsSalsummary, ByRef ds As DataSet, ByVal criteria As String, ByVal month As String, ByVal year As String, ByVal channel_id As String) As Boolean
+        Return ws.RetrieveReportRekap(ds, criteria, month, year, channel_id)
+    End Function
 End Class
