@@ -22,9 +22,9 @@ Partial Class dlgSelect_PlaceofBirth
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.OK_Button = New System.Windows.Forms.Button
         Me.Cancel_Button = New System.Windows.Forms.Button
-        Me.DgvPlaceofbirth = New System.Windows.Forms.DataGridView
+        Me.DgvList = New System.Windows.Forms.DataGridView
         Me.TableLayoutPanel1.SuspendLayout()
-        CType(Me.DgvPlaceofbirth, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DgvList, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'TableLayoutPanel1
@@ -61,16 +61,16 @@ Partial Class dlgSelect_PlaceofBirth
         Me.Cancel_Button.TabIndex = 1
         Me.Cancel_Button.Text = "Cancel"
         '
-        'DgvPlaceofbirth
+        'DgvList
         '
-        Me.DgvPlaceofbirth.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.DgvList.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DgvPlaceofbirth.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DgvPlaceofbirth.Location = New System.Drawing.Point(12, 12)
-        Me.DgvPlaceofbirth.Name = "DgvPlaceofbirth"
-        Me.DgvPlaceofbirth.Size = New System.Drawing.Size(366, 333)
-        Me.DgvPlaceofbirth.TabIndex = 0
+        Me.DgvList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvList.Location = New System.Drawing.Point(12, 12)
+        Me.DgvList.Name = "DgvList"
+        Me.DgvList.Size = New System.Drawing.Size(366, 333)
+        Me.DgvList.TabIndex = 0
         '
         'dlgSelect_PlaceofBirth
         '
@@ -79,7 +79,7 @@ Partial Class dlgSelect_PlaceofBirth
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(390, 398)
-        Me.Controls.Add(Me.DgvPlaceofbirth)
+        Me.Controls.Add(Me.DgvList)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -89,13 +89,13 @@ Partial Class dlgSelect_PlaceofBirth
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Place of Birth List"
         Me.TableLayoutPanel1.ResumeLayout(False)
-        CType(Me.DgvPlaceofbirth, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DgvList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
-    Friend WithEvents DgvPlaceofbirth As System.Windows.Forms.DataGridView
+    Friend WithEvents DgvList As System.Windows.Forms.DataGridView
 
 End Class

@@ -1,24 +1,32 @@
 ''' <summary>
 ''' Picker of a place of birth, opened from the employee form. OK returns the selected place through
 ''' myRetObj as a Collection with the keys "placeofbirth_id" and "placeofbirth_name"; Cancel, or OK
-''' on an empty list, returns Nothing, which the form takes as no pick.
+''' on an empty list, returns Nothing, which the form takes as no pick. The race picker is the same
+''' list of another table (see dlgSelect_Race).
 ''' </summary>
 Public Class dlgSelect_PlaceofBirth
     ''' <summary>
-    ''' The places as the screen's fill gives them; the grid is bound to it.
+    ''' The rows as the screen's fill gives them; the grid is bound to it.
     ''' </summary>
-    Private tbl_Placeofbirth As New DataTable
+    Private tbl_List As New DataTable
     ''' <summary>
     ''' The id on the form when the dialog opens; its row is the one selected at first.
     ''' </summary>
-    Private mRequirement As String
+    Protected mRequirement As String
+    ''' <summary>
+    ''' The procedure of the list, its id and name columns and the name column's header.
+    ''' </summary>
+    Protected mProcedure As String = "empMstPlaceofbirth_Name"
+    Protected mIdColumn As String = "placeofbirth_id"
+    Protected mNameColumn As String = "placeofbirth_name"
+    Protected mNameHeader As String = "Place of Birth"
 
-    Private Function FormatDgvPlaceofbirth(ByRef objDgv As DataGridView) As Boolean
+    Private Function FormatDgvList(ByRef objDgv As DataGridView) As Boolean
         objDgv.AutoGenerateColumns = False
         objDgv.Columns.Clear()
         objDgv.Columns.AddRange( _
-            CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "placeofbirth_id", "ID", "placeofbirth_id", 100), _
-            CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "placeofbirth_name", "Place of Birth", "placeofbirth_name", 230))
+            CreateDataGridViewColumn(New DataGridViewTextBoxColumn, mIdColumn, "ID", mIdColumn, 100), _
+            CreateDataGridViewColumn(New DataGridViewTextBoxColumn, mNameColumn, mNameHeader, mNameColumn, 230))
         objDgv.AllowUserToAddRows = False
         objDgv.AllowUserToDeleteRows = False
         objDgv.AllowUserToResizeRows = False
@@ -32,22 +40,22 @@ Public Class dlgSelect_PlaceofBirth
     End Function
 
     Private Sub dlgSelect_PlaceofBirth_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        FormatDgvPlaceofbirth(DgvPlaceofbirth)
-        frmUI.DataFill(tbl_Placeofbirth, "empMstPlaceofbirth_Name", "", "")
-        DgvPlaceofbirth.DataSource = tbl_Placeofbirth
+        FormatDgvList(DgvList)
+        frmUI.DataFill(tbl_List, mProcedure, "", "")
+        DgvList.DataSource = tbl_List
 
-        For Each row As DataGridViewRow In DgvPlaceofbirth.Rows
-            If Convert.ToString(row.Cells("placeofbirth_id").Value) = mRequirement Then
-                DgvPlaceofbirth.CurrentCell = row.Cells("placeofbirth_id")
+        For Each row As DataGridViewRow In DgvList.Rows
+            If Convert.ToString(row.Cells(mIdColumn).Value) = mRequirement Then
+                DgvList.CurrentCell = row.Cells(mIdColumn)
             End If
         Next
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim col As New Collection
-        If Not DgvPlaceofbirth.CurrentRow Is Nothing Then
-            col.Add(Convert.ToString(DgvPlaceofbirth.CurrentRow.Cells("placeofbirth_id").Value), "placeofbirth_id")
-            col.Add(Convert.ToString(DgvPlaceofbirth.CurrentRow.Cells("placeofbirth_name").Value), "placeofbirth_name")
+        If Not DgvList.CurrentRow Is Nothing Then
+            col.Add(Convert.ToString(DgvList.CurrentRow.Cells(mIdColumn).Value), mIdColumn)
+            col.Add(Convert.ToString(DgvList.CurrentRow.Cells(mNameColumn).Value), mNameColumn)
             myRetObj = col
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
