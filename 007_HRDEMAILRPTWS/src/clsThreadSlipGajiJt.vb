@@ -2,7 +2,7 @@
 ''' Fetches the payslip lines of a month for the view on a thread of its own, so the screen stays
 ''' responsive: it calls RetrieveReportSlipGajiJt of the wsSlipGaji02 service at the given URL and
 ''' hands the DataSet back through the screen's ReceiveThread, exactly once: Nothing when the call
-''' failed.
+''' failed. The PDF's thread is the same but for the operation it calls.
 ''' </summary>
 Public Class clsThreadSlipGajiJt
     Private mDataset As DataSet
@@ -49,11 +49,18 @@ Public Class clsThreadSlipGajiJt
                 ws.Proxy = New System.Net.WebProxy(mProxyIp, mProxyPort)
                 ws.Proxy.Credentials = New System.Net.NetworkCredential(mUserNameweb, mUserPassword)
             End If
-            If ws.RetrieveReportSlipGajiJt(mDataset, mCriteria, mMonth, mYear, mChannel) Then result = mDataset
+            If Retrieve(ws, mDataset, mCriteria, mMonth, mYear, mChannel) Then result = mDataset
         Catch ex As Exception
             result = Nothing
         Finally
             mFrm.ReceiveThread(result, True, False)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The lines' operation of the service.
+    ''' </summary>
+    Protected Overridable Function Retrieve(ByVal ws As wsSlipGaji02.wsSlipGaji02, ByRef ds As DataSet, ByVal criteria As String, ByVal month As String, ByVal year As String, ByVal channel_id As String) As Boolean
+        Return ws.RetrieveReportSlipGajiJt(ds, criteria, month, year, channel_id)
+    End Function
 End Class
