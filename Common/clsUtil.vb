@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Helpers of the screens: search criteria from the typed text, the dirty check of an edit table,
 ''' null defaults, and the CSV export.
@@ -72,7 +70,7 @@ Public Module clsUtil
     ''' Writes the table as CSV: a header of the column names, then a line a row.
     ''' </summary>
     Public Function ConvertToCsv(ByVal dt As DataTable, ByVal fileName As String) As Boolean
-        Using writer As New StreamWriter(fileName)
+        Using writer As New IO.StreamWriter(fileName)
             writer.WriteLine(String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) CsvField(c.ColumnName))))
             For Each row As DataRow In dt.Rows
                 writer.WriteLine(String.Join(",", row.ItemArray.Select(Function(v) CsvField(Convert.ToString(v)))))

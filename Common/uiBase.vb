@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 ''' <summary>
 ''' Base of every screen of a part. The host sets DSN, ServiceUrl, UserName, Browser, Parameter and
 ''' SptServer before the screen loads. The toolbar buttons call the Overridable btnXxx_Click

@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>
 ''' The program's main window: the host of the parts. A screen opens in a window of its own, and
 ''' a dialog opens over a screen base of its part; both get the host values from the settings.
@@ -8,7 +6,7 @@ Public Class frmMain
     ''' <summary>
     ''' The program's settings (its config file's appSettings), read once.
     ''' </summary>
-    Public Settings As New Specialized.NameValueCollection(ConfigurationManager.AppSettings)
+    Public Settings As New Specialized.NameValueCollection(Configuration.ConfigurationManager.AppSettings)
 
     Private Function Setting(ByVal key As String) As String
         Return Settings(key)

@@ -1,9 +1,3 @@
-Imports System.Drawing
-Imports System.IO
-Imports System.Net
-Imports System.Reflection
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' The dialogs and helpers of the employee master screen (002): the place-of-birth, race and bank
 ''' pickers, the query builder, preview and print, and the photo; the screen opened from the start

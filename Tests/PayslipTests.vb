@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The payslip report (007), opened as the start program's menu entry opens it against the
 ''' stand-in server: the view of a month, a PDF per employee and a mail per employee.

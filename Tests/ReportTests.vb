@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The payroll summary, incentive and overtime reports (009), opened from the start program's
 ''' menu entries against the stand-in server.

@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports Mono.Data.Sqlite
-
 ''' <summary>
 ''' The stand-in server of stubs/Server, started on a free loopback port with a fresh store, and
 ''' a main window of the program whose settings point at it.
