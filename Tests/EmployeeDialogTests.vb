@@ -90,7 +90,7 @@ Public Class EmployeeDialogTests
                      OpenEmployee(screen, "DA", "ftabDataDetil_rekening")
                      Ui.WhenOpen(Function(f) TypeOf f Is EMP01HR.dlgSelect_Bank,
                                  Sub(dlg)
-                                     For Each row As DataGridViewRow In Ui.Find(Of DataGridView)(dlg, "DgvBank").Rows
+                                     For Each row As DataGridViewRow In Ui.Find(Of DataGridView)(dlg, "DgvList").Rows
                                          If {"B1", "B3"}.Contains(CStr(row.Cells("bank_id").Value)) Then row.Cells("check").Value = True
                                      Next
                                      Ui.Find(Of Button)(dlg, "OK_Button").PerformClick()

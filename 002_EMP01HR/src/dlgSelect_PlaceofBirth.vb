@@ -1,14 +1,14 @@
 ''' <summary>
 ''' Picker of a place of birth, opened from the employee form. OK returns the selected place through
 ''' myRetObj as a Collection with the keys "placeofbirth_id" and "placeofbirth_name"; Cancel, or OK
-''' on an empty list, returns Nothing, which the form takes as no pick. The race picker is the same
-''' list of another table (see dlgSelect_Race).
+''' on an empty list, returns Nothing, which the form takes as no pick. The race and bank pickers
+''' are the same list of another table (see dlgSelect_Race, dlgSelect_Bank).
 ''' </summary>
 Public Class dlgSelect_PlaceofBirth
     ''' <summary>
     ''' The rows as the screen's fill gives them; the grid is bound to it.
     ''' </summary>
-    Private tbl_List As New DataTable
+    Protected tbl_List As New DataTable
     ''' <summary>
     ''' The id on the form when the dialog opens; its row is the one selected at first.
     ''' </summary>
@@ -21,7 +21,7 @@ Public Class dlgSelect_PlaceofBirth
     Protected mNameColumn As String = "placeofbirth_name"
     Protected mNameHeader As String = "Place of Birth"
 
-    Private Function FormatDgvList(ByRef objDgv As DataGridView) As Boolean
+    Protected Overridable Function FormatDgvList(ByRef objDgv As DataGridView) As Boolean
         objDgv.AutoGenerateColumns = False
         objDgv.Columns.Clear()
         objDgv.Columns.AddRange( _
@@ -52,15 +52,21 @@ Public Class dlgSelect_PlaceofBirth
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim col As New Collection
-        If Not DgvList.CurrentRow Is Nothing Then
-            col.Add(Convert.ToString(DgvList.CurrentRow.Cells(mIdColumn).Value), mIdColumn)
-            col.Add(Convert.ToString(DgvList.CurrentRow.Cells(mNameColumn).Value), mNameColumn)
-            myRetObj = col
-        End If
+        myRetObj = Accept()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' What OK returns: the current row's id and name, or Nothing on an empty list.
+    ''' </summary>
+    Protected Overridable Function Accept() As Collection
+        If DgvList.CurrentRow Is Nothing Then Return Nothing
+        Dim col As New Collection
+        col.Add(Convert.ToString(DgvList.CurrentRow.Cells(mIdColumn).Value), mIdColumn)
+        col.Add(Convert.ToString(DgvList.CurrentRow.Cells(mNameColumn).Value), mNameColumn)
+        Return col
+    End Function
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
