@@ -10,10 +10,11 @@ Public Module clsUtil
     Public Function GetDataTableSize(ByVal dt As DataTable) As Long
         Dim size As Long = dt.Rows.Count
         For Each row As DataRow In dt.Rows
-            If row.RowState = DataRowState.Deleted Then Continue For
-            For Each value As Object In row.ItemArray
-                size = (size * 31 + Convert.ToString(value).GetHashCode) Mod 2147483647L
-            Next
+            If row.RowState <> DataRowState.Deleted Then
+                For Each value As Object In row.ItemArray
+                    size = (size * 31 + Convert.ToString(value).GetHashCode) Mod 2147483647L
+                Next
+            End If
         Next
         Return size
     End Function
@@ -67,13 +68,22 @@ Public Module clsUtil
     End Function
 
     ''' <summary>
-    ''' Writes the table as CSV: a header of the column names, then a line a row.
+    ''' Writes the table as CSV: a header of the column names, then a line for each row of the
+    ''' table's DefaultView, so a RowFilter the screen has set narrows the rows as on the report.
     ''' </summary>
     Public Function ConvertToCsv(ByVal dt As DataTable, ByVal fileName As String) As Boolean
         Using writer As New IO.StreamWriter(fileName)
-            writer.WriteLine(String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) CsvField(c.ColumnName))))
-            For Each row As DataRow In dt.Rows
-                writer.WriteLine(String.Join(",", row.ItemArray.Select(Function(v) CsvField(Convert.ToString(v)))))
+            Dim fields As New List(Of String)
+            For Each col As DataColumn In dt.Columns
+                fields.Add(CsvField(col.ColumnName))
+            Next
+            writer.WriteLine(String.Join(",", fields))
+            For Each row As DataRowView In dt.DefaultView
+                fields.Clear()
+                For Each value As Object In row.Row.ItemArray
+                    fields.Add(CsvField(Convert.ToString(value)))
+                Next
+                writer.WriteLine(String.Join(",", fields))
             Next
         End Using
         Return True

@@ -153,21 +153,33 @@ Public Class uiBase
             Next
         End If
 
-        Select Case True
-            Case sender Is tbtnNew : btnNew_Click()
-            Case sender Is tbtnSave : btnSave_Click()
-            Case sender Is tbtnDel : btnDel_Click()
-            Case sender Is tbtnLoad : btnLoad_Click()
-            Case sender Is tbtnQuery : btnQuery_Click()
-            Case sender Is tbtnPrint : btnPrint_Click()
-            Case sender Is tbtnPrintPreview : btnPrintPreview_Click()
-            Case sender Is tbtnRowAdd : btnRowAdd_Click()
-            Case sender Is tbtnRowDel : btnRowDel_Click()
-            Case sender Is tbtnFirst : btnFirst_Click()
-            Case sender Is tbtnPrev : btnPrev_Click()
-            Case sender Is tbtnNext : btnNext_Click()
-            Case sender Is tbtnLast : btnLast_Click()
-        End Select
+        If sender Is tbtnNew Then
+            btnNew_Click()
+        ElseIf sender Is tbtnSave Then
+            btnSave_Click()
+        ElseIf sender Is tbtnDel Then
+            btnDel_Click()
+        ElseIf sender Is tbtnLoad Then
+            btnLoad_Click()
+        ElseIf sender Is tbtnQuery Then
+            btnQuery_Click()
+        ElseIf sender Is tbtnPrint Then
+            btnPrint_Click()
+        ElseIf sender Is tbtnPrintPreview Then
+            btnPrintPreview_Click()
+        ElseIf sender Is tbtnRowAdd Then
+            btnRowAdd_Click()
+        ElseIf sender Is tbtnRowDel Then
+            btnRowDel_Click()
+        ElseIf sender Is tbtnFirst Then
+            btnFirst_Click()
+        ElseIf sender Is tbtnPrev Then
+            btnPrev_Click()
+        ElseIf sender Is tbtnNext Then
+            btnNext_Click()
+        ElseIf sender Is tbtnLast Then
+            btnLast_Click()
+        End If
     End Sub
 #End Region
 
@@ -217,7 +229,24 @@ Public Class uiBase
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         If tbl_MstSetting.Rows.Count = 0 Then DataFill(tbl_MstSetting, "gcMstSetting_Select", "")
+        ReleasePagers(Me)
         MyBase.OnLoad(e)
+    End Sub
+    ''' <summary>
+    ''' A list's pager is a BindingNavigator with no BindingSource whose page boxes the screen fills
+    ''' itself. Under Mono the navigator writes its own position and count into them after the
+    ''' screen's click, so it is let go of them here.
+    ''' </summary>
+    Private Sub ReleasePagers(ByVal parent As Control)
+        For Each ctl As Control In parent.Controls
+            If TypeOf ctl Is BindingNavigator AndAlso CType(ctl, BindingNavigator).BindingSource Is Nothing Then
+                With CType(ctl, BindingNavigator)
+                    .PositionItem = Nothing
+                    .CountItem = Nothing
+                End With
+            End If
+            ReleasePagers(ctl)
+        Next
     End Sub
     Public Function GetSetting(ByVal setting_id As String) As String
         Dim setting As DataRow = FindSetting(setting_id)

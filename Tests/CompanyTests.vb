@@ -32,11 +32,22 @@ Public Class CompanyTests
         OnScreen(New ZALDAREL.uiMstCompany,
                  Sub(screen)
                      Dim grid As DataGridView = Ui.Find(Of DataGridView)(screen, "DgvMstcompany")
+                     Dim pager As ToolStrip = Ui.Find(Of ToolStrip)(screen, "bnList")
                      Ui.Press(screen, "tbMain", "tbtnLoad")
-                     Assert.Equal(20, grid.Rows.Count)
-                     Assert.Equal("2", Ui.Find(Of ToolStrip)(screen, "bnList").Items("bntotalPages").Text)
+                     Dim first As Object = grid.Rows(0).Cells("company_id").Value
                      Ui.Press(screen, "bnList", "bnMoveNextItem")
-                     Assert.Equal(CInt(Server.Scalar("SELECT count(*) FROM company")) - 20, grid.Rows.Count)
+                     Dim second As Object = grid.Rows(0).Cells("company_id").Value
+                     Assert.NotEqual(first, second)
+                     ' The pager's own buttons: each shows its page, of two, with that page's rows.
+                     For Each move As String() In {New String() {"bnMovePreviousItem", "1"}, New String() {"bnMoveNextItem", "2"}, New String() {"bnMoveLastItem", "2"}, New String() {"bnMoveFirstItem", "1"}}
+                         Ui.Press(screen, "bnList", move(0))
+                         Assert.Equal(move(1) & " of 2", pager.Items("bnpage").Text & " of " & pager.Items("bntotalPages").Text)
+                         If move(1) = "1" Then
+                             Assert.Equal({first, 20}, {grid.Rows(0).Cells("company_id").Value, grid.Rows.Count})
+                         Else
+                             Assert.Equal({second, CInt(Server.Scalar("SELECT count(*) FROM company")) - 20}, {grid.Rows(0).Cells("company_id").Value, grid.Rows.Count})
+                         End If
+                     Next
 
                      Ui.Press(screen, "tbMain", "tbtnQuery")
                      Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
@@ -99,6 +110,14 @@ Public Class CompanyTests
                      Ui.Answers.Enqueue(DialogResult.Yes)
                      Ui.Press(screen, "tbMain", "tbtnNext")
                      Assert.Equal("Depok", Server.Scalar("SELECT company_city FROM company WHERE company_id = ?", first))
+
+                     ' Saved and not edited since: leaving the box changes nothing, so New asks nothing.
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Klaten")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Ui.Find(Of TextBox)(screen, "obj_Company_name").Focus()
+                     Ui.Messages.Clear()
+                     Ui.Press(screen, "tbMain", "tbtnNew")
+                     Assert.Empty(Ui.Messages)
                  End Sub)
     End Sub
 
@@ -168,6 +187,9 @@ Public Class CompanyTests
                                      Ui.Find(Of Button)(dlg, "btncancel").PerformClick()
                                  End Sub)
                      Ui.Click(groups, 0, groups.Columns("btnUnit").Index)
+                     Ui.Press(screen, "tbMain", "tbtnRowAdd")
+                     Ui.Click(groups, 1, groups.Columns("btnUnit").Index)
+                     Assert.Equal("Group ID Masih Kosong", Ui.Messages.Last)
                      Dim groupcompany As Object = Server.Scalar("SELECT groupcompany_id FROM groupcompanydetil WHERE groupcompany_name = 'Group Company A'")
                      Assert.Equal("DO|DG|" & CStr(groupcompany) & "|DC",
                                   Server.Scalar("SELECT office_id || '|' || group_id || '|' || groupcompany_id || '|' || company_id FROM division WHERE division_name = 'Division A'"))

@@ -103,6 +103,9 @@ Public Class EmployeeTests
                          Ui.Find(Of ComboBox)(screen, name).Focus()
                          Ui.Find(Of ComboBox)(screen, name).SelectedIndex = 0
                      Next
+                     Dim entry As DateTimePicker = Ui.Find(Of DateTimePicker)(screen, "obj_Employee_entrydate")
+                     entry.Focus()
+                     entry.Value = New Date(2024, 3, 1)
                      For Each field As String() In {New String() {"obj_Employee_personalid", "NIK-NEW"}, New String() {"obj_Employee_npwp", "NPWP-1"},
                                                     New String() {"obj_Employee_Idno", "ID-1"}, New String() {"Obj_KK", "KK-1"}, New String() {"obj_email", "dewi@localhost"},
                                                     New String() {"obj_Employee_placeofbirthname", "Bandung"}, New String() {"obj_Employee_citizenship", "WNI"},
@@ -140,6 +143,20 @@ Public Class EmployeeTests
                      Ui.Press(screen, "tbMain", "tbtnSave")
                      Assert.Contains("NIK", Assert.Single(Ui.Messages))
                      Assert.Equal(count, Server.Scalar("SELECT count(*) FROM employee"))
+                 End Sub)
+        ' A complete employee, entered today and then with no gender chosen.
+        OnScreen(Sub(screen)
+                     LoadList(screen)
+                     Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 1
+                     Dim entry As DateTimePicker = Ui.Find(Of DateTimePicker)(screen, "obj_Employee_entrydate")
+                     entry.Focus()
+                     entry.Value = Today
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     entry.Value = New Date(2020, 1, 6)
+                     Ui.Type(Ui.Find(Of ComboBox)(screen, "obj_Employee_gender"), "")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.Equal({"Entrydate Can't Now!!!", "Please Select Gender!!!"}, Ui.Messages)
+                     Assert.Equal("Male", Server.Scalar("SELECT employee_gender FROM employee WHERE employee_id = 'EA'"))
                  End Sub)
     End Sub
 

@@ -9,7 +9,7 @@ Public Class ReportTests
     Public Sub New(ByVal server As StandInHost)
         Me.Server = server
         server.Exec("INSERT OR IGNORE INTO company (company_id, company_name) VALUES ('RC', 'Report Company')")
-        server.Exec("INSERT OR IGNORE INTO office (office_id, company_id, office_name) VALUES ('RO', 'RC', 'Report Office')")
+        server.Exec("INSERT OR IGNORE INTO office (office_id, company_id, office_name) VALUES ('RO', 'RC', 'Report Office'), ('RO2', 'RC', 'Empty Office')")
         server.Exec("INSERT OR IGNORE INTO division (division_id, office_id, division_name) VALUES ('RD1', 'RO', 'Finance'), ('RD2', 'RO', 'Sales')")
         server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid, company_id, office_id, division_id) VALUES " &
                     "('RE1', 'Ani', 'N1', 'RC', 'RO', 'RD1'), ('RE2', 'Budi', 'N2', 'RC', 'RO', 'RD2')")
@@ -25,17 +25,18 @@ Public Class ReportTests
 
     ''' <summary>
     ''' Opens the report as the start program does, picks May 2024 and the given division (with
-    ''' its company and office, which the screens need above it), previews it and gives the rows.
+    ''' its company and office, which the screens need above it) or office, previews it and gives
+    ''' the rows.
     ''' </summary>
-    Private Function Preview(ByVal host As StandInHost, ByVal screen As HRDSALRPTWS.uiRptBase, Optional ByVal division As String = "0", Optional ByVal more As Action(Of Control) = Nothing) As ArrayList
+    Private Function Preview(ByVal host As StandInHost, ByVal screen As HRDSALRPTWS.uiRptBase, Optional ByVal division As String = "0", Optional ByVal more As Action(Of Control) = Nothing, Optional ByVal office As String = "RO") As ArrayList
         Dim rows As ArrayList = Nothing
         Ui.Run(Sub()
                    host.Main().OpenScreen(screen, "wsSalsummary.asmx", screen.Name)
                    Ui.Find(Of ComboBox)(screen, "obj_Month").SelectedValue = "5"
                    Ui.Find(Of ComboBox)(screen, "obj_Year").SelectedItem = 2024
-                   If division <> "0" Then
+                   If division <> "0" OrElse office <> "RO" Then
                        Ui.Find(Of ComboBox)(screen, "cboCompany").SelectedValue = "RC"
-                       Ui.Find(Of ComboBox)(screen, "cboOffice").SelectedValue = "RO"
+                       Ui.Find(Of ComboBox)(screen, "cboOffice").SelectedValue = office
                        Ui.Find(Of ComboBox)(screen, "cboSearchDivision").SelectedValue = division
                    End If
                    Ui.Press(screen, "tbMain", "tbtnPrintPreview")
@@ -70,12 +71,13 @@ Public Class ReportTests
                      Select String.Format("{0}:{1:0}:{2:0}:{3:0}:{4:0}:{5:0}:{6:0}:{7:0}", r.employee_name, r.hkx1, r.hkx2, r.hlx2, r.hlx3, r.hlx4, r.jmljamlembur, r.jamuml))
         rows = Preview(Server, New HRDSALRPTWS.uiRptRekapLemburAll, "RD1")
         Assert.Equal("Ani", Assert.Single(rows).employee_name)
+        Assert.Empty(Preview(Server, New HRDSALRPTWS.uiRptRekapLemburAll, office:="RO2"))
     End Sub
 
     <Fact>
-    Public Sub CsvExportWritesTheHeaderAndTheRows()
+    Public Sub CsvExportWritesTheHeaderAndTheRowsOfTheMonth()
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".csv")
-        Preview(Server, New HRDSALRPTWS.uiRptRekapGaji, more:=
+        Preview(Server, New HRDSALRPTWS.uiRptInsentif, more:=
                 Sub(screen)
                     Ui.WhenFileDialog("Save File As", file, "Save")
                     Ui.Find(Of Button)(screen, "Button1").PerformClick()

@@ -37,7 +37,7 @@ Public Class PrnEmployeeReport
         For Each col As DataGridViewColumn In rows(0).DataGridView.Columns
             If col.Visible Then columns.Add(col)
         Next
-        columns.Sort(Function(a, b) a.DisplayIndex.CompareTo(b.DisplayIndex))
+        columns.Sort(AddressOf CompareDisplayIndex)
         For Each col As DataGridViewColumn In columns
             mCaptions.Add(col.HeaderText)
         Next
@@ -46,7 +46,7 @@ Public Class PrnEmployeeReport
         For Each row As DataGridViewRow In rows
             sorted.Add(row)
         Next
-        sorted.Sort(Function(a, b) a.Index.CompareTo(b.Index))
+        sorted.Sort(AddressOf CompareIndex)
         For Each row As DataGridViewRow In sorted
             Dim values As New List(Of String)
             For Each col As DataGridViewColumn In columns
@@ -55,6 +55,12 @@ Public Class PrnEmployeeReport
             mEmployees.Add(values.ToArray)
         Next
     End Sub
+    Private Shared Function CompareDisplayIndex(ByVal a As DataGridViewColumn, ByVal b As DataGridViewColumn) As Integer
+        Return a.DisplayIndex.CompareTo(b.DisplayIndex)
+    End Function
+    Private Shared Function CompareIndex(ByVal a As DataGridViewRow, ByVal b As DataGridViewRow) As Integer
+        Return a.Index.CompareTo(b.Index)
+    End Function
 
     Public Sub PreviewDocuments()
         If PrinterSettings.IsValid Then

@@ -2262,7 +2262,7 @@ Partial Public Class uiMstEmployee
 
             ' An entry date text that cannot be parsed makes Convert.ToDateTime throw. The Catch
             ' below shows that exception's message and returns True, just like a failed check.
-            If obj_Employee_entrydate.Text = "" Or Convert.ToDateTime(obj_Employee_entrydate.Text) = Now Then
+            If obj_Employee_entrydate.Text = "" Or Convert.ToDateTime(obj_Employee_entrydate.Text) = Today Then
                 strErrorMsg = "Entrydate Can't Now!!!"
                 objFormError.SetError(obj_Employee_entrydate, strErrorMsg)
                 Throw New Exception(strErrorMsg)
@@ -2390,7 +2390,7 @@ Partial Public Class uiMstEmployee
                 objFormError.SetError(obj_Employee_placeofbirthname, "")
             End If
 
-            If obj_Employee_gender.SelectedValue = "0" Then
+            If obj_Employee_gender.Text = "" Then
                 strErrorMsg = "Please Select Gender!!!"
                 objFormError.SetError(obj_Employee_gender, strErrorMsg)
                 Throw New Exception(strErrorMsg)
@@ -2406,7 +2406,7 @@ Partial Public Class uiMstEmployee
                 objFormError.SetError(obj_Employee_citizenship, "")
             End If
 
-            If obj_Employee_religion.SelectedValue = "0" Then
+            If obj_Employee_religion.Text = "" Then
                 strErrorMsg = "Please Select Religion!!!"
                 objFormError.SetError(obj_Employee_religion, strErrorMsg)
                 Throw New Exception(strErrorMsg)
@@ -2414,7 +2414,7 @@ Partial Public Class uiMstEmployee
                 objFormError.SetError(obj_Employee_religion, "")
             End If
 
-            If obj_Employee_maritalstatus.SelectedValue = "0" Then
+            If obj_Employee_maritalstatus.Text = "" Then
                 strErrorMsg = "Please Select Marital status!!!"
                 objFormError.SetError(obj_Employee_maritalstatus, strErrorMsg)
                 Throw New Exception(strErrorMsg)
@@ -2422,7 +2422,7 @@ Partial Public Class uiMstEmployee
                 objFormError.SetError(obj_Employee_maritalstatus, "")
             End If
 
-            If obj_Employee_bloodtype.SelectedValue = "0" Then
+            If obj_Employee_bloodtype.Text = "" Then
                 strErrorMsg = "Please Select Blood Type!!!"
                 objFormError.SetError(obj_Employee_bloodtype, strErrorMsg)
                 Throw New Exception(strErrorMsg)

@@ -430,6 +430,7 @@ Partial Public Class uiMstCompany
                     tbl_MstCompany_Temp.Clear()
                     tbl_MstCompany_Temp.Merge(tbl_Temp.Tables("tbl_Company_Temp"))
                     tbl_MstCompany_Temp.AcceptChanges()
+                    tbl_MstCompany_Temp_Size = clsUtil.GetDataTableSize(tbl_MstCompany_Temp)
 
                 End If
 
@@ -852,8 +853,8 @@ Partial Public Class uiMstCompany
         Me.BindingContext(tbl_MstCompany).EndCurrentEdit()
 
         ' This is the dirty check: the size of the edit table is compared with the snapshot taken
-        ' when the blank record was created. Equal sizes count as unchanged and return True at
-        ' once, with no prompt.
+        ' when the record was created, opened or saved. Equal sizes count as unchanged and return
+        ' True at once, with no prompt.
         If clsUtil.GetDataTableSize(tbl_MstCompany_Temp) = tbl_MstCompany_Temp_Size Then
             bolSaveChanges = False
             Return True

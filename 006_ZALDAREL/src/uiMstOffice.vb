@@ -363,6 +363,8 @@ Partial Public Class uiMstOffice
                 End If
 
                 If DgvMstGroupcompany.Rows.Count > 0 Then Me.uiMstOffice_OpenRowDetil(office_id, dbConn)
+                tbl_MstOffice_Temp_Size = GetDataTableSize(tbl_MstOffice_Temp)
+                tbl_MstGroupcompany_Size = GetDataTableSize(tbl_MstGroupcompany)
 
             Catch ex As Exception
                 SaveResult = FormSaveResult.SaveError
@@ -951,7 +953,7 @@ Partial Public Class uiMstOffice
         Select Case e.ColumnIndex
             Case DgvMstGroupcompany.Columns.Item("btnUnit").Index
                 With DgvMstGroupcompany.Rows(e.RowIndex)
-                    strCode = Me.dlgMstUnit_Open(.Cells("office_id").Value, .Cells("group_id").Value)
+                    strCode = Me.dlgMstUnit_Open(IsDbNull(.Cells("office_id").Value, ""), IsDbNull(.Cells("group_id").Value, ""))
                 End With
         End Select
     End Sub

@@ -52,7 +52,7 @@ Public Class uiRptRekapLemburAll
 
 		ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" Then
 
-			criteria = "company_id='" & cboCompany.SelectedValue & "' "
+			criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id='" & cboOffice.SelectedValue & "'"
 
 		ElseIf cboCompany.SelectedValue <> "0" Then
 
