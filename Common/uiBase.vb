@@ -233,9 +233,9 @@ Public Class uiBase
         MyBase.OnLoad(e)
     End Sub
     ''' <summary>
-    ''' A list's pager is a BindingNavigator with no BindingSource whose page boxes the screen fills
-    ''' itself. Under Mono the navigator writes its own position and count into them after the
-    ''' screen's click, so it is let go of them here.
+    ''' A list's pager is a BindingNavigator with no BindingSource whose page boxes and buttons the
+    ''' screen drives itself. Under Mono the navigator writes its own position and count into the
+    ''' boxes after the screen's click and turns the buttons off, so it is let go of them here.
     ''' </summary>
     Private Sub ReleasePagers(ByVal parent As Control)
         For Each ctl As Control In parent.Controls
@@ -243,6 +243,10 @@ Public Class uiBase
                 With CType(ctl, BindingNavigator)
                     .PositionItem = Nothing
                     .CountItem = Nothing
+                    .MoveFirstItem = Nothing
+                    .MovePreviousItem = Nothing
+                    .MoveNextItem = Nothing
+                    .MoveLastItem = Nothing
                 End With
             End If
             ReleasePagers(ctl)

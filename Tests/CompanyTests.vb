@@ -35,19 +35,19 @@ Public Class CompanyTests
                      Dim pager As ToolStrip = Ui.Find(Of ToolStrip)(screen, "bnList")
                      Ui.Press(screen, "tbMain", "tbtnLoad")
                      Dim first As Object = grid.Rows(0).Cells("company_id").Value
-                     Ui.Press(screen, "bnList", "bnMoveNextItem")
-                     Dim second As Object = grid.Rows(0).Cells("company_id").Value
-                     Assert.NotEqual(first, second)
+                     Dim second As Object = Nothing
                      ' The pager's own buttons: each shows its page, of two, with that page's rows.
-                     For Each move As String() In {New String() {"bnMovePreviousItem", "1"}, New String() {"bnMoveNextItem", "2"}, New String() {"bnMoveLastItem", "2"}, New String() {"bnMoveFirstItem", "1"}}
+                     For Each move As String() In {New String() {"bnMoveNextItem", "2"}, New String() {"bnMovePreviousItem", "1"}, New String() {"bnMoveLastItem", "2"}, New String() {"bnMoveFirstItem", "1"}}
                          Ui.Press(screen, "bnList", move(0))
                          Assert.Equal(move(1) & " of 2", pager.Items("bnpage").Text & " of " & pager.Items("bntotalPages").Text)
                          If move(1) = "1" Then
                              Assert.Equal({first, 20}, {grid.Rows(0).Cells("company_id").Value, grid.Rows.Count})
                          Else
+                             If second Is Nothing Then second = grid.Rows(0).Cells("company_id").Value
                              Assert.Equal({second, CInt(Server.Scalar("SELECT count(*) FROM company")) - 20}, {grid.Rows(0).Cells("company_id").Value, grid.Rows.Count})
                          End If
                      Next
+                     Assert.NotEqual(first, second)
 
                      Ui.Press(screen, "tbMain", "tbtnQuery")
                      Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True

@@ -130,10 +130,13 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Clicks a button of one of a screen's tool strips (the toolbar is "tbMain").
+    ''' Clicks a button of one of a screen's tool strips (the toolbar is "tbMain"); as for a user,
+    ''' it must be on (Mono's PerformClick would click it anyway).
     ''' </summary>
     Public Sub Press(ByVal screen As Control, ByVal strip As String, ByVal button As String)
-        Find(Of ToolStrip)(screen, strip).Items(button).PerformClick()
+        Dim item As ToolStripItem = Find(Of ToolStrip)(screen, strip).Items(button)
+        Assert.True(item.Enabled, button & " is off")
+        item.PerformClick()
     End Sub
 
     ''' <summary>
