@@ -20,6 +20,18 @@ Public Class CompanyTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Lists the records of those ids (";" between them) and opens the first on the Data tab.
+    ''' </summary>
+    Private Shared Sub OpenById(ByVal screen As Control, ByVal ids As String)
+        Ui.Press(screen, "tbMain", "tbtnQuery")
+        Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
+        Ui.Find(Of ComboBox)(screen, "cboCategories").SelectedItem = "ID"
+        Ui.Find(Of TextBox)(screen, "txtSearchID").Text = ids
+        Ui.Press(screen, "tbMain", "tbtnLoad")
+        Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 1
+    End Sub
+
     Private Function Company(ByVal column As String, ByVal name As String) As Object
         Return Server.Scalar("SELECT " & column & " FROM company WHERE company_name = ?", name)
     End Function
@@ -92,12 +104,7 @@ Public Class CompanyTests
         Server.Exec("INSERT INTO company (company_id, company_name, company_city) VALUES ('M1', 'Move One', 'Solo'), ('M2', 'Move Two', 'Solo')")
         OnScreen(New ZALDAREL.uiMstCompany,
                  Sub(screen)
-                     Ui.Press(screen, "tbMain", "tbtnQuery")
-                     Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
-                     Ui.Find(Of ComboBox)(screen, "cboCategories").SelectedItem = "ID"
-                     Ui.Find(Of TextBox)(screen, "txtSearchID").Text = "M1;M2"
-                     Ui.Press(screen, "tbMain", "tbtnLoad")
-                     Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 1
+                     OpenById(screen, "M1;M2")
                      Dim id As TextBox = Ui.Find(Of TextBox)(screen, "obj_Company_id")
                      Dim first As String = id.Text
                      Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Depok")
@@ -136,6 +143,8 @@ Public Class CompanyTests
     <Fact>
     Public Sub OfficeIsSavedWithItsCompanyAndGroups()
         Server.Exec("INSERT INTO company (company_id, company_name) VALUES ('OC', 'Office Company')")
+        Server.Exec("INSERT INTO office (office_id, company_id, office_name) VALUES ('OV', 'OC', 'Visited Office')")
+        Server.Exec("INSERT INTO groupcompany (group_id, office_id, group_name) VALUES ('OVG', 'OV', 'Visited Group')")
         OnScreen(New ZALDAREL.uiMstOffice,
                  Sub(screen)
                      Ui.Press(screen, "tbMain", "tbtnNew")
@@ -154,6 +163,21 @@ Public Class CompanyTests
                      Dim office As Object = Server.Scalar("SELECT office_id FROM office WHERE office_name = 'Head Office' AND company_id = 'OC'")
                      Assert.True(office IsNot Nothing, String.Join("|", Ui.Messages))
                      Assert.Equal(office, Server.Scalar("SELECT office_id FROM groupcompany WHERE group_name = 'Group A'"))
+
+                     ' Another office, opened from the list and only visited, moves on with no prompt; an edit prompts.
+                     Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 0
+                     OpenById(screen, "OV")
+                     Assert.Equal("Visited Group", groups.Rows(0).Cells("group_name").Value)
+                     Dim name As TextBox = Ui.Find(Of TextBox)(screen, "obj_office_name")
+                     name.Focus()
+                     groups.Focus()
+                     Ui.Messages.Clear()
+                     Ui.Press(screen, "tbMain", "tbtnNext")
+                     Assert.Empty(Ui.Messages)
+                     Ui.Type(name, "Branch Office")
+                     Ui.Answers.Enqueue(DialogResult.Cancel)
+                     Ui.Press(screen, "tbMain", "tbtnNext")
+                     Assert.Contains("before move to next record", Assert.Single(Ui.Messages))
                  End Sub)
     End Sub
 
@@ -164,12 +188,7 @@ Public Class CompanyTests
         Server.Exec("INSERT INTO groupcompany (group_id, office_id, group_name) VALUES ('DG', 'DO', 'Dialog Group')")
         OnScreen(New ZALDAREL.uiMstOffice,
                  Sub(screen)
-                     Ui.Press(screen, "tbMain", "tbtnQuery")
-                     Ui.Find(Of CheckBox)(screen, "chkCategories").Checked = True
-                     Ui.Find(Of ComboBox)(screen, "cboCategories").SelectedItem = "ID"
-                     Ui.Find(Of TextBox)(screen, "txtSearchID").Text = "DO"
-                     Ui.Press(screen, "tbMain", "tbtnLoad")
-                     Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 1
+                     OpenById(screen, "DO")
                      Dim groups As DataGridView = Ui.Find(Of DataGridView)(screen, "DgvMstGroupcompany")
                      Assert.Equal("DG", groups.Rows(0).Cells("group_id").Value)
                      Ui.WhenOpen(Function(f) TypeOf f Is ZALDAREL.dlgcompany,

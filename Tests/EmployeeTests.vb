@@ -88,31 +88,35 @@ Public Class EmployeeTests
                                     If offered IsNot Nothing Then Assert.Equal(offered, Ui.DropDown(combo))
                                     combo.SelectedValue = value
                                 End Sub
-                     pick("obj_Company_id", "C1", Nothing)
-                     pick("obj_Office_id", "O1", {"0", "O1"})
-                     pick("obj_group_id", "G1", {"0", "G1"})
-                     pick("obj_companygroup_id", "GC1", {"0", "GC1"})
-                     pick("obj_Division_id", "D1", {"0", "D1"})
-                     pick("obj_Department_id", "DP1", {"0", "DP1"})
-                     pick("obj_Unit_id", "U1", {"0", "U1"})
-                     pick("obj_Grade_id", "GR1", Nothing)
-                     pick("obj_Position_id", "P1", {"0", "P1"})
-                     pick("obj_employeetype_id", "T1", Nothing)
-                     pick("obj_employeetypedetail_id", "TD1", {"0", "TD1"})
-                     For Each name As String In {"obj_Employee_gender", "obj_Employee_religion", "obj_Employee_maritalstatus", "obj_Employee_bloodtype"}
-                         Ui.Find(Of ComboBox)(screen, name).Focus()
-                         Ui.Find(Of ComboBox)(screen, name).SelectedIndex = 0
-                     Next
-                     Dim entry As DateTimePicker = Ui.Find(Of DateTimePicker)(screen, "obj_Employee_entrydate")
-                     entry.Focus()
-                     entry.Value = New Date(2024, 3, 1)
-                     For Each field As String() In {New String() {"obj_Employee_personalid", "NIK-NEW"}, New String() {"obj_Employee_npwp", "NPWP-1"},
-                                                    New String() {"obj_Employee_Idno", "ID-1"}, New String() {"Obj_KK", "KK-1"}, New String() {"obj_email", "dewi@localhost"},
-                                                    New String() {"obj_Employee_placeofbirthname", "Bandung"}, New String() {"obj_Employee_citizenship", "WNI"},
-                                                    New String() {"obj_Employee_address1", "Jalan Satu"}, New String() {"obj_Employee_notelp1", "0812"},
-                                                    New String() {"obj_Employee_name", "Dewi"}}
-                         Ui.Type(Ui.Find(Of Control)(screen, field(0)), field(1))
-                     Next
+                     ' The four lists of fixed items are chosen by position, as a click does.
+                     Dim fill = Sub(nik As String)
+                                    pick("obj_Company_id", "C1", Nothing)
+                                    pick("obj_Office_id", "O1", {"0", "O1"})
+                                    pick("obj_group_id", "G1", {"0", "G1"})
+                                    pick("obj_companygroup_id", "GC1", {"0", "GC1"})
+                                    pick("obj_Division_id", "D1", {"0", "D1"})
+                                    pick("obj_Department_id", "DP1", {"0", "DP1"})
+                                    pick("obj_Unit_id", "U1", {"0", "U1"})
+                                    pick("obj_Grade_id", "GR1", Nothing)
+                                    pick("obj_Position_id", "P1", {"0", "P1"})
+                                    pick("obj_employeetype_id", "T1", Nothing)
+                                    pick("obj_employeetypedetail_id", "TD1", {"0", "TD1"})
+                                    For Each name As String In {"obj_Employee_gender", "obj_Employee_religion", "obj_Employee_maritalstatus", "obj_Employee_bloodtype"}
+                                        Ui.Find(Of ComboBox)(screen, name).Focus()
+                                        Ui.Find(Of ComboBox)(screen, name).SelectedIndex = 0
+                                    Next
+                                    Dim entry As DateTimePicker = Ui.Find(Of DateTimePicker)(screen, "obj_Employee_entrydate")
+                                    entry.Focus()
+                                    entry.Value = New Date(2024, 3, 1)
+                                    For Each field As String() In {New String() {"obj_Employee_personalid", nik}, New String() {"obj_Employee_npwp", "NPWP-1"},
+                                                                   New String() {"obj_Employee_Idno", "ID-1"}, New String() {"Obj_KK", "KK-1"}, New String() {"obj_email", "dewi@localhost"},
+                                                                   New String() {"obj_Employee_placeofbirthname", "Bandung"}, New String() {"obj_Employee_citizenship", "WNI"},
+                                                                   New String() {"obj_Employee_address1", "Jalan Satu"}, New String() {"obj_Employee_notelp1", "0812"},
+                                                                   New String() {"obj_Employee_name", "Dewi"}}
+                                        Ui.Type(Ui.Find(Of Control)(screen, field(0)), field(1))
+                                    Next
+                                End Sub
+                     fill("NIK-NEW")
                      Dim details As TabControl = Ui.Find(Of TabControl)(screen, "ftabDataDetil")
                      For Each row As String() In {New String() {"ftabDataDetil_Detil", "DgvMstEmployeeeducation", "employeeeducation_name", "University"},
                                                   New String() {"ftabDataDetil_Family", "DgvMstEmployeefamily", "employeefamily_name", "Eka"},
@@ -131,6 +135,13 @@ Public Class EmployeeTests
                      Assert.Contains(CStr(id), Ids(Ui.Find(Of DataGridView)(screen, "DgvMstEmployee"), "employee_id"))
                      Assert.Equal({"University"}, Ids(Ui.Find(Of DataGridView)(screen, "DgvMstEmployeeeducation"), "employeeeducation_name"))
                      Assert.Equal({"K-1"}, Ids(Ui.Find(Of DataGridView)(screen, "DgvMstEmployeecontract"), "employeecontract_no"))
+
+                     ' After New, the choices of the record shown before are not kept, so the same ones are stored.
+                     Ui.Press(screen, "tbMain", "tbtnNew")
+                     details.SelectedTab = Ui.Find(Of TabPage)(screen, "ftabDataDetil_Personal")
+                     fill("NIK-NEXT")
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.Equal("Male|Islam|Single|A", Server.Scalar("SELECT employee_gender || '|' || employee_religion || '|' || employee_maritalstatus || '|' || employee_bloodtype FROM employee WHERE employee_personalid = 'NIK-NEXT'"))
                  End Sub)
     End Sub
 

@@ -708,6 +708,7 @@ Partial Public Class uiMstEmployee
 
         'Clear Component Value
         objFormError.Clear()
+        ClearFixedLists()
         tbl_MstEmployee_Temp.Clear()
         tbl_MstEmployee_Temp.Columns("employee_id").DefaultValue = ""
         tbl_MstEmployee_Temp.Columns("employee_placeofbirthid").DefaultValue = ""
@@ -876,6 +877,7 @@ Partial Public Class uiMstEmployee
         fLoadingIndicator.SetMessage("Loading Open Data Master")
         fLoadingIndicator.Refresh()
 
+        ClearFixedLists()
         tbl_MstEmployee_Temp.Clear()
         tbl_MstEmployeeeducation.Clear()
         tbl_MstEmployeetrainingexp.Clear()
@@ -1372,6 +1374,18 @@ Partial Public Class uiMstEmployee
 
     End Function
 #End Region
+
+    ''' <summary>
+    ''' Takes the choice off the four lists of fixed items before another record is shown. Mono
+    ''' keeps a list's chosen item when the bound value becomes "", and choosing that item again
+    ''' would then change nothing and leave the box empty.
+    ''' </summary>
+    Private Sub ClearFixedLists()
+        Me.obj_Employee_gender.SelectedIndex = -1
+        Me.obj_Employee_religion.SelectedIndex = -1
+        Me.obj_Employee_maritalstatus.SelectedIndex = -1
+        Me.obj_Employee_bloodtype.SelectedIndex = -1
+    End Sub
 
     ''' <summary>
     ''' Detaches every bound editor on the screen before it is bound to another source. A control's

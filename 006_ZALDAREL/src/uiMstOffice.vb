@@ -498,6 +498,7 @@ Partial Public Class uiMstOffice
             wsDataset.uiMstgroupcompany_OpenRow(ds, office_id)
             tbl_MstGroupcompany = ds.Tables("tbl_MstGroupcompany")
             DgvMstGroupcompany.DataSource = tbl_MstGroupcompany
+            tbl_MstGroupcompany_Size = GetDataTableSize(tbl_MstGroupcompany)
         Catch Ex As Exception
             Throw New Exception("Master Office: uiMstOffice_OpenRowDetil()" & vbNewLine & Ex.Message)
         End Try
