@@ -117,6 +117,11 @@ Public Class CompanyTests
                      Ui.Answers.Enqueue(DialogResult.Yes)
                      Ui.Press(screen, "tbMain", "tbtnNext")
                      Assert.Equal("Depok", Server.Scalar("SELECT company_city FROM company WHERE company_id = ?", first))
+                     ' Saved by Yes and not edited since: a move asks nothing.
+                     Ui.Find(Of TextBox)(screen, "obj_Company_name").Focus()
+                     Ui.Messages.Clear()
+                     Ui.Press(screen, "tbMain", "tbtnPrev")
+                     Assert.Empty(Ui.Messages)
 
                      ' Saved and not edited since: leaving the box changes nothing, so New asks nothing.
                      Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Klaten")
@@ -164,7 +169,7 @@ Public Class CompanyTests
                      Assert.True(office IsNot Nothing, String.Join("|", Ui.Messages))
                      Assert.Equal(office, Server.Scalar("SELECT office_id FROM groupcompany WHERE group_name = 'Group A'"))
 
-                     ' Another office, opened from the list and only visited, moves on with no prompt; an edit prompts.
+                     ' Another office, opened from the list and only visited, moves on with no prompt; an edit prompts, and once saved by Yes asks no more.
                      Ui.Find(Of TabControl)(screen, "ftabMain").SelectedIndex = 0
                      OpenById(screen, "OV")
                      Assert.Equal("Visited Group", groups.Rows(0).Cells("group_name").Value)
@@ -175,9 +180,14 @@ Public Class CompanyTests
                      Ui.Press(screen, "tbMain", "tbtnNext")
                      Assert.Empty(Ui.Messages)
                      Ui.Type(name, "Branch Office")
-                     Ui.Answers.Enqueue(DialogResult.Cancel)
+                     Ui.Answers.Enqueue(DialogResult.Yes)
                      Ui.Press(screen, "tbMain", "tbtnNext")
-                     Assert.Contains("before move to next record", Assert.Single(Ui.Messages))
+                     Assert.Contains("before move to next record", Ui.Messages(0))
+                     Assert.Equal("Branch Office", Server.Scalar("SELECT office_name FROM office WHERE office_id = 'OV'"))
+                     name.Focus()
+                     Ui.Messages.Clear()
+                     Ui.Press(screen, "tbMain", "tbtnPrev")
+                     Assert.Empty(Ui.Messages)
                  End Sub)
     End Sub
 

@@ -888,6 +888,7 @@ Partial Public Class uiMstCompany
                                     Throw New Exception("Cannot Save Master Data")
                                 End If
                                 tbl_MstCompany_Temp.AcceptChanges()
+                                tbl_MstCompany_Temp_Size = clsUtil.GetDataTableSize(tbl_MstCompany_Temp)
                             End If
 
                             If Not tbl_MstCompany_Picture_Temp_Changes Is Nothing Then

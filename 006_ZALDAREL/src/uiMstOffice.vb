@@ -660,6 +660,7 @@ Partial Public Class uiMstOffice
                                 Dim result As Boolean = uiMstOffice_SaveMaster(dbConn, dbTrans, office_id, tbl_MstOffice_Temp_Changes, MasterDataState)
                                 If Not (result) Then Throw New Exception("Cannot Save Master Data")
                                 tbl_MstOffice_Temp.AcceptChanges()
+                                tbl_MstOffice_Temp_Size = GetDataTableSize(tbl_MstOffice_Temp)
                             End If
 
                             dbTrans.Commit()
