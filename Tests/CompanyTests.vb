@@ -93,6 +93,15 @@ Public Class CompanyTests
                      Ui.Press(screen, "tbMain", "tbtnSave")
                      Assert.Equal("Bogor", Company("company_city", "Gamma"))
 
+                     ' Deleted elsewhere meanwhile: the service refuses the save, and the screen says so.
+                     Dim id As Object = Company("company_id", "Gamma")
+                     Server.Exec("DELETE FROM company WHERE company_id = ?", id)
+                     Ui.Type(Ui.Find(Of TextBox)(screen, "obj_Company_city"), "Cianjur")
+                     Ui.Messages.Clear()
+                     Ui.Press(screen, "tbMain", "tbtnSave")
+                     Assert.StartsWith("Data Cannot Be Saved", Assert.Single(Ui.Messages))
+                     Server.Exec("INSERT INTO company (company_id, company_name) VALUES (?, 'Gamma')", id)
+
                      Ui.Answers.Enqueue(DialogResult.Yes)
                      Ui.Press(screen, "tbMain", "tbtnDel")
                      Assert.Null(Company("company_id", "Gamma"))
@@ -188,7 +197,53 @@ Public Class CompanyTests
                      Ui.Messages.Clear()
                      Ui.Press(screen, "tbMain", "tbtnPrev")
                      Assert.Empty(Ui.Messages)
+
+                     ' A group row edited alone is saved by Yes too.
+                     groups.Rows(0).Cells("group_name").Value = "Branch Group"
+                     Ui.Answers.Enqueue(DialogResult.Yes)
+                     Ui.Press(screen, "tbMain", "tbtnNext")
+                     Assert.Equal("Branch Group", Server.Scalar("SELECT group_name FROM groupcompany WHERE group_id = 'OVG'"))
                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the records of those ids sorted by name downwards, so that the table's last row is
+    ''' shown first, and gives the names shown after each step: the first shown renamed and saved,
+    ''' the last shown deleted, and Delete pressed on a new record.
+    ''' </summary>
+    Private Shared Function EditSorted(ByVal screen As Control, ByVal ids As String, ByVal grid As String, ByVal name As String, ByVal box As String) As List(Of String)
+        Dim list As DataGridView = Ui.Find(Of DataGridView)(screen, grid)
+        Dim tabs As TabControl = Ui.Find(Of TabControl)(screen, "ftabMain")
+        Dim shown As New List(Of String)
+        OpenById(screen, ids)
+        tabs.SelectedIndex = 0
+        list.Sort(list.Columns(name), System.ComponentModel.ListSortDirection.Descending)
+        list.CurrentCell = list.Rows(0).Cells(name)
+        tabs.SelectedIndex = 1
+        Ui.Type(Ui.Find(Of TextBox)(screen, box), "Sort Z")
+        For Each button As String In {"tbtnSave", "tbtnDel", "tbtnDel"}
+            If shown.Count = 1 Then Ui.Press(screen, "tbMain", "tbtnLast")
+            If shown.Count = 2 Then Ui.Press(screen, "tbMain", "tbtnNew")
+            Ui.Answers.Enqueue(DialogResult.Yes)
+            Ui.Press(screen, "tbMain", button)
+            shown.Add(String.Join("|", From r As DataGridViewRow In list.Rows Select CStr(r.Cells(name).Value)))
+        Next
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub SortedListsKeepTheRightRowsOnSaveAndDelete()
+        Server.Exec("INSERT INTO company (company_id, company_name) VALUES ('S1', 'Sort A'), ('S2', 'Sort B'), ('S3', 'Sort C')")
+        Server.Exec("INSERT INTO office (office_id, company_id, office_name) VALUES ('SO1', 'S1', 'Sort A'), ('SO2', 'S1', 'Sort B'), ('SO3', 'S1', 'Sort C')")
+        Dim company As List(Of String) = Nothing
+        Dim office As List(Of String) = Nothing
+        OnScreen(New ZALDAREL.uiMstCompany, Sub(screen) company = EditSorted(screen, "S1;S2;S3", "DgvMstcompany", "company_name", "obj_Company_name"))
+        OnScreen(New ZALDAREL.uiMstOffice, Sub(screen) office = EditSorted(screen, "SO1;SO2;SO3", "DgvMstOffice", "office_name", "obj_office_name"))
+        For Each shown As List(Of String) In {company, office}
+            Assert.Equal({"Sort Z|Sort B|Sort A", "Sort Z|Sort B", "Sort Z|Sort B"}, shown)
+        Next
+        Assert.Equal("S2|S3", Server.Scalar("SELECT group_concat(company_id, '|') FROM (SELECT company_id FROM company WHERE company_id LIKE 'S_' ORDER BY 1)"))
+        Assert.Equal("SO2|SO3", Server.Scalar("SELECT group_concat(office_id, '|') FROM (SELECT office_id FROM office WHERE office_id LIKE 'SO_' ORDER BY 1)"))
     End Sub
 
     <Fact>
@@ -213,6 +268,9 @@ Public Class CompanyTests
                                      Dim divisions As DataGridView = Ui.Find(Of DataGridView)(dlg, "DgvMstDivision")
                                      divisions.Rows(0).Cells("division_name").Value = "Division A"
                                      Ui.Press(dlg, "ToolStrip1", "tbtnSave")
+                                     ' Saved rows are not sent again.
+                                     Ui.Press(dlg, "ToolStrip1", "tbtnSave")
+                                     Assert.Equal(1L, Server.Scalar("SELECT count(*) FROM division WHERE division_name = 'Division A'"))
                                      Ui.Find(Of Button)(dlg, "btncancel").PerformClick()
                                  End Sub)
                      Ui.Click(groups, 0, groups.Columns("btnUnit").Index)

@@ -63,7 +63,7 @@ Partial Class dlgcompany
         '
         'btnclose
         '
-        Me.btnclose.Location = New System.Drawing.Point(720, 453)
+        Me.btnclose.Location = New System.Drawing.Point(552, 453)
         Me.btnclose.Name = "btnclose"
         Me.btnclose.Size = New System.Drawing.Size(77, 23)
         Me.btnclose.TabIndex = 45

@@ -424,6 +424,7 @@ Partial Public Class uiMstCompany
 
 
                 bolresult = wsDataset.uiMstcompany_Save(tbl_Temp, Company_id, Me.UserName)
+                If Not bolresult Then Throw New Exception("Cannot Save Data")
                 If Not tbl_MstCompany_Temp_Changes Is Nothing Then
                     ' The edit table is replaced with what tbl_Temp holds after the call.
                     ' AcceptChanges then marks it unchanged, so a second Save reports no changes.
@@ -442,16 +443,17 @@ Partial Public Class uiMstCompany
                 Next
 
                 ' A new record is appended to the list by the merge. For a modified record, the
-                ' list row at the current position is removed first so the list does not keep the
-                ' old copy. This assumes the list position still points at the record that was
-                ' opened. Both branches set Position to Count, one past the last index, which the
+                ' list row of that id is removed first so the list does not keep the old copy; the
+                ' list may be sorted, or Add Row may have moved the position, so neither tells the
+                ' row. Both branches set Position to Count, one past the last index, which the
                 ' binding manager settles on the last row.
                 If RowState = DataRowState.Added Then
                     tbl_MstCompany.Merge(tbl_MstCompany_Temp)
                     Me.BindingContext(tbl_MstCompany).Position = Me.BindingContext(tbl_MstCompany).Count
                 ElseIf RowState = DataRowState.Modified Then
-                    Dim position As Integer = Me.BindingContext(tbl_MstCompany).Position
-                    tbl_MstCompany.Rows.RemoveAt(position)
+                    For Each listRow As DataRow In tbl_MstCompany.Select("", "", DataViewRowState.Unchanged)
+                        If listRow("company_id") = Company_id Then tbl_MstCompany.Rows.Remove(listRow)
+                    Next
                     tbl_MstCompany.Merge(tbl_MstCompany_Temp)
                     Me.BindingContext(tbl_MstCompany).Position = Me.BindingContext(tbl_MstCompany).Count
                 End If
@@ -616,6 +618,9 @@ Partial Public Class uiMstCompany
         Me.Cursor = Cursors.WaitCursor
 
         If DgvMstcompany.CurrentRow Is Nothing Then
+        ElseIf ftabMain.SelectedIndex = 1 And tbl_MstCompany_Temp.Select("", "", DataViewRowState.Added).Length > 0 Then
+            ' The Data tab shows a new record, which is not on the server yet; the company
+            ' highlighted in the list is another one, so nothing is deleted.
         Else
             result = MessageBox.Show("Are you sure want to delete data ?", mUiName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             ' result is a String, so the DialogResult is stored as its number. DialogResult.Yes
@@ -630,6 +635,9 @@ Partial Public Class uiMstCompany
     End Function
     Private Function uiMstCompany_DeleteRow(ByVal rowIndex As Integer) As Boolean
         Dim Company_id As String = DgvMstcompany.Rows(rowIndex).Cells("company_id").Value
+        ' The grid may be sorted, so its row index is no index of the table: the row to remove is
+        ' taken from the grid.
+        Dim listRow As DataRow = CType(DgvMstcompany.Rows(rowIndex).DataBoundItem, DataRowView).Row
 
         Dim OncellRow As Integer
 
@@ -653,16 +661,16 @@ Partial Public Class uiMstCompany
                     OncellRow = rowIndex + 1
                     uiMstCompany_OpenRow(OncellRow)
 
-                    tbl_MstCompany.Rows.RemoveAt(rowIndex)
+                    tbl_MstCompany.Rows.Remove(listRow)
                 ElseIf rowIndex = DgvMstcompany.Rows.Count - 1 Then
                     OncellRow = rowIndex - 1
                     uiMstCompany_OpenRow(OncellRow)
 
-                    tbl_MstCompany.Rows.RemoveAt(rowIndex)
+                    tbl_MstCompany.Rows.Remove(listRow)
                 Else
 
 
-                    tbl_MstCompany.Rows.RemoveAt(rowIndex)
+                    tbl_MstCompany.Rows.Remove(listRow)
                     uiMstCompany_OpenRow(rowIndex)
 
                 End If
@@ -670,7 +678,7 @@ Partial Public Class uiMstCompany
             Else
                 tbl_MstCompany_Temp.Clear()
 
-                tbl_MstCompany.Rows.RemoveAt(rowIndex)
+                tbl_MstCompany.Rows.Remove(listRow)
             End If
 
         Catch ex As OleDb.OleDbException
@@ -910,8 +918,9 @@ Partial Public Class uiMstCompany
                                 tbl_MstCompany.Merge(tbl_MstCompany_Temp)
                                 Me.BindingContext(tbl_MstCompany).Position = Me.BindingContext(tbl_MstCompany).Count
                             ElseIf RowState = DataRowState.Modified Then
-                                Dim position As Integer = Me.BindingContext(tbl_MstCompany).Position
-                                tbl_MstCompany.Rows.RemoveAt(position)
+                                For Each listRow As DataRow In tbl_MstCompany.Select("", "", DataViewRowState.Unchanged)
+                                    If listRow("company_id") = Company_id Then tbl_MstCompany.Rows.Remove(listRow)
+                                Next
                                 tbl_MstCompany.Merge(tbl_MstCompany_Temp)
                                 Me.BindingContext(tbl_MstCompany).Position = Me.BindingContext(tbl_MstCompany).Count
                             End If

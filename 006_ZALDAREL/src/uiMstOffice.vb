@@ -350,8 +350,9 @@ Partial Public Class uiMstOffice
                     tbl_MstOffice.Merge(tbl_MstOffice_Temp)
                     Me.BindingContext(tbl_MstOffice).Position = Me.BindingContext(tbl_MstOffice).Count
                 ElseIf MasterDataState = DataRowState.Modified Then
-                    Dim currentRow As Integer = Me.BindingContext(tbl_MstOffice).Position
-                    tbl_MstOffice.Rows.RemoveAt(currentRow)
+                    For Each listRow As DataRow In tbl_MstOffice.Select("", "", DataViewRowState.Unchanged)
+                        If listRow("office_id") = office_id Then tbl_MstOffice.Rows.Remove(listRow)
+                    Next
                     tbl_MstOffice.Merge(tbl_MstOffice_Temp)
                     Me.BindingContext(tbl_MstOffice).Position = Me.BindingContext(tbl_MstOffice).Count
                 End If
@@ -426,7 +427,9 @@ Partial Public Class uiMstOffice
         Cursor = Cursors.WaitCursor
         RaiseEvent FormBeforeDelete(office_id)
         Cursor = Cursors.WaitCursor
-        If Not DgvMstOffice.CurrentRow Is Nothing Then
+        ' A new record on the Data tab is not on the server yet, and the highlighted office is
+        ' another one: nothing is deleted.
+        If Not DgvMstOffice.CurrentRow Is Nothing And Not (ftabMain.SelectedIndex = 1 And tbl_MstOffice_Temp.Select("", "", DataViewRowState.Added).Length > 0) Then
             strMessage = MessageBox.Show("Are you sure want to delete data ?", mUiName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If strMessage = vbYes Then
                 Me.uiMstOffice_DeleteRow(DgvMstOffice.CurrentRow.Index)
@@ -439,24 +442,26 @@ Partial Public Class uiMstOffice
     Private Function uiMstOffice_DeleteRow(ByVal rowIndex As Integer) As Boolean
         Dim i As Integer
         Dim office_id As String = DgvMstOffice.Rows(rowIndex).Cells("office_id").Value
+        ' The grid may be sorted, so its row index is no index of the table.
+        Dim listRow As DataRow = CType(DgvMstOffice.Rows(rowIndex).DataBoundItem, DataRowView).Row
         Try
             wsDataset.uiMstoffice_DeleteRow(office_id)
             If DgvMstOffice.Rows.Count > 1 Then
                 If rowIndex = 0 Then
                     i = rowIndex + 1
                     Me.uiMstOffice_OpenRow(i)
-                    tbl_MstOffice.Rows.RemoveAt(rowIndex)
+                    tbl_MstOffice.Rows.Remove(listRow)
                 ElseIf rowIndex = DgvMstOffice.Rows.Count - 1 Then
                     i = rowIndex - 1
                     Me.uiMstOffice_OpenRow(i)
-                    tbl_MstOffice.Rows.RemoveAt(rowIndex)
+                    tbl_MstOffice.Rows.Remove(listRow)
                 Else
-                    tbl_MstOffice.Rows.RemoveAt(rowIndex)
+                    tbl_MstOffice.Rows.Remove(listRow)
                     Me.uiMstOffice_OpenRow(rowIndex)
                 End If
             Else
                 tbl_MstOffice_Temp.Clear()
-                tbl_MstOffice.Rows.RemoveAt(rowIndex)
+                tbl_MstOffice.Rows.Remove(listRow)
             End If
 
         Catch OleDbEx As OleDbException
@@ -664,13 +669,25 @@ Partial Public Class uiMstOffice
                             End If
 
                             dbTrans.Commit()
+                            dbTrans = Nothing
+
+                            ' The group rows go to the service, as Save sends them, once the office
+                            ' row is committed.
+                            If Not (tbl_MstGroupcompanyc Is Nothing) Then
+                                Dim ds As New DataSet
+                                ds.Tables.Add(tbl_MstGroupcompanyc)
+                                ds.Tables(0).TableName = "tbl_MstGroupcompany_Temp"
+                                If Not wsDataset.uiMstoffice_Save(ds, office_id, UserName) Then Throw New Exception("Cannot Save Data")
+                                Me.uiMstOffice_OpenRowDetil(office_id, dbConn)
+                            End If
 
                             If MasterDataState = DataRowState.Added Then
                                 tbl_MstOffice.Merge(tbl_MstOffice_Temp)
                                 Me.BindingContext(tbl_MstOffice).Position = Me.BindingContext(tbl_MstOffice).Count
                             ElseIf MasterDataState = DataRowState.Modified Then
-                                Dim currentRow As Integer = Me.BindingContext(tbl_MstOffice).Position
-                                tbl_MstOffice.Rows.RemoveAt(currentRow)
+                                For Each listRow As DataRow In tbl_MstOffice.Select("", "", DataViewRowState.Unchanged)
+                                    If listRow("office_id") = office_id Then tbl_MstOffice.Rows.Remove(listRow)
+                                Next
                                 tbl_MstOffice.Merge(tbl_MstOffice_Temp)
                                 Me.BindingContext(tbl_MstOffice).Position = Me.BindingContext(tbl_MstOffice).Count
                             End If
@@ -683,7 +700,7 @@ Partial Public Class uiMstOffice
                             GoOn = True
 
                         Catch ex As Exception
-                            dbTrans.Rollback()
+                            If Not dbTrans Is Nothing Then dbTrans.Rollback()
                             SaveResult = FormSaveResult.SaveError
                             MessageBox.Show("Data Cannot Be Saved" & vbNewLine & ex.Message, mUiName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             GoOn = False
