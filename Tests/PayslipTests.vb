@@ -12,7 +12,10 @@ Public Class PayslipTests
 
     Public Sub New(ByVal server As StandInHost)
         Me.Server = server
-        server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid, employee_mail) VALUES (?, ?, ?, ?), (?, ?, ?, ?)",
+        server.SeedStructure()
+        ' Sari opens her PDF with her entry and birth dates; Tono has neither.
+        server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid, employee_mail, office_id, division_id, employee_entrydate, employee_dateofbirth) " &
+                    "VALUES (?, ?, ?, ?, 'O1', 'D1', '2015-03-01', '1990-06-05'), (?, ?, ?, ?, 'O2', 'D3', NULL, NULL)",
                     "SE1", "Sari", "10.001", "sari@company.example", "SE2", "Tono", "10.002", "tono@company.example")
         ' Tono's one line comes last and starts a group of its own.
         server.Exec("INSERT OR IGNORE INTO payroll (payroll_id, employee_id, payroll_month, payroll_year) VALUES (?, ?, ?, ?), (?, ?, ?, ?), (?, ?, ?, ?)",
@@ -31,10 +34,11 @@ Public Class PayslipTests
     ''' Opens the report as the start program does, picks May 2024 and types the NIK, then runs
     ''' the work on the screen.
     ''' </summary>
-    Private Sub Open(ByVal nik As String, ByVal work As Action(Of HRDEMAILRPTWS.uiRptSlipGajiJt))
+    Private Sub Open(ByVal nik As String, ByVal work As Action(Of HRDEMAILRPTWS.uiRptSlipGajiJt), Optional ByVal host As StandInHost = Nothing)
         Ui.Run(Sub()
                    Dim screen As New HRDEMAILRPTWS.uiRptSlipGajiJt
-                   Server.Main().OpenScreen(screen, "wsSlipGaji02.asmx", "Payslip")
+                   If host Is Nothing Then host = Server
+                   host.Main().OpenScreen(screen, "wsSlipGaji02.asmx", "Payslip")
                    Ui.Find(Of ComboBox)(screen, "obj_Month").SelectedValue = "5"
                    Ui.Find(Of ComboBox)(screen, "obj_Year").SelectedItem = 2024
                    Ui.Type(Ui.Find(Of TextBox)(screen, "txt_NIK"), nik)
@@ -75,12 +79,14 @@ Public Class PayslipTests
     End Function
 
     ''' <summary>
-    ''' The text of a PDF of the folder, as pdftotext (poppler-utils) reads it.
+    ''' The text of a PDF of the folder, as pdftotext (poppler-utils) reads it with that password;
+    ''' nothing when the password does not open it.
     ''' </summary>
-    Private Shared Function Text(ByVal name As String) As String
-        Dim start As New ProcessStartInfo("pdftotext", """" & Path.GetFullPath(Prefix & name) & """ -")
+    Private Shared Function Text(ByVal name As String, ByVal password As String) As String
+        Dim start As New ProcessStartInfo("pdftotext", "-upw """ & password & """ """ & Path.GetFullPath(Prefix & name) & """ -")
         start.UseShellExecute = False
         start.RedirectStandardOutput = True
+        start.RedirectStandardError = True
         Using p As Process = Process.Start(start)
             Dim result As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
@@ -89,10 +95,21 @@ Public Class PayslipTests
     End Function
 
     <Fact>
-    Public Sub ViewListsEachEmployeesComponentsOfTheMonth()
+    Public Sub ViewListsEachEmployeesComponentsOfTheMonthAndNarrowsByTheLevelsSet()
         Dim rows As String() = Nothing
-        Open("", Sub(screen) rows = View(screen))
+        Dim narrowed As New List(Of String())
+        Open("", Sub(screen)
+                     rows = View(screen)
+                     Ui.Find(Of ComboBox)(screen, "obj_office_id").SelectedValue = "O2"
+                     narrowed.Add(View(screen))
+                     ' Office and division with no group: no shape of its own, the levels set count.
+                     Ui.Find(Of ComboBox)(screen, "obj_office_id").SelectedValue = "O1"
+                     Ui.Find(Of ComboBox)(screen, "obj_division_id").SelectedValue = "D1"
+                     narrowed.Add(View(screen))
+                 End Sub)
         Assert.Equal({"Sari:Upah:5000000", "Sari:Uang Transport:200000", "Tono:Upah:4000000"}, rows)
+        Assert.Equal({"Tono:Upah:4000000"}, narrowed(0))
+        Assert.Equal({"Sari:Upah:5000000", "Sari:Uang Transport:200000"}, narrowed(1))
     End Sub
 
     <Fact>
@@ -100,14 +117,35 @@ Public Class PayslipTests
         Open("", Sub(screen) Ui.Find(Of Button)(screen, "obj_pdf").PerformClick())
         Assert.Equal({"PDF Success Create"}, Ui.Messages)
         Assert.Equal({"10001.pdf", "10002.pdf"}, Pdfs())
-        Dim sari As String = Text("10001.pdf")
-        Dim tono As String = Text("10002.pdf")
+        ' Each PDF opens only with the employee's entry and birth dates, eight zeros for one missing.
+        Assert.Equal("", Text("10001.pdf", ""))
+        Dim sari As String = Text("10001.pdf", "01032015/05061990")
+        Dim tono As String = Text("10002.pdf", "0000000000000000")
         Assert.Contains("Confidential", sari)
         Assert.Contains("Confidential", tono)
         Assert.Contains("Sari", sari)
         Assert.DoesNotContain("Tono", sari)
         Assert.Contains("Tono", tono)
         Assert.DoesNotContain("Sari", tono)
+    End Sub
+
+    <Fact>
+    Public Sub CreatePdfShowsAFailureInsteadOfSuccess()
+        ' Tono's PDF cannot be written where a folder of its name stands.
+        Directory.CreateDirectory(Prefix & "10002.pdf")
+        Try
+            Open("", Sub(screen) Ui.Find(Of Button)(screen, "obj_pdf").PerformClick())
+        Finally
+            Directory.Delete(Prefix & "10002.pdf")
+        End Try
+        Assert.Single(Ui.Messages)
+        Assert.NotEqual("PDF Success Create", Ui.Messages(0))
+        Using broken As New StandInHost
+            broken.Exec("DROP TABLE payrollhistory")
+            Open("", Sub(screen) Ui.Find(Of Button)(screen, "obj_pdf").PerformClick(), broken)
+        End Using
+        Assert.Equal({"Cannot Retrieve Data"}, Ui.Messages)
+        Assert.Equal({"10001.pdf"}, Pdfs())
     End Sub
 
     <Fact>

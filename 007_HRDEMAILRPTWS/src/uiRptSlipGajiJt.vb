@@ -52,10 +52,10 @@ Public Class uiRptSlipGajiJt
         If txt_NIK.Text = "" Then 'jika nik tidak di isi
 
             ' Filters follow the hierarchy office, group, group company, division, department,
-            ' unit, and "0" means a level is not filtered. Only six shapes are recognised: all
+            ' unit, and "0" means a level is not filtered. Six shapes have a branch each: all
             ' levels set, a leading run of levels from office down, or none. Group can only be set
-            ' together with group company. Any other mix matches no branch, and criteria keeps its
-            ' value from the last run because it is a field.
+            ' together with group company. Any other mix takes the levels that are set
+            ' (LevelCriteria), so criteria, a field, never keeps its value from the last run.
             If obj_office_id.SelectedValue <> "0" And obj_group_id.SelectedValue <> "0" And obj_groupcompany_id.SelectedValue <> "0" And obj_division_id.SelectedValue <> "0" And obj_department.SelectedValue <> "0" And obj_Unit_id.SelectedValue <> "0" Then 'condotion 1
                 : criteria = "office_id='" & obj_office_id.SelectedValue & "' and group_id='" & obj_group_id.SelectedValue & "' and groupcompany_id ='" & obj_groupcompany_id.SelectedValue & "' and division_id ='" & obj_division_id.SelectedValue & " ' and department_id ='" & obj_department.SelectedValue & "' and unit_id ='" & obj_Unit_id.SelectedValue & "'"
             ElseIf obj_office_id.SelectedValue <> "0" And obj_group_id.SelectedValue <> "0" And obj_groupcompany_id.SelectedValue <> "0" And obj_division_id.SelectedValue <> "0" And obj_department.SelectedValue <> "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 2
@@ -68,6 +68,8 @@ Public Class uiRptSlipGajiJt
                 : criteria = "office_id='" & obj_office_id.SelectedValue & "'"
             ElseIf obj_office_id.SelectedValue = "0" And obj_group_id.SelectedValue = "0" And obj_groupcompany_id.SelectedValue = "0" And obj_division_id.SelectedValue = "0" And obj_department.SelectedValue = "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 6
                 : criteria = ""
+            Else
+                criteria = LevelCriteria()
             End If
         Else 'jika nik diisi
 
@@ -88,7 +90,8 @@ Public Class uiRptSlipGajiJt
                 : criteria = " " & NikCriteria() & " and office_id='" & obj_office_id.SelectedValue & "'"
             ElseIf obj_office_id.SelectedValue = "0" And obj_group_id.SelectedValue = "0" And obj_groupcompany_id.SelectedValue = "0" And obj_division_id.SelectedValue = "0" And obj_department.SelectedValue = "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 6
                 : criteria = NikCriteria()
-            
+            Else
+                criteria = NikCriteria() & " and " & LevelCriteria()
             End If
         End If
               
@@ -117,15 +120,14 @@ Public Class uiRptSlipGajiJt
                 worker = True
                 finish = False
 
-                ' If the thread hands back Nothing, dtblTeknisi stays the empty table declared
-                ' above and the report gets no rows.
-                If Not dataset Is Nothing Then dtblTeknisi = dataset.Tables(0)
+                ' The thread hands back Nothing when the service call failed.
+                If Not dataset Is Nothing Then dtblTeknisi = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
 
                 ' An empty RowFilter shows every row.
                 dtblTeknisi.DefaultView.RowFilter = expression
             Catch ex As Exception
-                ' Only the message survives the rethrow. The outer Catch of this function is
-                ' empty, so a failed fetch returns an empty list and shows no error.
+                ' Only the message survives the rethrow. The outer Catch of this function shows
+                ' it, and a failed fetch returns an empty list.
                 Throw New Exception(ex.Message)
             Finally
             End Try
@@ -177,7 +179,7 @@ Public Class uiRptSlipGajiJt
             objReportViewer.LocalReport.SetParameters(New ReportParameter() {objReportParameter})
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             fLoadingIndicator.Hide()
         End Try
@@ -190,6 +192,21 @@ Public Class uiRptSlipGajiJt
     ''' </summary>
     Private Function NikCriteria() As String
         Return "employee_personalid = '" & txt_NIK.Text.Replace("'", "''") & "'"
+    End Function
+
+    ''' <summary>
+    ''' The filter of a mix of levels that no shape covers: each level that is set, joined by
+    ''' and. Office 01 and division D1 give "office_id='01' and division_id ='D1'".
+    ''' </summary>
+    Private Function LevelCriteria() As String
+        Dim levels As New List(Of String)
+        If obj_office_id.SelectedValue <> "0" Then levels.Add("office_id='" & obj_office_id.SelectedValue & "'")
+        If obj_group_id.SelectedValue <> "0" Then levels.Add("group_id='" & obj_group_id.SelectedValue & "'")
+        If obj_groupcompany_id.SelectedValue <> "0" Then levels.Add("groupcompany_id ='" & obj_groupcompany_id.SelectedValue & "'")
+        If obj_division_id.SelectedValue <> "0" Then levels.Add("division_id ='" & obj_division_id.SelectedValue & "'")
+        If obj_department.SelectedValue <> "0" Then levels.Add("department_id ='" & obj_department.SelectedValue & "'")
+        If obj_Unit_id.SelectedValue <> "0" Then levels.Add("unit_id ='" & obj_Unit_id.SelectedValue & "'")
+        Return String.Join(" and ", levels.ToArray())
     End Function
 
     ''' <summary>
@@ -300,6 +317,8 @@ Public Class uiRptSlipGajiJt
                 : criteria = "office_id='" & obj_office_id.SelectedValue & "'"
             ElseIf obj_office_id.SelectedValue = "0" And obj_group_id.SelectedValue = "0" And obj_groupcompany_id.SelectedValue = "0" And obj_division_id.SelectedValue = "0" And obj_department.SelectedValue = "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 6
                 : criteria = ""
+            Else
+                criteria = LevelCriteria()
             End If
         Else
 
@@ -316,9 +335,7 @@ Public Class uiRptSlipGajiJt
             ElseIf obj_office_id.SelectedValue = "0" And obj_group_id.SelectedValue = "0" And obj_groupcompany_id.SelectedValue = "0" And obj_division_id.SelectedValue = "0" And obj_department.SelectedValue = "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 6
                 : criteria = NikCriteria()
             Else
-                ' Only with a NIK entered does an unmatched filter mix fall back to an empty
-                ' criteria. Without a NIK the previous criteria stays.
-                criteria = ""
+                criteria = NikCriteria() & " and " & LevelCriteria()
             End If
 
         End If
@@ -349,7 +366,8 @@ Public Class uiRptSlipGajiJt
                 worker = True
                 finish = False
 
-                If Not dataset Is Nothing Then tbl = dataset.Tables(0)
+                ' Nothing comes back when the service call failed; tbl still holds the last run.
+                If Not dataset Is Nothing Then tbl = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
 
                 tbl.DefaultView.RowFilter = expression
                 employee.DefaultView.RowFilter = expression
@@ -435,18 +453,18 @@ Public Class uiRptSlipGajiJt
                 End If
 
             Next
+            MessageBox.Show("PDF Success Create", "Information", MessageBoxButtons.OK)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             fLoadingIndicator.Hide()
-
-            MessageBox.Show("PDF Success Create", "Information", MessageBoxButtons.OK)
         End Try
 
     End Sub
     ''' <summary>
     ''' Renders one employee's lines through a new ReportViewer and writes the PDF. It then reopens
-    ''' the file with PDFsharp to stamp the header and set permissions. Any error inside the Try is
-    ''' swallowed and True is returned in every case, so the caller cannot tell whether a file was
-    ''' written.
+    ''' the file with PDFsharp to stamp the header, set permissions and encrypt it under tgl_masuk.
+    ''' An error inside the Try is passed on to the caller.
     ''' </summary>
     Private Function savepdf(ByRef objRdsOCSummary As ReportDataSource, ByRef DataListpdf As ArrayList, ByRef nik2 As String, ByRef tgl_masuk As String) As Boolean
 
@@ -498,7 +516,7 @@ Public Class uiRptSlipGajiJt
                 ' deletes.
                 Dim strFile As String = "D:\temp\" + Replace(nik2, ".", "") + ".pdf"
                 ' FileMode.Create overwrites an existing file for the same NIK. D:\temp must
-                ' exist; otherwise the exception is caught below and no file is written.
+                ' exist; otherwise the exception is passed on and no file is written.
                 Dim output As New System.IO.FileStream(strFile, System.IO.FileMode.Create)
                 output.Write(m_arrFileBytes, 0, m_arrFileBytes.Length)
                 output.Close()
@@ -520,7 +538,10 @@ Public Class uiRptSlipGajiJt
                 ' These flags are set before Save so they go into the saved file. Printing and
                 ' content extraction are denied; editing and form filling are allowed. PDFsharp 6
                 ' has no flag of its own for extraction in support of accessibility (PDF 2.0 drops
-                ' it); PermitExtractContent is the one served.
+                ' it); PermitExtractContent is the one served. The employee opens the file with
+                ' tgl_masuk; the owner password, which lifts the flags, is known to no one.
+                security.UserPassword = tgl_masuk
+                security.OwnerPassword = Guid.NewGuid().ToString("N")
                 security.PermitAnnotations = False
                 security.PermitAssembleDocument = False
                 security.PermitExtractContent = False
@@ -531,7 +552,9 @@ Public Class uiRptSlipGajiJt
                 ' Saves over the same path, replacing the unstamped render.
                 document.Save(strFile)
             Catch ex As Exception
-
+                Throw New Exception(ex.Message)
+            Finally
+                .Dispose()
             End Try
 
         End With
@@ -578,6 +601,8 @@ Public Class uiRptSlipGajiJt
                 : criteria = "office_id='" & obj_office_id.SelectedValue & "'"
             ElseIf obj_office_id.SelectedValue = "0" And obj_group_id.SelectedValue = "0" And obj_groupcompany_id.SelectedValue = "0" And obj_division_id.SelectedValue = "0" And obj_department.SelectedValue = "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 6
                 : criteria = ""
+            Else
+                criteria = LevelCriteria()
             End If
         Else
 
@@ -593,6 +618,8 @@ Public Class uiRptSlipGajiJt
                 : criteria = " " & NikCriteria() & " and office_id='" & obj_office_id.SelectedValue & "'"
             ElseIf obj_office_id.SelectedValue = "0" And obj_group_id.SelectedValue = "0" And obj_groupcompany_id.SelectedValue = "0" And obj_division_id.SelectedValue = "0" And obj_department.SelectedValue = "0" And obj_Unit_id.SelectedValue = "0" Then 'condotion 6
                 : criteria = NikCriteria()
+            Else
+                criteria = NikCriteria() & " and " & LevelCriteria()
             End If
         End If
 
@@ -618,7 +645,8 @@ Public Class uiRptSlipGajiJt
                 worker = True
                 finish = False
 
-                If Not dataset Is Nothing Then tbl = dataset.Tables(0)
+                ' Nothing comes back when the service call failed; tbl still holds the last run.
+                If Not dataset Is Nothing Then tbl = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
                 tbl.DefaultView.RowFilter = expression
                 employee.DefaultView.RowFilter = expression
 
@@ -740,7 +768,8 @@ Public Class uiRptSlipGajiJt
                     End Try
 
                 Catch ex As Exception
-
+                    Console.WriteLine("failed to send email with the following error:")
+                    Console.WriteLine(ex.Message)
                 End Try
                 ' The file is deleted whether or not the send worked, so a resend needs Create Pdf
                 ' again. The 3-second pause runs once per deleted file, so 100 employees add about
@@ -757,9 +786,11 @@ Public Class uiRptSlipGajiJt
                 n_email = RTrim(LTrim(email))
 
             Next
+            MessageBox.Show("Send Email Success", "Information", MessageBoxButtons.OK)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             fLoadingIndicator.Hide()
-            MessageBox.Show("Send Email Success", "Information", MessageBoxButtons.OK)
         End Try
 
 
