@@ -19,11 +19,12 @@ Public Class EmployeeReportTests
     ''' Previews the report with the given levels chosen and the given category filter, and gives
     ''' "name:address 1:address 2" of each row, in order.
     ''' </summary>
-    Private Function Preview(ByVal levels As String(), Optional ByVal category As String = "", Optional ByVal text As String = "") As String()
+    Private Function Preview(ByVal levels As String(), Optional ByVal category As String = "", Optional ByVal text As String = "", Optional ByVal host As StandInHost = Nothing) As String()
         Dim rows As String() = Nothing
         Ui.Run(Sub()
                    Dim screen As New HRDPEGAWAIRPTWS.uiRptEmployeeComplete
-                   Server.Main().OpenScreen(screen, "wsPegawai.asmx", "Employee Report")
+                   If host Is Nothing Then host = Server
+                   host.Main().OpenScreen(screen, "wsPegawai.asmx", "Employee Report")
                    Dim names As String() = {"obj_office", "obj_group", "obj_groupcompany", "obj_Division", "obj_department", "obj_unit"}
                    For i As Integer = 0 To levels.Length - 1
                        Ui.Find(Of ComboBox)(screen, names(i)).SelectedValue = levels(i)
@@ -51,5 +52,14 @@ Public Class EmployeeReportTests
     Public Sub CategoryFiltersNarrowTheList()
         Assert.Equal({"Kartika:Jalan Satu:Gang Dua"}, Preview({}, "NIK", "nik-k1"))
         Assert.Equal({"Krisna:Jalan Tiga:Gang Empat"}, Preview({}, "Nama", "isn"))
+    End Sub
+
+    <Fact>
+    Public Sub AnErrorOfTheServiceIsShownWithAnEmptyReport()
+        Using broken As New StandInHost
+            broken.Exec("DROP TABLE employee")
+            Assert.Empty(Preview({}, host:=broken))
+        End Using
+        Assert.Equal({"Cannot Retrieve Data"}, Ui.Messages)
     End Sub
 End Class

@@ -112,7 +112,7 @@ Public Class uiRptEmployeeComplete
                    obj_groupcompany.SelectedValue & "' and division_id ='" & _
                    obj_Division.SelectedValue & " ' and department_id ='" & _
                    obj_department.SelectedValue & "'"
-                cat1 = "All Department"
+                cat1 = obj_department.Text
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
               And Me.obj_groupcompany.SelectedValue <> "0" _
@@ -186,7 +186,7 @@ Public Class uiRptEmployeeComplete
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
                      obj_Division.SelectedValue & " ' and department_id ='" & _
                      obj_department.SelectedValue & "'"
-                cat1 = "All Department"
+                cat1 = obj_department.Text
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
                 And Me.obj_groupcompany.SelectedValue <> "0" _
                         And Me.obj_Division.SelectedValue <> "0" And Me.obj_department.SelectedValue = "0" _
@@ -259,8 +259,11 @@ Public Class uiRptEmployeeComplete
                 Loop
                 worker = True
                 finish = False
+                ' The thread hands back no dataset when the service call failed.
                 If Not mdataset Is Nothing Then
                     dtMContact = mdataset.Tables(0)
+                Else
+                    Throw New Exception("Cannot Retrieve Data")
                 End If
                 dtMContact.DefaultView.RowFilter = sCriteria
             Catch ex As Exception
@@ -357,7 +360,7 @@ Public Class uiRptEmployeeComplete
             Me.objReportViewer.LocalReport.SetParameters(New ReportParameter() {oParam1})
             Me.objReportViewer.LocalReport.SetParameters(New ReportParameter() {oParam2})
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             fLoadingIndicator.Hide()
         End Try
