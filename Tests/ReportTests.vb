@@ -46,21 +46,36 @@ Public Class ReportTests
         Return rows
     End Function
 
+    ''' <summary>
+    ''' Previews the report on the same screen again with the company set back to all while the
+    ''' office and division stay chosen, and gives the names of the rows.
+    ''' </summary>
+    Private Shared Function AllCompanies(ByVal screen As Control) As String()
+        Ui.Find(Of ComboBox)(screen, "cboCompany").SelectedValue = "0"
+        Ui.Press(screen, "tbMain", "tbtnPrintPreview")
+        Return (From r In CType(CType(screen, HRDSALRPTWS.uiRptBase).objReportViewer.LocalReport.DataSources(0).Value, ArrayList).Cast(Of Object)()
+                Order By r.employee_name Select CStr(r.employee_name)).ToArray()
+    End Function
+
     <Fact>
     Public Sub PayrollSummaryTotalsEachEmployeeAndNarrowsByDivision()
         Dim rows As ArrayList = Preview(Server, New HRDSALRPTWS.uiRptRekapGaji)
         Assert.Equal({"Ani:5000000:200000:20", "Budi:4000000:0:21"},
                      From r In rows.Cast(Of Object)() Order By r.employee_name Select String.Format("{0}:{1:0}:{2:0}:{3}", r.employee_name, r.Upah, r.Uang_Transport, r.hdr))
-        rows = Preview(Server, New HRDSALRPTWS.uiRptRekapGaji, "RD2")
+        Dim all As String() = Nothing
+        rows = Preview(Server, New HRDSALRPTWS.uiRptRekapGaji, "RD2", Sub(screen) all = AllCompanies(screen))
         Assert.Equal("Budi", Assert.Single(rows).employee_name)
+        Assert.Equal({"Ani", "Budi"}, all)
     End Sub
 
     <Fact>
     Public Sub IncentiveReportKeepsOnlyTheChosenMonth()
         Dim rows As ArrayList = Preview(Server, New HRDSALRPTWS.uiRptInsentif)
         Assert.Equal({"Ani:100", "Budi:200"}, From r In rows.Cast(Of Object)() Order By r.employee_name Select String.Format("{0}:{1:0}", r.employee_name, r.insentif))
-        rows = Preview(Server, New HRDSALRPTWS.uiRptInsentif, "RD1")
+        Dim all As String() = Nothing
+        rows = Preview(Server, New HRDSALRPTWS.uiRptInsentif, "RD1", Sub(screen) all = AllCompanies(screen))
         Assert.Equal("Ani", Assert.Single(rows).employee_name)
+        Assert.Equal({"Ani", "Budi"}, all)
     End Sub
 
     <Fact>
@@ -69,8 +84,10 @@ Public Class ReportTests
         Assert.Equal({"Ani:1:2:0:0:0:3:1", "Budi:0:0:7:1:1:9:0"},
                      From r In rows.Cast(Of Object)() Order By r.employee_name
                      Select String.Format("{0}:{1:0}:{2:0}:{3:0}:{4:0}:{5:0}:{6:0}:{7:0}", r.employee_name, r.hkx1, r.hkx2, r.hlx2, r.hlx3, r.hlx4, r.jmljamlembur, r.jamuml))
-        rows = Preview(Server, New HRDSALRPTWS.uiRptRekapLemburAll, "RD1")
+        Dim all As String() = Nothing
+        rows = Preview(Server, New HRDSALRPTWS.uiRptRekapLemburAll, "RD1", Sub(screen) all = AllCompanies(screen))
         Assert.Equal("Ani", Assert.Single(rows).employee_name)
+        Assert.Equal({"Ani", "Budi"}, all)
         Assert.Empty(Preview(Server, New HRDSALRPTWS.uiRptRekapLemburAll, office:="RO2"))
     End Sub
 
@@ -90,10 +107,14 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub AnErrorOfTheServiceGivesAnEmptyReport()
+    Public Sub AnErrorOfTheServiceIsShownWithAnEmptyReport()
         Using broken As New StandInHost
             broken.Exec("DROP TABLE payrollhistory")
+            broken.Exec("DROP TABLE incentive")
             Assert.Empty(Preview(broken, New HRDSALRPTWS.uiRptRekapGaji))
+            Assert.Equal({"Cannot Retrieve Data"}, Ui.Messages)
+            Assert.Empty(Preview(broken, New HRDSALRPTWS.uiRptInsentif))
+            Assert.Equal({"Cannot Retrieve Data"}, Ui.Messages)
         End Using
     End Sub
 End Class

@@ -61,7 +61,7 @@ Public Class uiRptInsentif
             criteria = "b.company_id='" & cboCompany.SelectedValue & "' and b.office_id='" & cboOffice.SelectedValue & "'"
         ElseIf (cboCompany.SelectedValue <> "0") Then
             criteria = "b.company_id='" & cboCompany.SelectedValue & "'"
-        ElseIf (cboCompany.SelectedValue = "0" And cboOffice.SelectedValue = "0" And cboSearchDivision.SelectedValue = "0" And obj_department.SelectedValue = "0" And cbounit.SelectedValue = "0") Then
+        ElseIf (cboCompany.SelectedValue = "0") Then
             criteria = ""
         End If
 
@@ -102,8 +102,11 @@ Public Class uiRptInsentif
                 worker = True
                 finish = False
 
+                ' The thread hands back no dataset when the service call failed.
                 If dataset IsNot Nothing Then
                     dt = dataset.Tables(0)
+                Else
+                    Throw New Exception("Cannot Retrieve Data")
                 End If
                 dt.DefaultView.RowFilter = tscope
             Catch ex As Exception
@@ -139,7 +142,7 @@ Public Class uiRptInsentif
             objReportViewer.LocalReport.SetParameters(New ReportParameter() {periode})
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             fLoadingIndicator.Hide()
         End Try
@@ -208,7 +211,7 @@ Public Class uiRptInsentif
                 Try
                     Me.Cursor = Cursors.WaitCursor
                     li_ret = clsUtil.ConvertToCsv(dta, sfilename)
-                    MessageBox.Show("Data Has Been Exported.")
+                    If li_ret Then MessageBox.Show("Data Has Been Exported.")
                 Catch ex As Exception
                     MessageBox.Show(" Failed to Export " & vbCrLf & " Message : " & ex.Message, "Failed", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Finally
@@ -217,7 +220,7 @@ Public Class uiRptInsentif
             End If
         End If
 
-        Return True
+        Return li_ret
 
     End Function
 

@@ -40,15 +40,15 @@ Public Class uiRptRekapLemburAll
 		If cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" And obj_department.SelectedValue <> "0" And _
 		cbounit.SelectedValue <> "0" Then
 
-			criteria = "company_id='" & cboCompany.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " ' and department_id ='" & obj_department.SelectedValue & " ' and unit_id ='" & cbounit.SelectedValue & "'"
+			criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " ' and department_id ='" & obj_department.SelectedValue & " ' and unit_id ='" & cbounit.SelectedValue & "'"
 
 		ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" And obj_department.SelectedValue <> "0" Then
 
-			criteria = "company_id='" & cboCompany.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " ' and department_id ='" & obj_department.SelectedValue & "'"
+			criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " ' and department_id ='" & obj_department.SelectedValue & "'"
 
 		ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" Then
 
-			criteria = "company_id='" & cboCompany.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & "'"
+			criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & "'"
 
 		ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" Then
 
@@ -59,8 +59,7 @@ Public Class uiRptRekapLemburAll
 			criteria = "company_id='" & cboCompany.SelectedValue & "'"
 
 
-		ElseIf cboCompany.SelectedValue = "0" And cboOffice.SelectedValue = "0" And cboSearchDivision.SelectedValue = "0" And obj_department.SelectedValue = "0" And _
-		cbounit.SelectedValue = "0" Then
+		ElseIf cboCompany.SelectedValue = "0" Then
 			criteria = ""
 		End If
 
@@ -70,8 +69,8 @@ Public Class uiRptRekapLemburAll
 		fLoadingIndicator.SetMessage("")
 		fLoadingIndicator.Refresh()
 
-		' Errors from the fetch or row mapping are swallowed by the outer Catch. The rows built so
-		' far are still returned, and the loading form is always hidden.
+		' Errors from the fetch or row mapping are shown by the outer Catch. The rows built so far
+		' are still returned, and the loading form is always hidden.
 		Try
 			Try
 				If dataset IsNot Nothing Then dataset.Clear()
@@ -99,7 +98,8 @@ Public Class uiRptRekapLemburAll
 				worker = True
 				finish = False
 
-				If dataset IsNot Nothing Then tbl1 = dataset.Tables(0)
+				' The thread hands back no dataset when the service call failed.
+				If dataset IsNot Nothing Then tbl1 = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
 				' filter is always empty here, so every returned row is shown. Narrowing is
 				' carried by criteria, which goes to the service.
 				tbl1.DefaultView.RowFilter = filter
@@ -158,7 +158,7 @@ Public Class uiRptRekapLemburAll
 			objReportViewer.LocalReport.SetParameters(New ReportParameter() {rp2})
 
 		Catch ex As Exception
-
+			MessageBox.Show(ex.Message)
 		Finally
 			fLoadingIndicator.Hide()
 		End Try
@@ -239,7 +239,7 @@ Public Class uiRptRekapLemburAll
 				Try
 					Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 					retValue = clsUtil.ConvertToCsv(table, filename)
-					System.Windows.Forms.MessageBox.Show("Data Has Been Exported.")
+					If retValue Then System.Windows.Forms.MessageBox.Show("Data Has Been Exported.")
 				Catch exp As Exception
 					System.Windows.Forms.MessageBox.Show(" Failed to Export " & vbCrLf & " Message : " & exp.Message, "Failed", MessageBoxButtons.OK, MessageBoxIcon.Information)
 				Finally
@@ -247,7 +247,7 @@ Public Class uiRptRekapLemburAll
 				End Try
 			End If
 		End If
-		Return True
+		Return retValue
 	End Function
 
 	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -40,8 +40,9 @@ Public Class uiRptRekapGaji
         departement = ""
 
         ' A selected value of "0" means "all" at that level. The criteria narrows from company
-        ' down to department, and the first matching branch wins. criteria is a field, so it keeps
-        ' its value between calls.
+        ' down to department, and the first matching branch wins. A level counts only when every
+        ' level above it is chosen, so every mix matches a branch and criteria, a field, never
+        ' keeps the previous run's value.
         If cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" And obj_department.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " 'and department_id ='" & obj_department.SelectedValue & "'"
             comp = cboCompany.Text.ToString
@@ -52,17 +53,17 @@ Public Class uiRptRekapGaji
             comp = cboCompany.Text.ToString
             divi = cboSearchDivision.Text.ToString
             departement = "All Department"
-        ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" And obj_department.SelectedValue = "0" Then
+        ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & "'"
             comp = cboCompany.Text.ToString
             divi = "All Division"
             departement = "All Department"
-        ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue = "0" And obj_department.SelectedValue = "0" Then
+        ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "'"
             comp = cboCompany.Text.ToString
             divi = "All Division"
             departement = "All Department"
-        ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue = "0" And cboSearchDivision.SelectedValue = "0" And obj_department.SelectedValue = "0" Then
+        ElseIf cboCompany.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "'"
             comp = cboCompany.Text.ToString
             divi = "All Division"
@@ -72,7 +73,7 @@ Public Class uiRptRekapGaji
             comp = cboCompany.Text
             divi = "All Division"
             departement = "All Department"
-        ElseIf cboCompany.SelectedValue = "0" And cboOffice.SelectedValue = "0" And cboSearchDivision.SelectedValue = "0" And obj_department.SelectedValue = "0" Then
+        ElseIf cboCompany.SelectedValue = "0" Then
             criteria = ""
             comp = "All Company"
             divi = "All Division"
@@ -115,10 +116,11 @@ Public Class uiRptRekapGaji
                 worker = True
                 finish = False
 
-                ' If no dataset ever arrived, dtl stays the empty table created above and the
-                ' report gets an empty list.
+                ' The thread hands back no dataset when the service call failed.
                 If Not dataset Is Nothing Then
                     dtl = dataset.Tables(0)
+                Else
+                    Throw New Exception("Cannot Retrieve Data")
                 End If
 
                 ' row_filter is always empty here, so every row returned by the service is shown.
@@ -189,7 +191,7 @@ Public Class uiRptRekapGaji
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             ' Runs on success and failure alike, so the indicator never stays on screen.
             fLoadingIndicator.Hide()
@@ -277,7 +279,7 @@ Public Class uiRptRekapGaji
                 Try
                     Me.Cursor = Cursors.WaitCursor
                     success = ConvertToCsv(dt2, fileName)
-                    MessageBox.Show("Data Has Been Exported.")
+                    If success Then MessageBox.Show("Data Has Been Exported.")
                 Catch ex As Exception
                     MessageBox.Show(" Failed to Export " & vbCrLf & " Message : " & ex.Message, "Failed", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Finally
@@ -285,7 +287,7 @@ Public Class uiRptRekapGaji
                 End Try
             End If
         End If
-        Return True
+        Return success
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
