@@ -101,10 +101,10 @@ Public Class DialogTests
 
     <Fact>
     Public Sub PickerLoadsTheEmployeesAndReturnsTheTickedOne()
-        For Each id As String In {"E1", "E2"}
-            Server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid, employee_entrydate, company_id, office_id, division_id, department_id, unit_id, grade_id, position_id, employeetype_id) " &
-                        "VALUES (?, ?, ?, '2020-01-02', 'C1', 'O1', 'D1', 'DP1', 'U1', 'GR1', 'P1', 'T1')", id, "Name " & id, "NIK-" & id)
-        Next
+        Server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid, employee_entrydate, company_id, office_id, division_id, department_id, unit_id, grade_id, position_id, employeetype_id) " &
+                    "VALUES ('E1', 'Name E1', 'NIK-E1', '2020-01-02', 'C1', 'O1', 'D1', 'DP1', 'U1', 'GR1', 'P1', 'T1')")
+        ' E2 has no entry date, place or status.
+        Server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid) VALUES ('E2', 'Name E2', 'NIK-E2')")
         Dim result As Object = OpenPicker(
             Sub(dlg)
                 Dim grid As DataGridView = Ui.Find(Of DataGridView)(dlg, "DgvEmployee")
@@ -117,15 +117,17 @@ Public Class DialogTests
         Dim picked As Collection = CType(result, Collection)
         Assert.Equal("E2", picked("employee_id"))
         Assert.Equal("NIK-E2", picked("employee_personalid"))
-        Assert.Equal("T1", picked("employeetype_id"))
+        Assert.Equal({"", "", ""}, {picked("employee_entrydate"), picked("unit_id"), picked("employeetype_id")})
     End Sub
 
     <Fact>
-    Public Sub PickerOkOnAnEmptyGridWarnsAndReturnsNothing()
+    Public Sub PickerOkWithNoRowTickedWarnsAndReturnsNothing()
+        Server.Exec("INSERT OR IGNORE INTO employee (employee_id, employee_name, employee_personalid) VALUES ('E1', 'Name E1', 'NIK-E1')")
         Dim result As Object = OpenPicker(
             Sub(dlg)
+                Ui.Find(Of Button)(dlg, "btn_load").PerformClick()
                 Ui.Find(Of Button)(dlg, "OK_Button").PerformClick()
-                Assert.Single(Ui.Messages)
+                Assert.Equal({"No Employee Selected"}, Ui.Messages)
             End Sub)
         Assert.Null(result)
     End Sub

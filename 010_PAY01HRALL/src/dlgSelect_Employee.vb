@@ -161,7 +161,7 @@ Public Class dlgSelect_Employee
         Dim mCollection As New Collection
         Const myCR As String = vbCrLf
         Dim i As Integer
-        Dim jml As Integer
+        Dim jml As Integer = -1
         Dim mEmployee_ID As String = ""
         Dim mEmployee_Name As String = ""
         Dim mEmployee_NIK As String = ""
@@ -178,53 +178,53 @@ Public Class dlgSelect_Employee
         Dim APpositionNo As String = ""
         Dim mEmployeeTypeID As String = ""
 
-        ' If several rows were ticked, the last one wins. If none is ticked, jml stays 0 and row 0
-        ' is returned. On an empty grid, Rows(0) throws, and OK_Button_Click shows that message.
+        ' If several rows were ticked, the last one wins. If none is ticked, as on an empty grid,
+        ' nothing is returned, and OK_Button_Click shows the message.
         For i = 0 To DgvEmployee.RowCount - 1
             If DgvEmployee.Rows(i).Cells("check").Value = True Then
                 jml = i
             End If
         Next
+        If jml = -1 Then Throw New Exception("No Employee Selected")
 
 
-        ' A cell holding DBNull fails the conversion to String. The exception leaves this function
-        ' before myRetObj is assigned.
-        mEmployee_ID = CType(DgvEmployee.Rows(jml).Cells("employee_id").Value, String)
+        ' A cell holding DBNull gives "".
+        mEmployee_ID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_id").Value, ""), String)
         ' The collection keys are the grid column names. Code reading the result must use these
         ' exact strings, and Collection.Add throws on a repeated key.
         mCollection.Add(mEmployee_ID, "employee_id")
 
-        mEmployee_Name = CType(DgvEmployee.Rows(jml).Cells("employee_name").Value, String)
+        mEmployee_Name = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_name").Value, ""), String)
         mCollection.Add(mEmployee_Name, "employee_name")
 
-        mEmployee_NIK = CType(DgvEmployee.Rows(jml).Cells("employee_personalid").Value, String)
+        mEmployee_NIK = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_personalid").Value, ""), String)
         mCollection.Add(mEmployee_NIK, "employee_personalid")
 
-        mEmployee_Entrydate = CType(DgvEmployee.Rows(jml).Cells("employee_entrydate").Value, String)
+        mEmployee_Entrydate = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_entrydate").Value, ""), String)
         mCollection.Add(mEmployee_Entrydate, "employee_entrydate")
 
-        mEmployee_Company = CType(DgvEmployee.Rows(jml).Cells("company_id").Value, String)
+        mEmployee_Company = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("company_id").Value, ""), String)
         mCollection.Add(mEmployee_Company, "company_id")
 
-        mEmployee_OfficeID = CType(DgvEmployee.Rows(jml).Cells("office_id").Value, String)
+        mEmployee_OfficeID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("office_id").Value, ""), String)
         mCollection.Add(mEmployee_OfficeID, "office_id")
 
-        mEmployeeDivisionID = CType(DgvEmployee.Rows(jml).Cells("division_id").Value, String)
+        mEmployeeDivisionID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("division_id").Value, ""), String)
         mCollection.Add(mEmployeeDivisionID, "division_id")
 
-        mEmployeeDepartmentID = CType(DgvEmployee.Rows(jml).Cells("department_id").Value, String)
+        mEmployeeDepartmentID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("department_id").Value, ""), String)
         mCollection.Add(mEmployeeDepartmentID, "department_id")
 
-        APunitNo = CType(DgvEmployee.Rows(jml).Cells("unit_id").Value, String)
+        APunitNo = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("unit_id").Value, ""), String)
         mCollection.Add(APunitNo, "unit_id")
 
-        APgradeNo = CType(DgvEmployee.Rows(jml).Cells("grade_id").Value, String)
+        APgradeNo = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("grade_id").Value, ""), String)
         mCollection.Add(APgradeNo, "grade_id")
 
-        APpositionNo = CType(DgvEmployee.Rows(jml).Cells("position_id").Value, String)
+        APpositionNo = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("position_id").Value, ""), String)
         mCollection.Add(APpositionNo, "position_id")
 
-        mEmployeeTypeID = CType(DgvEmployee.Rows(jml).Cells("employeetype_id").Value, String)
+        mEmployeeTypeID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employeetype_id").Value, ""), String)
         mCollection.Add(mEmployeeTypeID, "employeetype_id")
 
 
