@@ -303,6 +303,8 @@ Public Class uiRptSlipGajiJt
 
         Dim F_NIK As String
         Dim namakaryawan As String = ""
+        ' The message of a failed fetch or PDF, shown instead of the success message.
+        Dim failure As String = Nothing
 
         If txt_NIK.Text = "" Then
             If obj_office_id.SelectedValue <> "0" And obj_group_id.SelectedValue <> "0" And obj_groupcompany_id.SelectedValue <> "0" And obj_division_id.SelectedValue <> "0" And obj_department.SelectedValue <> "0" And obj_Unit_id.SelectedValue <> "0" Then 'condotion 1
@@ -453,11 +455,16 @@ Public Class uiRptSlipGajiJt
                 End If
 
             Next
-            MessageBox.Show("PDF Success Create", "Information", MessageBoxButtons.OK)
         Catch ex As Exception
-            MessageBox.Show(ex.Message)
+            failure = ex.Message
         Finally
             fLoadingIndicator.Hide()
+
+            If failure Is Nothing Then
+                MessageBox.Show("PDF Success Create", "Information", MessageBoxButtons.OK)
+            Else
+                MessageBox.Show(failure)
+            End If
         End Try
 
     End Sub
@@ -581,6 +588,8 @@ Public Class uiRptSlipGajiJt
         Dim n_email As String = ""
         Dim namakaryawan As String = ""
         Dim mail As String = ""
+        ' The message of a failed fetch, shown instead of the success message.
+        Dim failure As String = Nothing
 
         Dim _curdate As DateTime
         If obj_Month.SelectedValue = 1 Then
@@ -786,11 +795,15 @@ Public Class uiRptSlipGajiJt
                 n_email = RTrim(LTrim(email))
 
             Next
-            MessageBox.Show("Send Email Success", "Information", MessageBoxButtons.OK)
         Catch ex As Exception
-            MessageBox.Show(ex.Message)
+            failure = ex.Message
         Finally
             fLoadingIndicator.Hide()
+            If failure Is Nothing Then
+                MessageBox.Show("Send Email Success", "Information", MessageBoxButtons.OK)
+            Else
+                MessageBox.Show(failure)
+            End If
         End Try
 
 
