@@ -669,6 +669,7 @@ Partial Public Class uiMstOffice
                             End If
 
                             dbTrans.Commit()
+                            ' Committed: a failure from here on has nothing to roll back.
                             dbTrans = Nothing
 
                             ' The group rows go to the service, as Save sends them, once the office
