@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-' The completed-event arguments of the delegates in wsHRMS/Reference.vb of 002_EMP01HR and
-' 006_ZALDAREL that ADM03MSTTRAINING.wsHRMS (project reference and Import item) does not declare.
+' The completed-event arguments of the delegates in wsHRMS/Reference.vb of EMP01HR and
+' ZALDAREL that ADM03MSTTRAINING.wsHRMS (project reference and Import item) does not declare.
 ' This one file is linked into both, so it lands in EMP01HR.wsHRMS and ZALDAREL.wsHRMS beside
 ' those delegates.
 
