@@ -161,7 +161,7 @@ Public Class dlgSelect_Employee
         Dim mCollection As New Collection
         Const myCR As String = vbCrLf
         Dim i As Integer
-        Dim jml As Integer = -1
+        Dim selectedRow As Integer = -1
         Dim mEmployee_ID As String = ""
         Dim mEmployee_Name As String = ""
         Dim mEmployee_NIK As String = ""
@@ -173,58 +173,58 @@ Public Class dlgSelect_Employee
         Dim mEmployeeDivisionID As String = ""
         Dim mEmployeeDepartmentID As String = ""
 
-        Dim APunitNo As String = ""
-        Dim APgradeNo As String = ""
-        Dim APpositionNo As String = ""
+        Dim mEmployeeUnitID As String = ""
+        Dim mEmployeeGradeID As String = ""
+        Dim mEmployeePositionID As String = ""
         Dim mEmployeeTypeID As String = ""
 
         ' If several rows were ticked, the last one wins. If none is ticked, as on an empty grid,
         ' nothing is returned, and OK_Button_Click shows the message.
         For i = 0 To DgvEmployee.RowCount - 1
             If DgvEmployee.Rows(i).Cells("check").Value = True Then
-                jml = i
+                selectedRow = i
             End If
         Next
-        If jml = -1 Then Throw New Exception("No Employee Selected")
+        If selectedRow = -1 Then Throw New Exception("No Employee Selected")
 
 
         ' A cell holding DBNull gives "".
-        mEmployee_ID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_id").Value, ""), String)
+        mEmployee_ID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("employee_id").Value, ""), String)
         ' The collection keys are the grid column names. Code reading the result must use these
         ' exact strings, and Collection.Add throws on a repeated key.
         mCollection.Add(mEmployee_ID, "employee_id")
 
-        mEmployee_Name = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_name").Value, ""), String)
+        mEmployee_Name = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("employee_name").Value, ""), String)
         mCollection.Add(mEmployee_Name, "employee_name")
 
-        mEmployee_NIK = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_personalid").Value, ""), String)
+        mEmployee_NIK = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("employee_personalid").Value, ""), String)
         mCollection.Add(mEmployee_NIK, "employee_personalid")
 
-        mEmployee_Entrydate = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employee_entrydate").Value, ""), String)
+        mEmployee_Entrydate = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("employee_entrydate").Value, ""), String)
         mCollection.Add(mEmployee_Entrydate, "employee_entrydate")
 
-        mEmployee_Company = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("company_id").Value, ""), String)
+        mEmployee_Company = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("company_id").Value, ""), String)
         mCollection.Add(mEmployee_Company, "company_id")
 
-        mEmployee_OfficeID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("office_id").Value, ""), String)
+        mEmployee_OfficeID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("office_id").Value, ""), String)
         mCollection.Add(mEmployee_OfficeID, "office_id")
 
-        mEmployeeDivisionID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("division_id").Value, ""), String)
+        mEmployeeDivisionID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("division_id").Value, ""), String)
         mCollection.Add(mEmployeeDivisionID, "division_id")
 
-        mEmployeeDepartmentID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("department_id").Value, ""), String)
+        mEmployeeDepartmentID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("department_id").Value, ""), String)
         mCollection.Add(mEmployeeDepartmentID, "department_id")
 
-        APunitNo = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("unit_id").Value, ""), String)
-        mCollection.Add(APunitNo, "unit_id")
+        mEmployeeUnitID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("unit_id").Value, ""), String)
+        mCollection.Add(mEmployeeUnitID, "unit_id")
 
-        APgradeNo = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("grade_id").Value, ""), String)
-        mCollection.Add(APgradeNo, "grade_id")
+        mEmployeeGradeID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("grade_id").Value, ""), String)
+        mCollection.Add(mEmployeeGradeID, "grade_id")
 
-        APpositionNo = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("position_id").Value, ""), String)
-        mCollection.Add(APpositionNo, "position_id")
+        mEmployeePositionID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("position_id").Value, ""), String)
+        mCollection.Add(mEmployeePositionID, "position_id")
 
-        mEmployeeTypeID = CType(IsDbNull(DgvEmployee.Rows(jml).Cells("employeetype_id").Value, ""), String)
+        mEmployeeTypeID = CType(IsDbNull(DgvEmployee.Rows(selectedRow).Cells("employeetype_id").Value, ""), String)
         mCollection.Add(mEmployeeTypeID, "employeetype_id")
 
 
