@@ -350,7 +350,7 @@ Public Class dlgSelect_Mutation
     End Sub
 
     Private Sub obj_Department_id_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles obj_Department_id.DropDown
-        ' Only divisions with isdisabled=0 are shown. Rows where isdisabled is null are left out
+        ' Only departments with isdisabled=0 are shown. Rows where isdisabled is null are left out
         ' here.
         Call frmUI.DataFill(tbl_MstEmployee_department, "gc_Mstdepartment_SelectComboDefault", String.Format("division_id='{0}' and isdisabled=0 ", SqlValue(obj_Division_id.SelectedValue)), "")
         ComboLink(obj_Department_id, "department_id", "department_name", tbl_MstEmployee_department, True)
