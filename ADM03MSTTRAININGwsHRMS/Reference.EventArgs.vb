@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-' The completed-event arguments of the delegates in Reference.vb that neither this project nor
-' EMP01HRINFO.wsHRMS (project reference and Import item) declares.
+' The completed-event arguments of the delegates in Reference.vb that EMP01HRINFO.wsHRMS
+' (project reference and Import item) does not declare.
 
 '''<remarks/>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.9149"),  _
