@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ' The completed-event arguments of the delegates in Reference.vb that have no class of their
-' own in this project. The DataFill, DataFillLimit, DataFillPage, DataFillUserParam, Getpayroll
+' own in Reference.vb. The DataFill, DataFillLimit, DataFillPage, DataFillUserParam, Getpayroll
 ' and HelloWorld arguments come from RALNETRO.wsHRMS (project reference and Import item).
 
 '''<remarks/>

@@ -682,7 +682,7 @@ Partial Public Class uiMstgroupschema_OpenRowDetilCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
 
     ''' <summary>
-    ''' Same two-slot layout as every completed-event argument in this namespace.
+    ''' Same two-slot layout as every completed-event argument in this file.
     ''' </summary>
     Private results() As Object
 
@@ -1239,7 +1239,7 @@ Public Class uiMstDivision_OpenRowHeaderCompletedEventArgs
     Private results() As Object
     
     ''' <summary>
-    ''' The proxy in this assembly is the only caller that can build these arguments. Handlers
+    ''' Friend, so only code in this assembly can build these arguments. Handlers
     ''' get a finished instance.
     ''' </summary>
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
@@ -1290,7 +1290,7 @@ Public Class uiMstDivision_OpenRowDetilCompletedEventArgs
     Private results() As Object
     
     ''' <summary>
-    ''' Only the proxy side, inside this assembly, can construct this. The four arguments reach
+    ''' Only code inside this assembly can construct this. The four arguments reach
     ''' subscribers unchanged.
     ''' </summary>
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
@@ -1447,7 +1447,7 @@ Public Class uiMstEmployee_OpenRowHeaderCompletedEventArgs
     Private results() As Object
     
     ''' <summary>
-    ''' Only the proxy in this assembly creates these arguments. Handlers receive them
+    ''' Only code in this assembly can create these arguments. Handlers receive them
     ''' read-only.
     ''' </summary>
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
