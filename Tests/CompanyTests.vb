@@ -1,5 +1,5 @@
 ''' <summary>
-''' The company and office screens and the company-group dialog (006), opened from the start
+''' The company and office screens and the company-group dialog (ZALDAREL), opened from the start
 ''' program's menu entries against the stand-in server.
 ''' </summary>
 Public Class CompanyTests

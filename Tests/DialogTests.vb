@@ -1,5 +1,5 @@
 ''' <summary>
-''' The movement dialog (003) and the employee picker (010), opened as the start program opens them,
+''' The movement dialog (EMPMUTASI) and the employee picker (PAY01HRALL), opened as the start program opens them,
 ''' against the stand-in server.
 ''' </summary>
 Public Class DialogTests

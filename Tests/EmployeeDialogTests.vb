@@ -1,5 +1,5 @@
 ''' <summary>
-''' The dialogs and helpers of the employee master screen (002): the place-of-birth, race and bank
+''' The dialogs and helpers of the employee master screen (EMP01HR): the place-of-birth, race and bank
 ''' pickers, the query builder, preview and print, and the photo; the screen opened from the start
 ''' program's menu entry against the stand-in server.
 ''' </summary>

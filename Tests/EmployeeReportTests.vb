@@ -1,5 +1,5 @@
 ''' <summary>
-''' The employee report (008), opened from the start program's menu entry against the stand-in
+''' The employee report (HRDPEGAWAIRPTWS), opened from the start program's menu entry against the stand-in
 ''' server.
 ''' </summary>
 Public Class EmployeeReportTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The employee master screen (002), opened from the start program's menu entry against the
+''' The employee master screen (EMP01HR), opened from the start program's menu entry against the
 ''' stand-in server.
 ''' </summary>
 Public Class EmployeeTests

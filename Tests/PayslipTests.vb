@@ -1,5 +1,5 @@
 ''' <summary>
-''' The payslip report (007), opened as the start program's menu entry opens it against the
+''' The payslip report (HRDEMAILRPTWS), opened as the start program's menu entry opens it against the
 ''' stand-in server: the view of a month, a PDF per employee and a mail per employee.
 ''' </summary>
 Public Class PayslipTests

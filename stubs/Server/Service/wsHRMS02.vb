@@ -1,5 +1,5 @@
 ' Stand-in for the record operations of the wsHRMS02 web service that the company and office screens and
-' their company group dialog (006) call: open, save and delete a company, an office with its groups, the
+' their company group dialog (ZALDAREL) call: open, save and delete a company, an office with its groups, the
 ' group companies of a group and their divisions. Each save writes the store (stubs/Server/schema.sql) in
 ' one transaction: a new record takes the next number as its id, create by/date are stamped on insert,
 ' modify by/date on every write, and the stored record goes back in the sent row.

@@ -1,4 +1,4 @@
-' Stand-in for the record operations of the wsHRMS02 web service that the employee screen (002) calls: open
+' Stand-in for the record operations of the wsHRMS02 web service that the employee screen (EMP01HR) calls: open
 ' an employee and each of its eight detail lists, save and delete an employee with its details, and the
 ' upload of the employee's photo. The saves go through SaveRow (wsHRMS02.vb) in one transaction; the
 ' photo goes to the folder the host serves under /TransientStorage/.

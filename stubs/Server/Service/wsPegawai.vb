@@ -1,4 +1,4 @@
-' Stand-in for the report operation of the wsPegawai web service that the employee report (008) calls:
+' Stand-in for the report operation of the wsPegawai web service that the employee report (HRDPEGAWAIRPTWS) calls:
 ' every employee with the names of its place, status and tax class, its account and latest contract, its
 ' age and length of service, from the store (stubs/Server/schema.sql) with the joins and Report of
 ' Reports.vb.

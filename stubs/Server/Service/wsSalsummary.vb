@@ -1,4 +1,4 @@
-' Stand-in for the report operations of the wsSalsummary web service that the payroll reports (009) call:
+' Stand-in for the report operations of the wsSalsummary web service that the payroll reports (HRDSALRPTWS) call:
 ' the payroll summary, the incentives and the overtime recap of a period, computed from the store's
 ' payroll, incentive and overtime tables (stubs/Server/schema.sql) with the joins and Report of Reports.vb.
 

@@ -1,4 +1,4 @@
-' Stand-in for the report operations of the wsSlipGaji02 web service that the payslip report (007) calls:
+' Stand-in for the report operations of the wsSlipGaji02 web service that the payslip report (HRDEMAILRPTWS) calls:
 ' the payslip lines of a month for the view and for the PDFs, and the employees to mail them to, from the
 ' store's payroll tables (stubs/Server/schema.sql) with the joins and Report of Reports.vb.
 
