@@ -39,7 +39,7 @@ Public Class uiRptEmployeeComplete
         Dim oParam2 As ReportParameter
         Dim oParam3 As ReportParameter
 
-        Dim dtMContact As New DataTable
+        Dim dtEmployee As New DataTable
 
         Dim sCriteria As String = ""
         Dim i As Integer
@@ -261,17 +261,17 @@ Public Class uiRptEmployeeComplete
                 finish = False
                 ' The thread hands back no dataset when the service call failed.
                 If Not mdataset Is Nothing Then
-                    dtMContact = mdataset.Tables(0)
+                    dtEmployee = mdataset.Tables(0)
                 Else
                     Throw New Exception("Cannot Retrieve Data")
                 End If
-                dtMContact.DefaultView.RowFilter = sCriteria
+                dtEmployee.DefaultView.RowFilter = sCriteria
             Catch ex As Exception
                 Throw New Exception(ex.Message)
             End Try
 
 
-            oDataView = dtMContact.DefaultView
+            oDataView = dtEmployee.DefaultView
             For i = 0 To oDataView.Count - 1
 
                 oItem = New clsEmployeeComplete
