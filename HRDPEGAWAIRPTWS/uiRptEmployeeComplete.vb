@@ -22,7 +22,7 @@ Public Class uiRptEmployeeComplete
     Dim tbl_unit As New DataTable
 
     Public Overrides Function RetrieveReport() As ArrayList
-        Dim cat1 As String = Nothing
+        Dim departmentTitle As String = Nothing
         Dim oAryList As New ArrayList
         Dim oReportParameter As ReportParameter
         Dim oDataset As New Data.DataSet
@@ -112,7 +112,7 @@ Public Class uiRptEmployeeComplete
                    obj_groupcompany.SelectedValue & "' and division_id ='" & _
                    obj_Division.SelectedValue & " ' and department_id ='" & _
                    obj_department.SelectedValue & "'"
-                cat1 = obj_department.Text
+                departmentTitle = obj_department.Text
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
               And Me.obj_groupcompany.SelectedValue <> "0" _
@@ -124,7 +124,7 @@ Public Class uiRptEmployeeComplete
                    obj_groupcompany.SelectedValue & "' and division_id ='" & _
                    obj_Division.SelectedValue & "'"
 
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
@@ -136,7 +136,7 @@ Public Class uiRptEmployeeComplete
                    obj_group.SelectedValue & "' and groupcompany_id ='" & _
                    obj_groupcompany.SelectedValue & "'"
 
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
                          And Me.obj_groupcompany.SelectedValue = "0" _
@@ -146,7 +146,7 @@ Public Class uiRptEmployeeComplete
                    "' and group_id='" & _
                    obj_group.SelectedValue & "'"
 
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue = "0" _
                          And Me.obj_groupcompany.SelectedValue = "0" _
@@ -154,14 +154,14 @@ Public Class uiRptEmployeeComplete
                                      And Me.obj_unit.SelectedValue = "0" Then
                 criteria = " office_id='" & obj_office.SelectedValue & _
                    "'"
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
             ElseIf Me.obj_office.SelectedValue = "0" And Me.obj_group.SelectedValue = "0" _
               And Me.obj_groupcompany.SelectedValue = "0" _
                           And Me.obj_Division.SelectedValue = "0" And Me.obj_department.SelectedValue = "0" _
                           And Me.obj_unit.SelectedValue = "0" Then
                 criteria = ""
-                cat1 = "All Department"
+                departmentTitle = "All Department"
             End If
 
         ElseIf chk_category.Checked = True Then
@@ -186,7 +186,7 @@ Public Class uiRptEmployeeComplete
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
                      obj_Division.SelectedValue & " ' and department_id ='" & _
                      obj_department.SelectedValue & "'"
-                cat1 = obj_department.Text
+                departmentTitle = obj_department.Text
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
                 And Me.obj_groupcompany.SelectedValue <> "0" _
                         And Me.obj_Division.SelectedValue <> "0" And Me.obj_department.SelectedValue = "0" _
@@ -196,7 +196,7 @@ Public Class uiRptEmployeeComplete
                     obj_group.SelectedValue & "' and groupcompany_id ='" & _
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
                     obj_Division.SelectedValue & "'"
-                cat1 = "All Department"
+                departmentTitle = "All Department"
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
                And Me.obj_groupcompany.SelectedValue <> "0" _
                        And Me.obj_Division.SelectedValue = "0" And Me.obj_department.SelectedValue = "0" _
@@ -206,7 +206,7 @@ Public Class uiRptEmployeeComplete
                    obj_group.SelectedValue & "' and groupcompany_id ='" & _
                    obj_groupcompany.SelectedValue & "'"
 
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue <> "0" _
@@ -217,7 +217,7 @@ Public Class uiRptEmployeeComplete
                   "' and group_id='" & _
                   obj_group.SelectedValue & "'"
 
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
             ElseIf Me.obj_office.SelectedValue <> "0" And Me.obj_group.SelectedValue = "0" _
              And Me.obj_groupcompany.SelectedValue = "0" _
@@ -225,7 +225,7 @@ Public Class uiRptEmployeeComplete
                          And Me.obj_unit.SelectedValue = "0" Then
                 criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
                   "'"
-                cat1 = "All Department"
+                departmentTitle = "All Department"
 
             ElseIf Me.obj_office.SelectedValue = "0" And Me.obj_group.SelectedValue = "0" _
              And Me.obj_groupcompany.SelectedValue = "0" _
@@ -234,7 +234,7 @@ Public Class uiRptEmployeeComplete
                 criteria = oTitle
 
 
-                cat1 = "All Department"
+                departmentTitle = "All Department"
             End If
         End If
 
@@ -354,7 +354,7 @@ Public Class uiRptEmployeeComplete
             oReportParameter = New ReportParameter("ReportTitle", "LAPORAN DATA KARYAWAN")
 
             oParam1 = New ReportParameter("periode", "Periode : " & obj_bulan.Text & " " & obj_tahun.Text)
-            oParam2 = New ReportParameter("department", cat1)
+            oParam2 = New ReportParameter("department", departmentTitle)
 
             Me.objReportViewer.LocalReport.SetParameters(New ReportParameter() {oReportParameter})
             Me.objReportViewer.LocalReport.SetParameters(New ReportParameter() {oParam1})
