@@ -158,7 +158,7 @@ Public Class uiRptInsentif
     End Sub
 #End Region
 
-    Private Sub uiRptSlipGaji_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub uiRptInsentif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         rptRdlcName = "HRDSALRPTWS.rptRekapinsentif.rdlc"
         DataSourceName = "HRDSALRPTWS_Datasource_clsInsentif"

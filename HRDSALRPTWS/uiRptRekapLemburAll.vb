@@ -181,7 +181,7 @@ Public Class uiRptRekapLemburAll
 
     End Sub
 
-	Private Sub uiRptSlipGaji_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub uiRptRekapLemburAll_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim i As Integer
 
 		rptRdlcName = "HRDSALRPTWS.rptRekapLemburAll.rdlc"

@@ -215,7 +215,7 @@ Public Class uiRptRekapGaji
 
     End Sub
 
-    Private Sub uiRptSlipGaji_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub uiRptRekapGaji_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         rptRdlcName = "HRDSALRPTWS.rptRekapSummary.rdlc"
         DataSourceName = "HRDSALRPTWS_Datasource_clsSummaryGaji"
