@@ -74,10 +74,9 @@ Public Class uiRptRekapLemburAll
 		Try
 			Try
 				If dataset IsNot Nothing Then dataset.Clear()
-				Dim strUrl As String = wsDataset.Url
 				' Month is sent as the combo's value (general_code) and year as its text. A fresh
 				' empty DataSet is passed in.
-				Dim objRekap As New clsRekapLemburAll(ds, strUrl, Me, criteria, obj_Month.SelectedValue, obj_Year.Text, _CHANNEL, 0, proxy, proxyip, proxyport, UserNameweb, UserPassword)
+				Dim objRekap As New clsRekapLemburAll(ds, wsDataset.Url, Me, criteria, obj_Month.SelectedValue, obj_Year.Text, _CHANNEL, 0, proxy, proxyip, proxyport, UserNameweb, UserPassword)
 				Dim objThread As New System.Threading.Thread(AddressOf objRekap.RetrieveReport)
 				' A background thread does not keep the process alive if the form closes during a
 				' fetch.
