@@ -45,27 +45,27 @@ Public Class uiRptRekapGaji
         ' keeps the previous run's value.
         If cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" And obj_department.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " 'and department_id ='" & obj_department.SelectedValue & "'"
-            comp = cboCompany.Text.ToString
-            departement = obj_department.Text.ToString
-            divi = cboSearchDivision.Text.ToString
+            comp = cboCompany.Text
+            departement = obj_department.Text
+            divi = cboSearchDivision.Text
         ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" And obj_department.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & " 'and department_id ='" & obj_department.SelectedValue & "'"
-            comp = cboCompany.Text.ToString
-            divi = cboSearchDivision.Text.ToString
+            comp = cboCompany.Text
+            divi = cboSearchDivision.Text
             departement = "All Department"
         ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" And cboSearchDivision.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "' and division_id ='" & cboSearchDivision.SelectedValue & "'"
-            comp = cboCompany.Text.ToString
+            comp = cboCompany.Text
             divi = "All Division"
             departement = "All Department"
         ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "' and office_id ='" & cboOffice.SelectedValue & "'"
-            comp = cboCompany.Text.ToString
+            comp = cboCompany.Text
             divi = "All Division"
             departement = "All Department"
         ElseIf cboCompany.SelectedValue <> "0" Then
             criteria = "company_id='" & cboCompany.SelectedValue & "'"
-            comp = cboCompany.Text.ToString
+            comp = cboCompany.Text
             divi = "All Division"
             departement = "All Department"
         ElseIf cboCompany.SelectedValue <> "0" And cboOffice.SelectedValue = "0" And cboSearchDivision.SelectedValue = "0" And obj_department.SelectedValue = "0" Then
