@@ -1,5 +1,5 @@
 ''' <summary>
-''' The payroll summary, incentive and overtime reports (009), opened from the start program's
+''' The payroll summary, incentive and overtime reports, opened from the start program's
 ''' menu entries against the stand-in server.
 ''' </summary>
 Public Class ReportTests
