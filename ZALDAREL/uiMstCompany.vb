@@ -408,7 +408,7 @@ Partial Public Class uiMstCompany
 
         If tbl_MstCompany_Temp_Changes Is Nothing Then
             Result = FormSaveResult.Nochanges
-            If True Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             Try
                 ' The edit table holds one record, so row 0 gives both its state and its id.
@@ -459,7 +459,7 @@ Partial Public Class uiMstCompany
                 End If
 
                 Result = FormSaveResult.SaveSuccess
-                If True Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
                 Result = FormSaveResult.SaveError
                 MessageBox.Show("Data Cannot Be Saved" & vbNewLine & ex.Message, mUiName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -926,7 +926,7 @@ Partial Public Class uiMstCompany
                             End If
 
                             SaveResult = FormSaveResult.SaveSuccess
-                            If True Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Result = True
                         Catch ex As Exception
                             ' Any failure in the master or detail save rolls back the whole

@@ -359,7 +359,7 @@ Partial Public Class uiMstOffice
 
                 SaveResult = FormSaveResult.SaveSuccess
 
-                If (True) Then
+                If SHOW_SAVE_CONFIRMATION Then
                     MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
@@ -376,7 +376,7 @@ Partial Public Class uiMstOffice
 
         Else
             SaveResult = FormSaveResult.Nochanges
-            If (True) Then
+            If SHOW_SAVE_CONFIRMATION Then
                 MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
@@ -695,7 +695,7 @@ Partial Public Class uiMstOffice
 
                             SaveResult = FormSaveResult.SaveSuccess
 
-                            If (True) Then
+                            If SHOW_SAVE_CONFIRMATION Then
                                 MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
                             GoOn = True
