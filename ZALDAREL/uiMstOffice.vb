@@ -953,7 +953,7 @@ Partial Public Class uiMstOffice
         Dim opParam As Object
         bnMoveFirstItem.Enabled = False
         Try
-            bnpage.Text = CInt(1)
+            bnpage.Text = 1
             Me.uiMstOffice_Retrieve()
         Catch ex As Exception
 
