@@ -316,9 +316,9 @@ Partial Public Class uiMstOffice
 
         DgvMstGroupcompany.EndEdit()
         Me.BindingContext(tbl_MstGroupcompany).EndCurrentEdit()
-        Dim tbl_MstGroupcompanyc As DataTable = tbl_MstGroupcompany.GetChanges()
+        Dim tbl_MstGroupcompany_Changes As DataTable = tbl_MstGroupcompany.GetChanges()
 
-        If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompanyc Is Nothing) Then
+        If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompany_Changes Is Nothing) Then
             Try
                 Dim MasterDataState As DataRowState = tbl_MstOffice_Temp.Rows(0).RowState
                 office_id = tbl_MstOffice_Temp.Rows(0)("office_id")
@@ -327,13 +327,13 @@ Partial Public Class uiMstOffice
                     ds.Tables.Add(tbl_MstOffice_Temp_Changes)
                     ds.Tables(ds.Tables.Count - 1).TableName = "tbl_MstOffice_Temp"
                 End If
-                If Not (tbl_MstGroupcompanyc Is Nothing) Then
+                If Not (tbl_MstGroupcompany_Changes Is Nothing) Then
                     For i = 0 To tbl_MstGroupcompany.Rows.Count - 1
                         If tbl_MstGroupcompany.Rows(i).RowState = DataRowState.Added Then
                             tbl_MstGroupcompany.Rows(i)("office_id") = office_id
                         End If
                     Next
-                    ds.Tables.Add(tbl_MstGroupcompanyc)
+                    ds.Tables.Add(tbl_MstGroupcompany_Changes)
                     ds.Tables(ds.Tables.Count - 1).TableName = "tbl_MstGroupcompany_Temp"
                 End If
 
@@ -648,9 +648,9 @@ Partial Public Class uiMstOffice
 
             DgvMstGroupcompany.EndEdit()
             Me.BindingContext(tbl_MstGroupcompany).EndCurrentEdit()
-            Dim tbl_MstGroupcompanyc As DataTable = tbl_MstGroupcompany.GetChanges()
+            Dim tbl_MstGroupcompany_Changes As DataTable = tbl_MstGroupcompany.GetChanges()
 
-            If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompanyc Is Nothing) Then
+            If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompany_Changes Is Nothing) Then
 
                 Select Case MessageBox.Show(Message, mUiName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                     Case DialogResult.Yes
@@ -674,9 +674,9 @@ Partial Public Class uiMstOffice
 
                             ' The group rows go to the service, as Save sends them, once the office
                             ' row is committed.
-                            If Not (tbl_MstGroupcompanyc Is Nothing) Then
+                            If Not (tbl_MstGroupcompany_Changes Is Nothing) Then
                                 Dim ds As New DataSet
-                                ds.Tables.Add(tbl_MstGroupcompanyc)
+                                ds.Tables.Add(tbl_MstGroupcompany_Changes)
                                 ds.Tables(0).TableName = "tbl_MstGroupcompany_Temp"
                                 If Not wsDataset.uiMstoffice_Save(ds, office_id, UserName) Then Throw New Exception("Cannot Save Data")
                                 Me.uiMstOffice_OpenRowDetil(office_id, dbConn)
