@@ -312,7 +312,7 @@ Partial Public Class uiMstCompany
         Dim strselect As String = ""
         Dim intIndex As Integer = 0
         Dim strWhere As String = ""
-        Dim srtEmp_id As String = ""
+        Dim strClause As String = ""
         ' With no category selected, strselect is Nothing, no branch matches and the list loads
         ' unfiltered.
         strselect = cboCategories.SelectedItem
@@ -333,27 +333,27 @@ Partial Public Class uiMstCompany
             ' Description use RefParserLike. Each clause is wrapped in parentheses.
             If chkCategories.Checked Then
                 If strselect = "ID" Then
-                    srtEmp_id = clsUtil.RefParser("Company_id", Me.txtSearchID)
+                    strClause = clsUtil.RefParser("Company_id", Me.txtSearchID)
                     If strWhere = "" Then
-                        strWhere = " (" & srtEmp_id & ") "
+                        strWhere = " (" & strClause & ") "
                     Else
-                        strWhere = strWhere & " AND  (" & srtEmp_id & ") "
+                        strWhere = strWhere & " AND  (" & strClause & ") "
                     End If
                 End If
                 If strselect = "DESCRIPTION" Then
-                    srtEmp_id = clsUtil.RefParserLike("Company_description", Me.txtSearchID)
+                    strClause = clsUtil.RefParserLike("Company_description", Me.txtSearchID)
                     If strWhere = "" Then
-                        strWhere = " (" & srtEmp_id & ") "
+                        strWhere = " (" & strClause & ") "
                     Else
-                        strWhere = strWhere & " AND  (" & srtEmp_id & ") "
+                        strWhere = strWhere & " AND  (" & strClause & ") "
                     End If
                 End If
                 If strselect = "NAME" Then
-                    srtEmp_id = clsUtil.RefParserLike("Company_name", Me.txtSearchID)
+                    strClause = clsUtil.RefParserLike("Company_name", Me.txtSearchID)
                     If strWhere = "" Then
-                        strWhere = " (" & srtEmp_id & ") "
+                        strWhere = " (" & strClause & ") "
                     Else
-                        strWhere = strWhere & " AND  (" & srtEmp_id & ") "
+                        strWhere = strWhere & " AND  (" & strClause & ") "
                     End If
                 End If
             End If
@@ -1219,7 +1219,7 @@ Partial Public Class uiMstCompany
         Dim strselect As String = ""
         Dim intIndex As Integer = 0
         Dim strWhere As String = ""
-        Dim srtEmp_id As String = ""
+        Dim strClause As String = ""
         Dim txt As New TextBox
         strselect = cboCategories.SelectedItem
         strList = strWhere

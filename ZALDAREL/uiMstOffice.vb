@@ -247,7 +247,7 @@ Partial Public Class uiMstOffice
         Dim strMessage As String
         Dim strCondition As String = ""
         Dim offsetRow As Integer = 0
-        Dim tmp As String = ""
+        Dim strClause As String = ""
         Dim strFilter As String = ""
 
         Dim strSearchCategory As String
@@ -265,20 +265,20 @@ Partial Public Class uiMstOffice
                 If chkCategories.Checked Then
                     'ID(s)
                     If strSearchCategory = "ID" Then
-                        tmp = RefParser("office_id", txtSearchID)
+                        strClause = RefParser("office_id", txtSearchID)
                         If strFilter = "" Then
-                            strFilter = " (" & tmp & ") "
+                            strFilter = " (" & strClause & ") "
                         Else
-                            strFilter = strFilter & " AND  (" & tmp & ") "
+                            strFilter = strFilter & " AND  (" & strClause & ") "
                         End If
                     End If
 
                     If strSearchCategory = "NAME" Then
-                        tmp = RefParserLike("company_name", txtSearchID)
+                        strClause = RefParserLike("company_name", txtSearchID)
                         If strFilter = "" Then
-                            strFilter = " (" & tmp & ") "
+                            strFilter = " (" & strClause & ") "
                         Else
-                            strFilter = strFilter & " AND  (" & tmp & ") "
+                            strFilter = strFilter & " AND  (" & strClause & ") "
                         End If
                     End If
 
