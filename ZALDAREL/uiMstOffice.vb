@@ -981,7 +981,7 @@ Partial Public Class uiMstOffice
     Private Function dlgMstUnit_Open(ByRef office_id As String, ByRef group_id As String) As String
         Dim objdlg As dlgcompany = New dlgcompany
         Dim res As Object
-        Dim x As New Collection
+        Dim colResult As New Collection
         Dim tempgroupid As String = group_id
         If group_id = "" Then
             MsgBox("Group ID Masih Kosong", MsgBoxStyle.Critical)
@@ -1002,8 +1002,8 @@ Partial Public Class uiMstOffice
 
             res = .OpenDialog(Me, Me, "")
             If Not res Is Nothing Then
-                x = res
-                tempgroupid = x("iteminventoryunit_id")
+                colResult = res
+                tempgroupid = colResult("iteminventoryunit_id")
             End If
         End With
         dlgMstUnit_Open = tempgroupid
