@@ -401,7 +401,7 @@ Public Class dlgcompany
     Private Function uiMstUnit_Save() As Boolean
         Dim cn As New OleDbConnection(DSN)
         Dim dbTrans As OleDbTransaction
-        Dim ponumber As New Object
+        Dim mygroup_id As New Object
         Dim i As Integer = 0
         Dim dsTemp As New DataSet
         Dim dtOPL As DataTable
@@ -416,11 +416,11 @@ Public Class dlgcompany
         dtUOMChanges = tbl_MstGroupcompanydetil.GetChanges
         If Not dtUOM Is Nothing Or Not dtUOMChanges Is Nothing Then
             Try
-                ponumber = mgroup_id
+                mygroup_id = mgroup_id
                 If Not dtUOMChanges Is Nothing Then
                     For i = 0 To tbl_MstGroupcompanydetil.Rows.Count - 1
                         If tbl_MstGroupcompanydetil.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = ponumber
+                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = mygroup_id
                         End If
                     Next
 
@@ -432,12 +432,12 @@ Public Class dlgcompany
 
                 ' A False result becomes an exception, so both failure paths end in the same
                 ' message.
-                If Not wsDataset.uiMstGroupcompany_Save(dsTemp, CStr(ponumber), "") Then
+                If Not wsDataset.uiMstGroupcompany_Save(dsTemp, CStr(mygroup_id), "") Then
                     Throw New Exception("Cannot Save Data")
                 Else
                     For i = 0 To tbl_MstGroupcompanydetil.Rows.Count - 1
                         If tbl_MstGroupcompanydetil.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = ponumber
+                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = mygroup_id
                         End If
                     Next
                 End If
@@ -465,7 +465,7 @@ Public Class dlgcompany
         Dim cn As New OleDbConnection(DSN)
         Dim myoffice_id As New Object
         Dim mygroup_id As New Object
-        Dim mygroupcompany_name As New Object
+        Dim mygroupcompany_id As New Object
         Dim mycompany_id As New Object
         Dim mymodifyby As New Object
         Dim i As Integer = 0
@@ -482,13 +482,13 @@ Public Class dlgcompany
             Try
                 myoffice_id = moffice_id
                 mygroup_id = mgroup_id
-                mygroupcompany_name = mcompanygroup_id
+                mygroupcompany_id = mcompanygroup_id
                 mymodifyby = musername
 
                 If Not dtUOMChanges Is Nothing Then
                     For i = 0 To tbl_MstDivision.Rows.Count - 1
                         If tbl_MstDivision.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstDivision.Rows(i)("groupcompany_id") = mygroupcompany_name
+                            tbl_MstDivision.Rows(i)("groupcompany_id") = mygroupcompany_id
                             tbl_MstDivision.Rows(i)("office_id") = myoffice_id
 
                             tbl_MstDivision.Rows(i)("group_id") = mygroup_id
@@ -501,7 +501,7 @@ Public Class dlgcompany
 
                 End If
 
-                If Not wsDataset.uiMstDivisiondetil_Save(dsTemp, CStr(myoffice_id), CStr(mygroup_id), CStr(mygroupcompany_name), CStr(mymodifyby)) Then
+                If Not wsDataset.uiMstDivisiondetil_Save(dsTemp, CStr(myoffice_id), CStr(mygroup_id), CStr(mygroupcompany_id), CStr(mymodifyby)) Then
                     Throw New Exception("Cannot Save Data")
                 End If
                 MessageBox.Show("Data Saved", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
