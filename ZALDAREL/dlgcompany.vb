@@ -405,26 +405,26 @@ Public Class dlgcompany
         Dim i As Integer = 0
         Dim dsTemp As New DataSet
         Dim dtOPL As DataTable
-        Dim dtUOM As DataTable
-        Dim dtUOMChanges As DataTable
+        Dim dtTable As DataTable
+        Dim dtChanges As DataTable
         Me.Cursor = Cursors.WaitCursor
         ' Commits the cell still being edited. Without this, the last typed value would be missing
         ' from GetChanges.
         DgvMstcompanydetil.EndEdit()
         Me.BindingContext(tbl_MstGroupcompanydetil).EndCurrentEdit()
         ' GetChanges returns Nothing when nothing changed. In that case nothing is sent.
-        dtUOMChanges = tbl_MstGroupcompanydetil.GetChanges
-        If Not dtUOM Is Nothing Or Not dtUOMChanges Is Nothing Then
+        dtChanges = tbl_MstGroupcompanydetil.GetChanges
+        If Not dtTable Is Nothing Or Not dtChanges Is Nothing Then
             Try
                 mygroup_id = mgroup_id
-                If Not dtUOMChanges Is Nothing Then
+                If Not dtChanges Is Nothing Then
                     For i = 0 To tbl_MstGroupcompanydetil.Rows.Count - 1
                         If tbl_MstGroupcompanydetil.Rows(i).RowState = DataRowState.Added Then
                             tbl_MstGroupcompanydetil.Rows(i)("group_id") = mygroup_id
                         End If
                     Next
 
-                    dsTemp.Tables.Add(dtUOMChanges)
+                    dsTemp.Tables.Add(dtChanges)
                     ' The table name is how this table is identified inside the DataSet passed to
                     ' the service.
                     dsTemp.Tables(dsTemp.Tables.Count - 1).TableName = "tbl_MstGroupcompanydetil"
@@ -470,22 +470,22 @@ Public Class dlgcompany
         Dim mymodifyby As New Object
         Dim i As Integer = 0
         Dim dsTemp As New DataSet
-        Dim dtUOM As DataTable
-        Dim dtUOMChanges As DataTable
+        Dim dtTable As DataTable
+        Dim dtChanges As DataTable
         Me.Cursor = Cursors.WaitCursor
         DgvMstDivision.EndEdit()
         ' Commits the pending division edit before GetChanges, for the same reason as the group
         ' save.
         Me.BindingContext(tbl_MstDivision).EndCurrentEdit()
-        dtUOMChanges = tbl_MstDivision.GetChanges
-        If Not dtUOM Is Nothing Or Not dtUOMChanges Is Nothing Then
+        dtChanges = tbl_MstDivision.GetChanges
+        If Not dtTable Is Nothing Or Not dtChanges Is Nothing Then
             Try
                 myoffice_id = moffice_id
                 mygroup_id = mgroup_id
                 mygroupcompany_id = mcompanygroup_id
                 mymodifyby = musername
 
-                If Not dtUOMChanges Is Nothing Then
+                If Not dtChanges Is Nothing Then
                     For i = 0 To tbl_MstDivision.Rows.Count - 1
                         If tbl_MstDivision.Rows(i).RowState = DataRowState.Added Then
                             tbl_MstDivision.Rows(i)("groupcompany_id") = mygroupcompany_id
@@ -496,7 +496,7 @@ Public Class dlgcompany
                         End If
                     Next
 
-                    dsTemp.Tables.Add(dtUOMChanges)
+                    dsTemp.Tables.Add(dtChanges)
                     dsTemp.Tables(dsTemp.Tables.Count - 1).TableName = "tbl_MstDivision"
 
                 End If
