@@ -225,7 +225,7 @@ Public Class dlgcompany
     ''' Reloads the group list for mgroup_id. The table is cleared before the Try, so a failed fill
     ''' leaves an empty grid rather than old rows. Errors are shown, not thrown.
     ''' </summary>
-    Private Function dlgTrnUom_Load() As Boolean
+    Private Function dlgcompany_Load() As Boolean
 
         Dim mSQLStr As String = ""
 
@@ -248,7 +248,7 @@ Public Class dlgcompany
     ''' Columns are formatted before any binding, so binding finds the named columns already in
     ''' place.
     ''' </summary>
-    Private Sub dlgTrnUom_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgcompany_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         FormatDgvMstcompanydetil(DgvMstcompanydetil)
@@ -257,13 +257,13 @@ Public Class dlgcompany
 
         wsDataset.Url = mURL
 
-        dlgTrnUom_Load()
+        dlgcompany_Load()
 
 
     End Sub
 
     Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        dlgTrnUom_Load()
+        dlgcompany_Load()
         DgvMstcompanydetil.DataSource = tbl_MstGroupcompanydetil
     End Sub
 
@@ -398,7 +398,7 @@ Public Class dlgcompany
         End If
     End Sub
 
-    Private Function uiMstUnit_Save() As Boolean
+    Private Function uiMstGroupcompany_Save() As Boolean
         Dim cn As New OleDbConnection(DSN)
         Dim dbTrans As OleDbTransaction
         Dim mygroup_id As New Object
@@ -444,7 +444,7 @@ Public Class dlgcompany
                 MessageBox.Show("Data Saved", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Reloading clears the table and with it the change states. Without the reload, a
                 ' second save would send the same rows again.
-                dlgTrnUom_Load()
+                dlgcompany_Load()
 
             Catch ex As Exception
                 MessageBox.Show("Data Cannot Be Saved" & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -526,7 +526,7 @@ Public Class dlgcompany
     ''' second call runs.
     ''' </summary>
     Private Sub tbtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbtnSave.Click
-        uiMstUnit_Save()
+        uiMstGroupcompany_Save()
         uiMstDivision_Save()
     End Sub
 
