@@ -168,7 +168,7 @@ Partial Public Class uiMstCompany
     ''' </summary>
     Private Function FormatDgvMstCompany(ByRef objDgv As DataGridView) As Boolean
 
-        Dim com As DataGridViewColumn = CreateDataGridViewColumn(New DataGridViewCheckBoxColumn, "company_isdisabled", "company_isdisabled", "company_isdisabled", 100)
+        CreateDataGridViewColumn(New DataGridViewCheckBoxColumn, "company_isdisabled", "company_isdisabled", "company_isdisabled", 100)
 
         objDgv.Columns.Clear()
         objDgv.Columns.AddRange(New DataGridViewColumn() { _
