@@ -225,7 +225,7 @@ Public Class dlgcompany
     ''' Reloads the group list for mgroup_id. The table is cleared before the Try, so a failed fill
     ''' leaves an empty grid rather than old rows. Errors are shown, not thrown.
     ''' </summary>
-    Private Function dlgTrnUom_Load() As Boolean
+    Private Function dlgcompany_Load() As Boolean
 
         Dim mSQLStr As String = ""
 
@@ -248,7 +248,7 @@ Public Class dlgcompany
     ''' Columns are formatted before any binding, so binding finds the named columns already in
     ''' place.
     ''' </summary>
-    Private Sub dlgTrnUom_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgcompany_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         FormatDgvMstcompanydetil(DgvMstcompanydetil)
@@ -257,13 +257,13 @@ Public Class dlgcompany
 
         wsDataset.Url = mURL
 
-        dlgTrnUom_Load()
+        dlgcompany_Load()
 
 
     End Sub
 
     Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        dlgTrnUom_Load()
+        dlgcompany_Load()
         DgvMstcompanydetil.DataSource = tbl_MstGroupcompanydetil
     End Sub
 
@@ -398,33 +398,33 @@ Public Class dlgcompany
         End If
     End Sub
 
-    Private Function uiMstUnit_Save() As Boolean
+    Private Function uiMstGroupcompany_Save() As Boolean
         Dim cn As New OleDbConnection(DSN)
         Dim dbTrans As OleDbTransaction
-        Dim ponumber As New Object
+        Dim mygroup_id As New Object
         Dim i As Integer = 0
         Dim dsTemp As New DataSet
         Dim dtOPL As DataTable
-        Dim dtUOM As DataTable
-        Dim dtUOMChanges As DataTable
+        Dim dtTable As DataTable
+        Dim dtChanges As DataTable
         Me.Cursor = Cursors.WaitCursor
         ' Commits the cell still being edited. Without this, the last typed value would be missing
         ' from GetChanges.
         DgvMstcompanydetil.EndEdit()
         Me.BindingContext(tbl_MstGroupcompanydetil).EndCurrentEdit()
         ' GetChanges returns Nothing when nothing changed. In that case nothing is sent.
-        dtUOMChanges = tbl_MstGroupcompanydetil.GetChanges
-        If Not dtUOM Is Nothing Or Not dtUOMChanges Is Nothing Then
+        dtChanges = tbl_MstGroupcompanydetil.GetChanges
+        If Not dtTable Is Nothing Or Not dtChanges Is Nothing Then
             Try
-                ponumber = mgroup_id
-                If Not dtUOMChanges Is Nothing Then
+                mygroup_id = mgroup_id
+                If Not dtChanges Is Nothing Then
                     For i = 0 To tbl_MstGroupcompanydetil.Rows.Count - 1
                         If tbl_MstGroupcompanydetil.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = ponumber
+                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = mygroup_id
                         End If
                     Next
 
-                    dsTemp.Tables.Add(dtUOMChanges)
+                    dsTemp.Tables.Add(dtChanges)
                     ' The table name is how this table is identified inside the DataSet passed to
                     ' the service.
                     dsTemp.Tables(dsTemp.Tables.Count - 1).TableName = "tbl_MstGroupcompanydetil"
@@ -432,19 +432,19 @@ Public Class dlgcompany
 
                 ' A False result becomes an exception, so both failure paths end in the same
                 ' message.
-                If Not wsDataset.uiMstGroupcompany_Save(dsTemp, CStr(ponumber), "") Then
+                If Not wsDataset.uiMstGroupcompany_Save(dsTemp, CStr(mygroup_id), "") Then
                     Throw New Exception("Cannot Save Data")
                 Else
                     For i = 0 To tbl_MstGroupcompanydetil.Rows.Count - 1
                         If tbl_MstGroupcompanydetil.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = ponumber
+                            tbl_MstGroupcompanydetil.Rows(i)("group_id") = mygroup_id
                         End If
                     Next
                 End If
                 MessageBox.Show("Data Saved", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Reloading clears the table and with it the change states. Without the reload, a
                 ' second save would send the same rows again.
-                dlgTrnUom_Load()
+                dlgcompany_Load()
 
             Catch ex As Exception
                 MessageBox.Show("Data Cannot Be Saved" & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -465,30 +465,30 @@ Public Class dlgcompany
         Dim cn As New OleDbConnection(DSN)
         Dim myoffice_id As New Object
         Dim mygroup_id As New Object
-        Dim mygroupcompany_name As New Object
+        Dim mygroupcompany_id As New Object
         Dim mycompany_id As New Object
         Dim mymodifyby As New Object
         Dim i As Integer = 0
         Dim dsTemp As New DataSet
-        Dim dtUOM As DataTable
-        Dim dtUOMChanges As DataTable
+        Dim dtTable As DataTable
+        Dim dtChanges As DataTable
         Me.Cursor = Cursors.WaitCursor
         DgvMstDivision.EndEdit()
         ' Commits the pending division edit before GetChanges, for the same reason as the group
         ' save.
         Me.BindingContext(tbl_MstDivision).EndCurrentEdit()
-        dtUOMChanges = tbl_MstDivision.GetChanges
-        If Not dtUOM Is Nothing Or Not dtUOMChanges Is Nothing Then
+        dtChanges = tbl_MstDivision.GetChanges
+        If Not dtTable Is Nothing Or Not dtChanges Is Nothing Then
             Try
                 myoffice_id = moffice_id
                 mygroup_id = mgroup_id
-                mygroupcompany_name = mcompanygroup_id
+                mygroupcompany_id = mcompanygroup_id
                 mymodifyby = musername
 
-                If Not dtUOMChanges Is Nothing Then
+                If Not dtChanges Is Nothing Then
                     For i = 0 To tbl_MstDivision.Rows.Count - 1
                         If tbl_MstDivision.Rows(i).RowState = DataRowState.Added Then
-                            tbl_MstDivision.Rows(i)("groupcompany_id") = mygroupcompany_name
+                            tbl_MstDivision.Rows(i)("groupcompany_id") = mygroupcompany_id
                             tbl_MstDivision.Rows(i)("office_id") = myoffice_id
 
                             tbl_MstDivision.Rows(i)("group_id") = mygroup_id
@@ -496,12 +496,12 @@ Public Class dlgcompany
                         End If
                     Next
 
-                    dsTemp.Tables.Add(dtUOMChanges)
+                    dsTemp.Tables.Add(dtChanges)
                     dsTemp.Tables(dsTemp.Tables.Count - 1).TableName = "tbl_MstDivision"
 
                 End If
 
-                If Not wsDataset.uiMstDivisiondetil_Save(dsTemp, CStr(myoffice_id), CStr(mygroup_id), CStr(mygroupcompany_name), CStr(mymodifyby)) Then
+                If Not wsDataset.uiMstDivisiondetil_Save(dsTemp, CStr(myoffice_id), CStr(mygroup_id), CStr(mygroupcompany_id), CStr(mymodifyby)) Then
                     Throw New Exception("Cannot Save Data")
                 End If
                 MessageBox.Show("Data Saved", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -526,7 +526,7 @@ Public Class dlgcompany
     ''' second call runs.
     ''' </summary>
     Private Sub tbtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbtnSave.Click
-        uiMstUnit_Save()
+        uiMstGroupcompany_Save()
         uiMstDivision_Save()
     End Sub
 

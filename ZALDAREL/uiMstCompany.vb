@@ -168,7 +168,7 @@ Partial Public Class uiMstCompany
     ''' </summary>
     Private Function FormatDgvMstCompany(ByRef objDgv As DataGridView) As Boolean
 
-        Dim com As DataGridViewColumn = CreateDataGridViewColumn(New DataGridViewCheckBoxColumn, "company_isdisabled", "company_isdisabled", "company_isdisabled", 100)
+        CreateDataGridViewColumn(New DataGridViewCheckBoxColumn, "company_isdisabled", "company_isdisabled", "company_isdisabled", 100)
 
         objDgv.Columns.Clear()
         objDgv.Columns.AddRange(New DataGridViewColumn() { _
@@ -312,7 +312,7 @@ Partial Public Class uiMstCompany
         Dim strselect As String = ""
         Dim intIndex As Integer = 0
         Dim strWhere As String = ""
-        Dim srtEmp_id As String = ""
+        Dim strClause As String = ""
         ' With no category selected, strselect is Nothing, no branch matches and the list loads
         ' unfiltered.
         strselect = cboCategories.SelectedItem
@@ -333,27 +333,27 @@ Partial Public Class uiMstCompany
             ' Description use RefParserLike. Each clause is wrapped in parentheses.
             If chkCategories.Checked Then
                 If strselect = "ID" Then
-                    srtEmp_id = clsUtil.RefParser("Company_id", Me.txtSearchID)
+                    strClause = clsUtil.RefParser("Company_id", Me.txtSearchID)
                     If strWhere = "" Then
-                        strWhere = " (" & srtEmp_id & ") "
+                        strWhere = " (" & strClause & ") "
                     Else
-                        strWhere = strWhere & " AND  (" & srtEmp_id & ") "
+                        strWhere = strWhere & " AND  (" & strClause & ") "
                     End If
                 End If
                 If strselect = "DESCRIPTION" Then
-                    srtEmp_id = clsUtil.RefParserLike("Company_description", Me.txtSearchID)
+                    strClause = clsUtil.RefParserLike("Company_description", Me.txtSearchID)
                     If strWhere = "" Then
-                        strWhere = " (" & srtEmp_id & ") "
+                        strWhere = " (" & strClause & ") "
                     Else
-                        strWhere = strWhere & " AND  (" & srtEmp_id & ") "
+                        strWhere = strWhere & " AND  (" & strClause & ") "
                     End If
                 End If
                 If strselect = "NAME" Then
-                    srtEmp_id = clsUtil.RefParserLike("Company_name", Me.txtSearchID)
+                    strClause = clsUtil.RefParserLike("Company_name", Me.txtSearchID)
                     If strWhere = "" Then
-                        strWhere = " (" & srtEmp_id & ") "
+                        strWhere = " (" & strClause & ") "
                     Else
-                        strWhere = strWhere & " AND  (" & srtEmp_id & ") "
+                        strWhere = strWhere & " AND  (" & strClause & ") "
                     End If
                 End If
             End If
@@ -408,7 +408,7 @@ Partial Public Class uiMstCompany
 
         If tbl_MstCompany_Temp_Changes Is Nothing Then
             Result = FormSaveResult.Nochanges
-            If True Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             Try
                 ' The edit table holds one record, so row 0 gives both its state and its id.
@@ -459,7 +459,7 @@ Partial Public Class uiMstCompany
                 End If
 
                 Result = FormSaveResult.SaveSuccess
-                If True Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
                 Result = FormSaveResult.SaveError
                 MessageBox.Show("Data Cannot Be Saved" & vbNewLine & ex.Message, mUiName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -926,7 +926,7 @@ Partial Public Class uiMstCompany
                             End If
 
                             SaveResult = FormSaveResult.SaveSuccess
-                            If True Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Result = True
                         Catch ex As Exception
                             ' Any failure in the master or detail save rolls back the whole
@@ -1219,7 +1219,7 @@ Partial Public Class uiMstCompany
         Dim strselect As String = ""
         Dim intIndex As Integer = 0
         Dim strWhere As String = ""
-        Dim srtEmp_id As String = ""
+        Dim strClause As String = ""
         Dim txt As New TextBox
         strselect = cboCategories.SelectedItem
         strList = strWhere

@@ -247,7 +247,7 @@ Partial Public Class uiMstOffice
         Dim strMessage As String
         Dim strCondition As String = ""
         Dim offsetRow As Integer = 0
-        Dim tmp As String = ""
+        Dim strClause As String = ""
         Dim strFilter As String = ""
 
         Dim strSearchCategory As String
@@ -265,20 +265,20 @@ Partial Public Class uiMstOffice
                 If chkCategories.Checked Then
                     'ID(s)
                     If strSearchCategory = "ID" Then
-                        tmp = RefParser("office_id", txtSearchID)
+                        strClause = RefParser("office_id", txtSearchID)
                         If strFilter = "" Then
-                            strFilter = " (" & tmp & ") "
+                            strFilter = " (" & strClause & ") "
                         Else
-                            strFilter = strFilter & " AND  (" & tmp & ") "
+                            strFilter = strFilter & " AND  (" & strClause & ") "
                         End If
                     End If
 
                     If strSearchCategory = "NAME" Then
-                        tmp = RefParserLike("company_name", txtSearchID)
+                        strClause = RefParserLike("company_name", txtSearchID)
                         If strFilter = "" Then
-                            strFilter = " (" & tmp & ") "
+                            strFilter = " (" & strClause & ") "
                         Else
-                            strFilter = strFilter & " AND  (" & tmp & ") "
+                            strFilter = strFilter & " AND  (" & strClause & ") "
                         End If
                     End If
 
@@ -316,9 +316,9 @@ Partial Public Class uiMstOffice
 
         DgvMstGroupcompany.EndEdit()
         Me.BindingContext(tbl_MstGroupcompany).EndCurrentEdit()
-        Dim tbl_MstGroupcompanyc As DataTable = tbl_MstGroupcompany.GetChanges()
+        Dim tbl_MstGroupcompany_Changes As DataTable = tbl_MstGroupcompany.GetChanges()
 
-        If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompanyc Is Nothing) Then
+        If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompany_Changes Is Nothing) Then
             Try
                 Dim MasterDataState As DataRowState = tbl_MstOffice_Temp.Rows(0).RowState
                 office_id = tbl_MstOffice_Temp.Rows(0)("office_id")
@@ -327,13 +327,13 @@ Partial Public Class uiMstOffice
                     ds.Tables.Add(tbl_MstOffice_Temp_Changes)
                     ds.Tables(ds.Tables.Count - 1).TableName = "tbl_MstOffice_Temp"
                 End If
-                If Not (tbl_MstGroupcompanyc Is Nothing) Then
+                If Not (tbl_MstGroupcompany_Changes Is Nothing) Then
                     For i = 0 To tbl_MstGroupcompany.Rows.Count - 1
                         If tbl_MstGroupcompany.Rows(i).RowState = DataRowState.Added Then
                             tbl_MstGroupcompany.Rows(i)("office_id") = office_id
                         End If
                     Next
-                    ds.Tables.Add(tbl_MstGroupcompanyc)
+                    ds.Tables.Add(tbl_MstGroupcompany_Changes)
                     ds.Tables(ds.Tables.Count - 1).TableName = "tbl_MstGroupcompany_Temp"
                 End If
 
@@ -359,7 +359,7 @@ Partial Public Class uiMstOffice
 
                 SaveResult = FormSaveResult.SaveSuccess
 
-                If (True) Then
+                If SHOW_SAVE_CONFIRMATION Then
                     MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
@@ -376,7 +376,7 @@ Partial Public Class uiMstOffice
 
         Else
             SaveResult = FormSaveResult.Nochanges
-            If (True) Then
+            If SHOW_SAVE_CONFIRMATION Then
                 MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
@@ -648,9 +648,9 @@ Partial Public Class uiMstOffice
 
             DgvMstGroupcompany.EndEdit()
             Me.BindingContext(tbl_MstGroupcompany).EndCurrentEdit()
-            Dim tbl_MstGroupcompanyc As DataTable = tbl_MstGroupcompany.GetChanges()
+            Dim tbl_MstGroupcompany_Changes As DataTable = tbl_MstGroupcompany.GetChanges()
 
-            If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompanyc Is Nothing) Then
+            If Not (tbl_MstOffice_Temp_Changes Is Nothing) Or Not (tbl_MstGroupcompany_Changes Is Nothing) Then
 
                 Select Case MessageBox.Show(Message, mUiName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                     Case DialogResult.Yes
@@ -674,9 +674,9 @@ Partial Public Class uiMstOffice
 
                             ' The group rows go to the service, as Save sends them, once the office
                             ' row is committed.
-                            If Not (tbl_MstGroupcompanyc Is Nothing) Then
+                            If Not (tbl_MstGroupcompany_Changes Is Nothing) Then
                                 Dim ds As New DataSet
-                                ds.Tables.Add(tbl_MstGroupcompanyc)
+                                ds.Tables.Add(tbl_MstGroupcompany_Changes)
                                 ds.Tables(0).TableName = "tbl_MstGroupcompany_Temp"
                                 If Not wsDataset.uiMstoffice_Save(ds, office_id, UserName) Then Throw New Exception("Cannot Save Data")
                                 Me.uiMstOffice_OpenRowDetil(office_id, dbConn)
@@ -695,7 +695,7 @@ Partial Public Class uiMstOffice
 
                             SaveResult = FormSaveResult.SaveSuccess
 
-                            If (True) Then
+                            If SHOW_SAVE_CONFIRMATION Then
                                 MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
                             GoOn = True
@@ -953,7 +953,7 @@ Partial Public Class uiMstOffice
         Dim opParam As Object
         bnMoveFirstItem.Enabled = False
         Try
-            bnpage.Text = CInt(1)
+            bnpage.Text = 1
             Me.uiMstOffice_Retrieve()
         Catch ex As Exception
 
@@ -981,7 +981,7 @@ Partial Public Class uiMstOffice
     Private Function dlgMstUnit_Open(ByRef office_id As String, ByRef group_id As String) As String
         Dim objdlg As dlgcompany = New dlgcompany
         Dim res As Object
-        Dim x As New Collection
+        Dim colResult As New Collection
         Dim tempgroupid As String = group_id
         If group_id = "" Then
             MsgBox("Group ID Masih Kosong", MsgBoxStyle.Critical)
@@ -1002,8 +1002,8 @@ Partial Public Class uiMstOffice
 
             res = .OpenDialog(Me, Me, "")
             If Not res Is Nothing Then
-                x = res
-                tempgroupid = x("iteminventoryunit_id")
+                colResult = res
+                tempgroupid = colResult("iteminventoryunit_id")
             End If
         End With
         dlgMstUnit_Open = tempgroupid
