@@ -302,7 +302,7 @@ Public Class uiRptSlipGajiJt
         Dim expression As String = ""
 
         Dim F_NIK As String
-        Dim namakaryawan As String = ""
+        Dim lastNik As String = ""
         ' The message of a failed fetch or PDF, shown instead of the success message.
         Dim failure As String = Nothing
 
@@ -418,19 +418,19 @@ Public Class uiRptSlipGajiJt
                     F_NIK = ""
                 End If
                 ' Same NIK as the previous row: the line joins the current group.
-                If namakaryawan = F_NIK Then
+                If lastNik = F_NIK Then
                     listOfDataSource.Add(obj_clspdf)
                 Else
                     ' At a NIK change after the first group, the previous group is saved under the
                     ' previous NIK before a new list starts with this row.
-                    If namakaryawan <> "" Then
-                        savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
+                    If lastNik <> "" Then
+                        savepdf(rptDataSource, listOfDataSource, lastNik, tgl_masuk)
                     End If
                     rptDataSource = New ReportDataSource
                     listOfDataSource = New ArrayList
                     listOfDataSource.Add(obj_clspdf)
                 End If
-                namakaryawan = IsDbNull(dp(ii).Item("employee_personalid"), "")
+                lastNik = IsDbNull(dp(ii).Item("employee_personalid"), "")
                 email = IsDbNull(dp(ii).Item("employee_mail"), "")
                 n_email = RTrim(LTrim(email))
 
@@ -451,7 +451,7 @@ Public Class uiRptSlipGajiJt
                 ' No NIK change follows the last row, so the group it belongs to, whether it
                 ' joined the group before or started a new one, is saved here.
                 If ii = tbl.DefaultView.Count - 1 Then
-                    savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
+                    savepdf(rptDataSource, listOfDataSource, lastNik, tgl_masuk)
                 End If
 
             Next
@@ -586,7 +586,7 @@ Public Class uiRptSlipGajiJt
         Dim nik As String = ""
         Dim email As String = ""
         Dim n_email As String = ""
-        Dim namakaryawan As String = ""
+        Dim lastNik As String = ""
         Dim mail As String = ""
         ' The message of a failed fetch, shown instead of the success message.
         Dim failure As String = Nothing
@@ -790,7 +790,7 @@ Public Class uiRptSlipGajiJt
                     System.Threading.Thread.Sleep(3000)
                 End If
 
-                namakaryawan = IsDbNull(dp(i).Item("employee_personalid"), "")
+                lastNik = IsDbNull(dp(i).Item("employee_personalid"), "")
                 email = IsDbNull(dp(i).Item("employee_mail"), "")
                 n_email = RTrim(LTrim(email))
 
