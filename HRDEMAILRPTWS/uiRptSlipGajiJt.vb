@@ -37,11 +37,11 @@ Public Class uiRptSlipGajiJt
         'Declarasi Variable
         Dim listOfDataSource As New ArrayList
         Dim dsReport As New DataSet
-        Dim clsSlipGaji As New Datasource.clsSlipGajiJt
+        Dim objSlipGajiJt As New Datasource.clsSlipGajiJt
         Dim objReportParameter, ObjReportParameterEle As New ReportParameter
         Dim _curdate As DateTime
 
-        Dim dtblTeknisi As New DataTable
+        Dim dtblSlipGaji As New DataTable
         Dim expression As String = ""
 
         ' Here start_bulan is the selected month itself, not the month before as in the PDF and
@@ -121,10 +121,10 @@ Public Class uiRptSlipGajiJt
                 finish = False
 
                 ' The thread hands back Nothing when the service call failed.
-                If Not dataset Is Nothing Then dtblTeknisi = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
+                If Not dataset Is Nothing Then dtblSlipGaji = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
 
                 ' An empty RowFilter shows every row.
-                dtblTeknisi.DefaultView.RowFilter = expression
+                dtblSlipGaji.DefaultView.RowFilter = expression
             Catch ex As Exception
                 ' Only the message survives the rethrow. The outer Catch of this function shows
                 ' it, and a failed fetch returns an empty list.
@@ -133,13 +133,13 @@ Public Class uiRptSlipGajiJt
             End Try
 
             ' One clsSlipGajiJt per row of the view, in view order.
-            dp = dtblTeknisi.DefaultView()
+            dp = dtblSlipGaji.DefaultView()
 
             For ii As Integer = 0 To dp.Count - 1
 
-                clsSlipGaji = New Datasource.clsSlipGajiJt
+                objSlipGajiJt = New Datasource.clsSlipGajiJt
 
-                With clsSlipGaji
+                With objSlipGajiJt
                     .department_name = IsDbNull(dp(ii).Item("department_name"), "")
                     .employee_name = IsDbNull(dp(ii).Item("employee_name"), "")
                     .component_name = IsDbNull(dp(ii).Item("component_name"), "")
@@ -167,7 +167,7 @@ Public Class uiRptSlipGajiJt
 
                 End With
 
-                listOfDataSource.Add(clsSlipGaji)
+                listOfDataSource.Add(objSlipGajiJt)
             Next
 
             ' objReportViewer here is the base form's viewer, not the local one that savepdf
