@@ -473,13 +473,13 @@ Public Class uiRptSlipGajiJt
     ''' the file with PDFsharp to stamp the header, set permissions and encrypt it under tgl_masuk.
     ''' An error inside the Try is passed on to the caller.
     ''' </summary>
-    Private Function savepdf(ByRef objRdsOCSummary As ReportDataSource, ByRef DataListpdf As ArrayList, ByRef nik2 As String, ByRef tgl_masuk As String) As Boolean
+    Private Function savepdf(ByRef objRdsSlipGaji As ReportDataSource, ByRef DataListpdf As ArrayList, ByRef nik As String, ByRef tgl_masuk As String) As Boolean
 
 
         Dim asm As System.Reflection.Assembly = Me.GetType().Assembly
         Dim objReportParameter, ObjReportParameterEle As ReportParameter
         Dim objReportParameter2, ObjReportParameterEle2 As ReportParameter
-        Dim objRptPrmOCSummary, objRptPrmPeriode As ReportParameter
+        Dim objRptPrmPeriodeBlank, objRptPrmPeriode As ReportParameter
 
         objReportParameter2 = New ReportParameter("channel_name", GetDataFromDatatable(tbl_MstChannel, "channel_id", "channel_namereport", _CHANNEL))
         ObjReportParameterEle2 = New ReportParameter("channel_address", GetDataFromDatatable(tbl_MstChannel, "channel_id", "channel_address", _CHANNEL))
@@ -489,7 +489,7 @@ Public Class uiRptSlipGajiJt
         ' ReportTitle and periode are passed without values here and get their values in the
         ' second SetParameters call.
         objReportParameter = New ReportParameter("ReportTitle")
-        objRptPrmOCSummary = New ReportParameter("periode")
+        objRptPrmPeriodeBlank = New ReportParameter("periode")
 
         Dim objReportViewer As New ReportViewer
         With objReportViewer
@@ -498,7 +498,7 @@ Public Class uiRptSlipGajiJt
             .LocalReport.EnableExternalImages = True
             .Name = "ReportViewer1"
             .LocalReport.LoadReportDefinition(asm.GetManifestResourceStream(rptRdlcName))
-            .LocalReport.SetParameters(New ReportParameter() {objReportParameter2, ObjReportParameterEle2, ObjReportParameterEle, objReportParameter, objRptPrmOCSummary})
+            .LocalReport.SetParameters(New ReportParameter() {objReportParameter2, ObjReportParameterEle2, ObjReportParameterEle, objReportParameter, objRptPrmPeriodeBlank})
         End With
         objReportParameter = New ReportParameter("ReportTitle", "Report HRD")
         objRptPrmPeriode = New ReportParameter("periode", "Periode")
@@ -508,24 +508,24 @@ Public Class uiRptSlipGajiJt
         End With
         ' Report Viewer matches data sources by name, so this must equal the dataset name inside
         ' the RDLC.
-        objRdsOCSummary.Name = DataSourceName
-        objRdsOCSummary.Value = DataListpdf
+        objRdsSlipGaji.Name = DataSourceName
+        objRdsSlipGaji.Value = DataListpdf
 
         With objReportViewer
 
-            .LocalReport.DataSources.Add(objRdsOCSummary)
+            .LocalReport.DataSources.Add(objRdsSlipGaji)
             .RefreshReport()
             Try
 
-                Dim m_arrFileBytes As Byte() = .LocalReport.Render("PDF", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+                Dim arrFileBytes As Byte() = .LocalReport.Render("PDF", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
 
                 ' The file is named by the NIK without its dots, the name Send Mail attaches and
                 ' deletes.
-                Dim strFile As String = "D:\temp\" + Replace(nik2, ".", "") + ".pdf"
+                Dim strFile As String = "D:\temp\" + Replace(nik, ".", "") + ".pdf"
                 ' FileMode.Create overwrites an existing file for the same NIK. D:\temp must
                 ' exist; otherwise the exception is passed on and no file is written.
                 Dim output As New System.IO.FileStream(strFile, System.IO.FileMode.Create)
-                output.Write(m_arrFileBytes, 0, m_arrFileBytes.Length)
+                output.Write(arrFileBytes, 0, arrFileBytes.Length)
                 output.Close()
                 Dim font As New PdfSharp.Drawing.XFont("Times New Roman", 18, PdfSharp.Drawing.XFontStyleEx.Bold)
                 ' The rendered file is reopened for modification. The second argument is passed as
