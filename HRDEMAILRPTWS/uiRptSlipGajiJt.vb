@@ -582,7 +582,7 @@ Public Class uiRptSlipGajiJt
 
         Dim expression As String = ""
 
-        Dim periode2 As String = ""
+        Dim periode As String = ""
         Dim nik As String = ""
         Dim email As String = ""
         Dim n_email As String = ""
@@ -684,11 +684,11 @@ Public Class uiRptSlipGajiJt
                 End With
 
                 ' The month code as text, used only for the subject and body wording.
-                periode2 = obj_Month.SelectedValue
+                periode = obj_Month.SelectedValue
 
                 Try
 
-                    Dim rtXml As New System.Text.StringBuilder
+                    Dim mailBody As New System.Text.StringBuilder
                     Dim criteria_config As String = ""
                     Dim DRsearch_config As DataRow() = Nothing
                     criteria_config = "setting_id= 'mail_address'"
@@ -729,30 +729,30 @@ Public Class uiRptSlipGajiJt
                     oMail.From = mail
                     oMail.To.Add(email)
 
-                    oMail.Subject = "Automatisasi Payslip  " + month2bulan(periode2) + "  " + obj_Year.Text
+                    oMail.Subject = "Automatisasi Payslip  " + month2bulan(periode) + "  " + obj_Year.Text
 
 
                     oMail.AddAttachment("D:\temp\" + Replace(nik, ".", "") + ".pdf")
 
-                    rtXml.AppendLine("Karyawan Yth. ")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Berikut disampaikan automatisasi payslip karyawan Obbetec untuk periode " + month2bulan(periode2) + "  " + obj_Year.Text)
-                    rtXml.AppendLine("Apabila terdapat hal-hal yang perlu dikoordinasikan, dapat menghubungi ")
-                    rtXml.AppendLine("Staff payroll kami Sdr Andi 0800.0000.0001 (andi.payroll@company.example/ andi@company.example) / Budi 0800.0000.0002")
-                    rtXml.AppendLine("Untuk layanan aktivasi BPJS Kesehatan & Ketenagakerjaan dapat menghubungi petugas admin HR kami : ")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Untuk BPJS Kesehatan :")
-                    rtXml.AppendLine("Citra Dewi – 0800.0000.0003 - citra.hr@company.example / citra@company.example")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Untuk BPJS Ketenagakerjaan :")
-                    rtXml.AppendLine("Dian Sari – 0800.0000.0004 - dian.hr@company.example / dian@company.example ")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Salam ")
-                    rtXml.AppendLine("HRD")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Noted :")
-                    rtXml.AppendLine("* Informasi dan keluhan payroll harap mencantumkan Nik dan nama di kirim ke email andi.payroll@company.example")
-                    oMail.TextBody = rtXml.ToString()
+                    mailBody.AppendLine("Karyawan Yth. ")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Berikut disampaikan automatisasi payslip karyawan Obbetec untuk periode " + month2bulan(periode) + "  " + obj_Year.Text)
+                    mailBody.AppendLine("Apabila terdapat hal-hal yang perlu dikoordinasikan, dapat menghubungi ")
+                    mailBody.AppendLine("Staff payroll kami Sdr Andi 0800.0000.0001 (andi.payroll@company.example/ andi@company.example) / Budi 0800.0000.0002")
+                    mailBody.AppendLine("Untuk layanan aktivasi BPJS Kesehatan & Ketenagakerjaan dapat menghubungi petugas admin HR kami : ")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Untuk BPJS Kesehatan :")
+                    mailBody.AppendLine("Citra Dewi – 0800.0000.0003 - citra.hr@company.example / citra@company.example")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Untuk BPJS Ketenagakerjaan :")
+                    mailBody.AppendLine("Dian Sari – 0800.0000.0004 - dian.hr@company.example / dian@company.example ")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Salam ")
+                    mailBody.AppendLine("HRD")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Noted :")
+                    mailBody.AppendLine("* Informasi dan keluhan payroll harap mencantumkan Nik dan nama di kirim ke email andi.payroll@company.example")
+                    oMail.TextBody = mailBody.ToString()
 
 
 
