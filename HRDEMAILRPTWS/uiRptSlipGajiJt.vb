@@ -47,7 +47,7 @@ Public Class uiRptSlipGajiJt
         ' Here start_bulan is the selected month itself, not the month before as in the PDF and
         ' mail paths. Only the month is formatted. This line is outside the Try, so a
         ' SelectedValue outside 1 to 12 throws before the fetch starts.
-        _curdate = New Date(2000 + 0, obj_Month.SelectedValue, 1)
+        _curdate = New Date(2000, obj_Month.SelectedValue, 1)
 
         If txt_NIK.Text = "" Then 'jika nik tidak di isi
 
@@ -346,9 +346,9 @@ Public Class uiRptSlipGajiJt
         ' example, month 5 gives April, shown as "Apr" under an English culture. Year 2000 only
         ' carries the month, and a SelectedValue outside 1 to 12 makes the Date constructor throw.
         If obj_Month.SelectedValue = 1 Then
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue, 1)
         Else
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue - 1, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue - 1, 1)
         End If
         Me.fLoadingIndicator.Show()
         Me.fLoadingIndicator.SetMessage("")
@@ -593,9 +593,9 @@ Public Class uiRptSlipGajiJt
 
         Dim _curdate As DateTime
         If obj_Month.SelectedValue = 1 Then
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue, 1)
         Else
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue - 1, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue - 1, 1)
         End If
         If txt_NIK.Text = "" Then
             If obj_office_id.SelectedValue <> "0" And obj_group_id.SelectedValue <> "0" And obj_groupcompany_id.SelectedValue <> "0" And obj_division_id.SelectedValue <> "0" And obj_department.SelectedValue <> "0" And obj_Unit_id.SelectedValue <> "0" Then 'condotion 1
