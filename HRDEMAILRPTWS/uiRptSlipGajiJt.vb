@@ -37,17 +37,17 @@ Public Class uiRptSlipGajiJt
         'Declarasi Variable
         Dim listOfDataSource As New ArrayList
         Dim dsReport As New DataSet
-        Dim clsSlipGaji As New Datasource.clsSlipGajiJt
+        Dim objSlipGajiJt As New Datasource.clsSlipGajiJt
         Dim objReportParameter, ObjReportParameterEle As New ReportParameter
         Dim _curdate As DateTime
 
-        Dim dtblTeknisi As New DataTable
+        Dim dtblSlipGaji As New DataTable
         Dim expression As String = ""
 
         ' Here start_bulan is the selected month itself, not the month before as in the PDF and
         ' mail paths. Only the month is formatted. This line is outside the Try, so a
         ' SelectedValue outside 1 to 12 throws before the fetch starts.
-        _curdate = New Date(2000 + 0, obj_Month.SelectedValue, 1)
+        _curdate = New Date(2000, obj_Month.SelectedValue, 1)
 
         If txt_NIK.Text = "" Then 'jika nik tidak di isi
 
@@ -121,10 +121,10 @@ Public Class uiRptSlipGajiJt
                 finish = False
 
                 ' The thread hands back Nothing when the service call failed.
-                If Not dataset Is Nothing Then dtblTeknisi = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
+                If Not dataset Is Nothing Then dtblSlipGaji = dataset.Tables(0) Else Throw New Exception("Cannot Retrieve Data")
 
                 ' An empty RowFilter shows every row.
-                dtblTeknisi.DefaultView.RowFilter = expression
+                dtblSlipGaji.DefaultView.RowFilter = expression
             Catch ex As Exception
                 ' Only the message survives the rethrow. The outer Catch of this function shows
                 ' it, and a failed fetch returns an empty list.
@@ -133,13 +133,13 @@ Public Class uiRptSlipGajiJt
             End Try
 
             ' One clsSlipGajiJt per row of the view, in view order.
-            dp = dtblTeknisi.DefaultView()
+            dp = dtblSlipGaji.DefaultView()
 
             For ii As Integer = 0 To dp.Count - 1
 
-                clsSlipGaji = New Datasource.clsSlipGajiJt
+                objSlipGajiJt = New Datasource.clsSlipGajiJt
 
-                With clsSlipGaji
+                With objSlipGajiJt
                     .department_name = IsDbNull(dp(ii).Item("department_name"), "")
                     .employee_name = IsDbNull(dp(ii).Item("employee_name"), "")
                     .component_name = IsDbNull(dp(ii).Item("component_name"), "")
@@ -167,7 +167,7 @@ Public Class uiRptSlipGajiJt
 
                 End With
 
-                listOfDataSource.Add(clsSlipGaji)
+                listOfDataSource.Add(objSlipGajiJt)
             Next
 
             ' objReportViewer here is the base form's viewer, not the local one that savepdf
@@ -302,7 +302,7 @@ Public Class uiRptSlipGajiJt
         Dim expression As String = ""
 
         Dim F_NIK As String
-        Dim namakaryawan As String = ""
+        Dim lastNik As String = ""
         ' The message of a failed fetch or PDF, shown instead of the success message.
         Dim failure As String = Nothing
 
@@ -346,9 +346,9 @@ Public Class uiRptSlipGajiJt
         ' example, month 5 gives April, shown as "Apr" under an English culture. Year 2000 only
         ' carries the month, and a SelectedValue outside 1 to 12 makes the Date constructor throw.
         If obj_Month.SelectedValue = 1 Then
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue, 1)
         Else
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue - 1, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue - 1, 1)
         End If
         Me.fLoadingIndicator.Show()
         Me.fLoadingIndicator.SetMessage("")
@@ -418,19 +418,19 @@ Public Class uiRptSlipGajiJt
                     F_NIK = ""
                 End If
                 ' Same NIK as the previous row: the line joins the current group.
-                If namakaryawan = F_NIK Then
+                If lastNik = F_NIK Then
                     listOfDataSource.Add(obj_clspdf)
                 Else
                     ' At a NIK change after the first group, the previous group is saved under the
                     ' previous NIK before a new list starts with this row.
-                    If namakaryawan <> "" Then
-                        savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
+                    If lastNik <> "" Then
+                        savepdf(rptDataSource, listOfDataSource, lastNik, tgl_masuk)
                     End If
                     rptDataSource = New ReportDataSource
                     listOfDataSource = New ArrayList
                     listOfDataSource.Add(obj_clspdf)
                 End If
-                namakaryawan = IsDbNull(dp(ii).Item("employee_personalid"), "")
+                lastNik = IsDbNull(dp(ii).Item("employee_personalid"), "")
                 email = IsDbNull(dp(ii).Item("employee_mail"), "")
                 n_email = RTrim(LTrim(email))
 
@@ -451,7 +451,7 @@ Public Class uiRptSlipGajiJt
                 ' No NIK change follows the last row, so the group it belongs to, whether it
                 ' joined the group before or started a new one, is saved here.
                 If ii = tbl.DefaultView.Count - 1 Then
-                    savepdf(rptDataSource, listOfDataSource, namakaryawan, tgl_masuk)
+                    savepdf(rptDataSource, listOfDataSource, lastNik, tgl_masuk)
                 End If
 
             Next
@@ -473,13 +473,13 @@ Public Class uiRptSlipGajiJt
     ''' the file with PDFsharp to stamp the header, set permissions and encrypt it under tgl_masuk.
     ''' An error inside the Try is passed on to the caller.
     ''' </summary>
-    Private Function savepdf(ByRef objRdsOCSummary As ReportDataSource, ByRef DataListpdf As ArrayList, ByRef nik2 As String, ByRef tgl_masuk As String) As Boolean
+    Private Function savepdf(ByRef objRdsSlipGaji As ReportDataSource, ByRef DataListpdf As ArrayList, ByRef nik As String, ByRef tgl_masuk As String) As Boolean
 
 
         Dim asm As System.Reflection.Assembly = Me.GetType().Assembly
         Dim objReportParameter, ObjReportParameterEle As ReportParameter
         Dim objReportParameter2, ObjReportParameterEle2 As ReportParameter
-        Dim objRptPrmOCSummary, objRptPrmPeriode As ReportParameter
+        Dim objRptPrmPeriodeBlank, objRptPrmPeriode As ReportParameter
 
         objReportParameter2 = New ReportParameter("channel_name", GetDataFromDatatable(tbl_MstChannel, "channel_id", "channel_namereport", _CHANNEL))
         ObjReportParameterEle2 = New ReportParameter("channel_address", GetDataFromDatatable(tbl_MstChannel, "channel_id", "channel_address", _CHANNEL))
@@ -489,7 +489,7 @@ Public Class uiRptSlipGajiJt
         ' ReportTitle and periode are passed without values here and get their values in the
         ' second SetParameters call.
         objReportParameter = New ReportParameter("ReportTitle")
-        objRptPrmOCSummary = New ReportParameter("periode")
+        objRptPrmPeriodeBlank = New ReportParameter("periode")
 
         Dim objReportViewer As New ReportViewer
         With objReportViewer
@@ -498,7 +498,7 @@ Public Class uiRptSlipGajiJt
             .LocalReport.EnableExternalImages = True
             .Name = "ReportViewer1"
             .LocalReport.LoadReportDefinition(asm.GetManifestResourceStream(rptRdlcName))
-            .LocalReport.SetParameters(New ReportParameter() {objReportParameter2, ObjReportParameterEle2, ObjReportParameterEle, objReportParameter, objRptPrmOCSummary})
+            .LocalReport.SetParameters(New ReportParameter() {objReportParameter2, ObjReportParameterEle2, ObjReportParameterEle, objReportParameter, objRptPrmPeriodeBlank})
         End With
         objReportParameter = New ReportParameter("ReportTitle", "Report HRD")
         objRptPrmPeriode = New ReportParameter("periode", "Periode")
@@ -508,24 +508,24 @@ Public Class uiRptSlipGajiJt
         End With
         ' Report Viewer matches data sources by name, so this must equal the dataset name inside
         ' the RDLC.
-        objRdsOCSummary.Name = DataSourceName
-        objRdsOCSummary.Value = DataListpdf
+        objRdsSlipGaji.Name = DataSourceName
+        objRdsSlipGaji.Value = DataListpdf
 
         With objReportViewer
 
-            .LocalReport.DataSources.Add(objRdsOCSummary)
+            .LocalReport.DataSources.Add(objRdsSlipGaji)
             .RefreshReport()
             Try
 
-                Dim m_arrFileBytes As Byte() = .LocalReport.Render("PDF", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+                Dim arrFileBytes As Byte() = .LocalReport.Render("PDF", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
 
                 ' The file is named by the NIK without its dots, the name Send Mail attaches and
                 ' deletes.
-                Dim strFile As String = "D:\temp\" + Replace(nik2, ".", "") + ".pdf"
+                Dim strFile As String = "D:\temp\" + Replace(nik, ".", "") + ".pdf"
                 ' FileMode.Create overwrites an existing file for the same NIK. D:\temp must
                 ' exist; otherwise the exception is passed on and no file is written.
                 Dim output As New System.IO.FileStream(strFile, System.IO.FileMode.Create)
-                output.Write(m_arrFileBytes, 0, m_arrFileBytes.Length)
+                output.Write(arrFileBytes, 0, arrFileBytes.Length)
                 output.Close()
                 Dim font As New PdfSharp.Drawing.XFont("Times New Roman", 18, PdfSharp.Drawing.XFontStyleEx.Bold)
                 ' The rendered file is reopened for modification. The second argument is passed as
@@ -582,20 +582,20 @@ Public Class uiRptSlipGajiJt
 
         Dim expression As String = ""
 
-        Dim periode2 As String = ""
+        Dim periode As String = ""
         Dim nik As String = ""
         Dim email As String = ""
         Dim n_email As String = ""
-        Dim namakaryawan As String = ""
+        Dim lastNik As String = ""
         Dim mail As String = ""
         ' The message of a failed fetch, shown instead of the success message.
         Dim failure As String = Nothing
 
         Dim _curdate As DateTime
         If obj_Month.SelectedValue = 1 Then
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue, 1)
         Else
-            _curdate = New Date(2000 + 0, obj_Month.SelectedValue - 1, 1)
+            _curdate = New Date(2000, obj_Month.SelectedValue - 1, 1)
         End If
         If txt_NIK.Text = "" Then
             If obj_office_id.SelectedValue <> "0" And obj_group_id.SelectedValue <> "0" And obj_groupcompany_id.SelectedValue <> "0" And obj_division_id.SelectedValue <> "0" And obj_department.SelectedValue <> "0" And obj_Unit_id.SelectedValue <> "0" Then 'condotion 1
@@ -684,11 +684,11 @@ Public Class uiRptSlipGajiJt
                 End With
 
                 ' The month code as text, used only for the subject and body wording.
-                periode2 = obj_Month.SelectedValue
+                periode = obj_Month.SelectedValue
 
                 Try
 
-                    Dim rtXml As New System.Text.StringBuilder
+                    Dim mailBody As New System.Text.StringBuilder
                     Dim criteria_config As String = ""
                     Dim DRsearch_config As DataRow() = Nothing
                     criteria_config = "setting_id= 'mail_address'"
@@ -729,30 +729,30 @@ Public Class uiRptSlipGajiJt
                     oMail.From = mail
                     oMail.To.Add(email)
 
-                    oMail.Subject = "Automatisasi Payslip  " + month2bulan(periode2) + "  " + obj_Year.Text
+                    oMail.Subject = "Automatisasi Payslip  " + month2bulan(periode) + "  " + obj_Year.Text
 
 
                     oMail.AddAttachment("D:\temp\" + Replace(nik, ".", "") + ".pdf")
 
-                    rtXml.AppendLine("Karyawan Yth. ")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Berikut disampaikan automatisasi payslip karyawan Obbetec untuk periode " + month2bulan(periode2) + "  " + obj_Year.Text)
-                    rtXml.AppendLine("Apabila terdapat hal-hal yang perlu dikoordinasikan, dapat menghubungi ")
-                    rtXml.AppendLine("Staff payroll kami Sdr Andi 0800.0000.0001 (andi.payroll@company.example/ andi@company.example) / Budi 0800.0000.0002")
-                    rtXml.AppendLine("Untuk layanan aktivasi BPJS Kesehatan & Ketenagakerjaan dapat menghubungi petugas admin HR kami : ")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Untuk BPJS Kesehatan :")
-                    rtXml.AppendLine("Citra Dewi – 0800.0000.0003 - citra.hr@company.example / citra@company.example")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Untuk BPJS Ketenagakerjaan :")
-                    rtXml.AppendLine("Dian Sari – 0800.0000.0004 - dian.hr@company.example / dian@company.example ")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Salam ")
-                    rtXml.AppendLine("HRD")
-                    rtXml.AppendLine("")
-                    rtXml.AppendLine("Noted :")
-                    rtXml.AppendLine("* Informasi dan keluhan payroll harap mencantumkan Nik dan nama di kirim ke email andi.payroll@company.example")
-                    oMail.TextBody = rtXml.ToString()
+                    mailBody.AppendLine("Karyawan Yth. ")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Berikut disampaikan automatisasi payslip karyawan Obbetec untuk periode " + month2bulan(periode) + "  " + obj_Year.Text)
+                    mailBody.AppendLine("Apabila terdapat hal-hal yang perlu dikoordinasikan, dapat menghubungi ")
+                    mailBody.AppendLine("Staff payroll kami Sdr Andi 0800.0000.0001 (andi.payroll@company.example/ andi@company.example) / Budi 0800.0000.0002")
+                    mailBody.AppendLine("Untuk layanan aktivasi BPJS Kesehatan & Ketenagakerjaan dapat menghubungi petugas admin HR kami : ")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Untuk BPJS Kesehatan :")
+                    mailBody.AppendLine("Citra Dewi – 0800.0000.0003 - citra.hr@company.example / citra@company.example")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Untuk BPJS Ketenagakerjaan :")
+                    mailBody.AppendLine("Dian Sari – 0800.0000.0004 - dian.hr@company.example / dian@company.example ")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Salam ")
+                    mailBody.AppendLine("HRD")
+                    mailBody.AppendLine("")
+                    mailBody.AppendLine("Noted :")
+                    mailBody.AppendLine("* Informasi dan keluhan payroll harap mencantumkan Nik dan nama di kirim ke email andi.payroll@company.example")
+                    oMail.TextBody = mailBody.ToString()
 
 
 
@@ -790,7 +790,7 @@ Public Class uiRptSlipGajiJt
                     System.Threading.Thread.Sleep(3000)
                 End If
 
-                namakaryawan = IsDbNull(dp(i).Item("employee_personalid"), "")
+                lastNik = IsDbNull(dp(i).Item("employee_personalid"), "")
                 email = IsDbNull(dp(i).Item("employee_mail"), "")
                 n_email = RTrim(LTrim(email))
 
