@@ -775,7 +775,7 @@ Partial Public Class uiMstEmployee
         Dim totalrows As Integer
         Dim strselect As String = ""
         Dim strWhere As String = ""
-        Dim srtEmp_id As String = ""
+        Dim strCriteria As String = ""
 
         strselect = cboCategories.SelectedItem
         tbl_MstEmployee.Clear()
@@ -786,16 +786,16 @@ Partial Public Class uiMstEmployee
 
             If chkCategories.Checked Then
                 If strselect = "ID" Then
-                    srtEmp_id = clsUtil.RefParser("employee_id", Me.txtSearch)
-                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, srtEmp_id)
+                    strCriteria = clsUtil.RefParser("employee_id", Me.txtSearch)
+                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, strCriteria)
                 End If
                 If strselect = "NIK" Then
-                    srtEmp_id = clsUtil.RefParser("employee_personalid", Me.txtSearch)
-                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, srtEmp_id)
+                    strCriteria = clsUtil.RefParser("employee_personalid", Me.txtSearch)
+                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, strCriteria)
                 End If
                 If strselect = "NAME" Then
-                    srtEmp_id = clsUtil.RefParserLike("employee_name", Me.txtSearch)
-                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, srtEmp_id)
+                    strCriteria = clsUtil.RefParserLike("employee_name", Me.txtSearch)
+                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, strCriteria)
                 End If
             End If
             strWhere = uiMstEmployee_RetrieveCombo(strWhere, chkOffice, cboOffice, "office_id")
