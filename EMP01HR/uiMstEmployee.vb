@@ -2614,7 +2614,7 @@ Partial Public Class uiMstEmployee
     End Sub
 
     Private Sub ftabMain_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ftabMain.SelectedIndexChanged
-        Select Case CType(Me.ftabMain, TabControl).SelectedIndex
+        Select Case Me.ftabMain.SelectedIndex
             Case 0 ' Tab LIST
                 Me.tbtnSave.Enabled = False
                 Me.tbtnDel.Enabled = False
@@ -2651,7 +2651,7 @@ Partial Public Class uiMstEmployee
     End Sub
 
     Private Sub ftabMain_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles ftabMain.Selecting
-        Select Case CType(Me.ftabMain, TabControl).SelectedIndex
+        Select Case Me.ftabMain.SelectedIndex
             Case 0 ' Tab LIST
 
             Case 1 ' Tab DETAIL
@@ -2668,7 +2668,7 @@ Partial Public Class uiMstEmployee
         If e.ColumnIndex < 0 Or e.RowIndex < 0 Then Return
         If Not Me.DgvMstEmployee.CurrentRow Is Nothing Then
             ' Changing the tab index raises SelectedIndexChanged, which opens the row.
-            CType(Me.ftabMain, TabControl).SelectedIndex = 1
+            Me.ftabMain.SelectedIndex = 1
         End If
     End Sub
 
