@@ -1662,7 +1662,7 @@ Partial Public Class uiMstEmployee
                 nmfl = photoFile
 
                 saveResult = FormSaveResult.SaveSuccess
-                If True Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The upload runs only after the data was stored. An exception here lands in the
                 ' Catch below, which then reports a save error.
                 If nmfl <> "" Then
@@ -1677,7 +1677,7 @@ Partial Public Class uiMstEmployee
         Else
             saveResult = FormSaveResult.Nochanges
             'supaya hanya ditampilkan sekali
-            If True Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
         ' FormAfterSave is raised on every path: success, error and no changes. With no changes
@@ -2200,7 +2200,7 @@ Partial Public Class uiMstEmployee
                             iTran.Commit()
                             IsSaved = FormSaveResult.SaveSuccess
 
-                            If True Then
+                            If SHOW_SAVE_CONFIRMATION Then
                                 MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
                             IsContinue = True
