@@ -1956,11 +1956,7 @@ Partial Public Class uiMstEmployee
     ''' selection moves.
     ''' </summary>
     Private Function uiMstEmployee_RefreshPosition() As Boolean
-        Dim piv As Integer
-
-        piv = ftabMain.SelectedIndex
-
-        If piv = 1 Then
+        If ftabMain.SelectedIndex = 1 Then
             uiMstEmployee_OpenRow(DgvMstEmployee.CurrentRow.Index)
         End If
 
@@ -1980,8 +1976,7 @@ Partial Public Class uiMstEmployee
         Dim iTran As OleDbTransaction
         Dim NewID As Object = New Object
 
-        Dim ER As Integer = 0
-        Dim ES As DataRowState
+        Dim MasterDataState As DataRowState
         Dim IsTheSame As Boolean
         Dim IsContinue As Boolean = True
 
@@ -2103,7 +2098,7 @@ Partial Public Class uiMstEmployee
                         Try
                             ' This assumes the master table holds at least one row. If Rows(0)
                             ' throws, the Catch rolls back and the move is blocked.
-                            ES = tbl_MstEmployee_Temp.Rows(0).RowState
+                            MasterDataState = tbl_MstEmployee_Temp.Rows(0).RowState
                             ' The master id is read before any detail table is handled, so new
                             ' detail rows can be linked to it.
                             NewID = tbl_MstEmployee_Temp.Rows(0)("employee_id")
