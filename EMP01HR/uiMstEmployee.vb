@@ -1746,13 +1746,11 @@ Partial Public Class uiMstEmployee
             ' stops at the first row that fails. Rows sent before that stay inside dbTrans.
             da.Update(objTbl)
         Catch OleDbex As OleDbException
-            Dim errOle As OleDbException = OleDbex
             Throw New Exception("Error Saving Data at Me.uiMstEmployee_SaveDetil(tbl_MstEmployeerelation_Changes)" + vbNewLine + _
-            "OLE DB Error: " + errOle.Message)
+            "OLE DB Error: " + OleDbex.Message)
         Catch ex As Exception
-            Dim err As Exception = ex
             Throw New Exception("Error Saving Data at Me.uiMstEmployee_SaveDetil(tbl_MstEmployeerelation_Changes)" + vbNewLine + _
-            err.Message)
+            ex.Message)
         End Try
 
         Return True
@@ -3253,7 +3251,7 @@ Partial Public Class uiMstEmployee
             ' Size is counted in decimal megabytes, so the limit is 1,000,000 bytes rather than
             ' 1,048,576. A 999,999-byte file gives 0.999999 and is uploaded; a 1,000,000-byte file
             ' gives 1.0 and is skipped.
-            Dim FileSize As Double = Convert.ToDouble(objfile.Length / 1000000)
+            Dim FileSize As Double = objfile.Length / 1000000
 
             ' A file at or over the limit falls through without any message, so the user sees
             ' nothing happen.
@@ -3275,7 +3273,7 @@ Partial Public Class uiMstEmployee
                 MessageBox.Show("File upload status: " & objResult, "File Upload")
             End If
         Catch exp As Exception
-            MessageBox.Show(exp.Message.ToString, "Upload Error")
+            MessageBox.Show(exp.Message, "Upload Error")
         End Try
     End Sub
 
