@@ -1758,17 +1758,17 @@ Partial Public Class uiMstEmployee
 
     Private Function uiMstEmployee_Print(ByVal preview As Boolean) As Boolean
         Dim prn As New PrnEmployeeReport
-        Dim drv As DataGridViewSelectedRowCollection = Nothing
+        Dim selectedRows As DataGridViewSelectedRowCollection = Nothing
         Dim irv As Integer
         ' With nothing selected, only WarningMessage is set and no document is prepared.
         If DgvMstEmployee.SelectedRows.Count <= 0 Then
             WarningMessage = "Belum ada data yang dipilih"
         Else
-            ' Every pass assigns the same collection, so drv ends up as the whole selection.
+            ' Every pass assigns the same collection, so selectedRows ends up as the whole selection.
             For irv = 0 To DgvMstEmployee.SelectedRows.Count - 1
-                drv = DgvMstEmployee.SelectedRows
+                selectedRows = DgvMstEmployee.SelectedRows
             Next
-            prn.Prepare(Me, drv)
+            prn.Prepare(Me, selectedRows)
             If preview Then
                 prn.PreviewDocuments()
             Else
@@ -1803,11 +1803,11 @@ Partial Public Class uiMstEmployee
     Private Function uiMstEmployee_DeleteRow(ByVal rowIndex As Integer) As Boolean
         ' The id comes from the text box, not from rowIndex, so the box must show the same
         ' employee as the current grid row.
-        Dim genID As String = obj_Employee_id.Text
+        Dim employee_id As String = obj_Employee_id.Text
         Dim rowPos As Integer
 
         Try
-            wsDataset.uiMstEmployee_DeleteRow(genID, UserName)
+            wsDataset.uiMstEmployee_DeleteRow(employee_id, UserName)
 
             ' The service delete runs first, and the local row is removed only when it throws
             ' nothing.
