@@ -1043,8 +1043,6 @@ Partial Public Class uiMstEmployee
     ''' Builds the education grid's columns; the employee key and the start year are hidden.
     ''' </summary>
     Private Function FormatDgvMstEmployeeeducation(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeeeducation_city", "employeeeducation_city", "employeeeducation_city", 100)
 
@@ -1086,8 +1084,6 @@ Partial Public Class uiMstEmployee
     ''' the cell.
     ''' </summary>
     Private Function FormatDgvMstEmployeetrainingexp(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeetrainingexp_place", "employeetrainingexp_place", "employeetrainingexp_place", 100)
 
@@ -1115,8 +1111,6 @@ Partial Public Class uiMstEmployee
     ''' value must be one of their items to display.
     ''' </summary>
     Private Function FormatDgvMstEmployeefamily(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeefamily_job", "employeefamily_job", "employeefamily_job", 100)
 
@@ -1143,8 +1137,6 @@ Partial Public Class uiMstEmployee
     ''' plain text column.
     ''' </summary>
     Private Function FormatDgvMstEmployeeworkexp(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeeworkexp_lastposition", "employeeworkexp_lastposition", "employeeworkexp_lastposition", 100)
 
@@ -1172,8 +1164,6 @@ Partial Public Class uiMstEmployee
     ''' Builds the references grid. Unlike the grids above, it keeps the default header alignment.
     ''' </summary>
     Private Function FormatDgvMstEmployeerelation(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeerelation_phonenumber", "employeerelation_phonenumber", "employeerelation_phonenumber", 100)
 
@@ -1200,8 +1190,6 @@ Partial Public Class uiMstEmployee
     ''' the contract dates are calendar columns.
     ''' </summary>
     Private Function FormatDgvMstEmployeecontract(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeecontract_no", "employeecontract_no", "employeecontract_no", 100)
 
@@ -1229,8 +1217,6 @@ Partial Public Class uiMstEmployee
     ''' picker opens in the cell.
     ''' </summary>
     Private Function FormatDgvMstEmployeemutation(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeemutation_description", _
@@ -1283,8 +1269,6 @@ Partial Public Class uiMstEmployee
     ''' here that does not build a throwaway column before clearing.
     ''' </summary>
     Private Function FormatDgvMstEmployeeRekening(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         objDgv.Columns.Clear()
 
@@ -3286,9 +3270,6 @@ Partial Public Class uiMstEmployee
         Dim intLoop As Integer
         Dim drx As DataRow
         Dim dt As New DataTable
-        Dim dtTemp As New DataTable
-        Dim tblbank As DataTable
-        tblbank = clsDataset.CreateTblMstEmployeerekening
 
         intLoop = 1
 
