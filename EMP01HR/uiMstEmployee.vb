@@ -775,7 +775,7 @@ Partial Public Class uiMstEmployee
         Dim totalrows As Integer
         Dim strselect As String = ""
         Dim strWhere As String = ""
-        Dim srtEmp_id As String = ""
+        Dim strCriteria As String = ""
 
         strselect = cboCategories.SelectedItem
         tbl_MstEmployee.Clear()
@@ -786,16 +786,16 @@ Partial Public Class uiMstEmployee
 
             If chkCategories.Checked Then
                 If strselect = "ID" Then
-                    srtEmp_id = clsUtil.RefParser("employee_id", Me.txtSearch)
-                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, srtEmp_id)
+                    strCriteria = clsUtil.RefParser("employee_id", Me.txtSearch)
+                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, strCriteria)
                 End If
                 If strselect = "NIK" Then
-                    srtEmp_id = clsUtil.RefParser("employee_personalid", Me.txtSearch)
-                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, srtEmp_id)
+                    strCriteria = clsUtil.RefParser("employee_personalid", Me.txtSearch)
+                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, strCriteria)
                 End If
                 If strselect = "NAME" Then
-                    srtEmp_id = clsUtil.RefParserLike("employee_name", Me.txtSearch)
-                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, srtEmp_id)
+                    strCriteria = clsUtil.RefParserLike("employee_name", Me.txtSearch)
+                    strWhere = uiMstEmployee_RetrieveAnd(strWhere, strCriteria)
                 End If
             End If
             strWhere = uiMstEmployee_RetrieveCombo(strWhere, chkOffice, cboOffice, "office_id")
@@ -1043,8 +1043,6 @@ Partial Public Class uiMstEmployee
     ''' Builds the education grid's columns; the employee key and the start year are hidden.
     ''' </summary>
     Private Function FormatDgvMstEmployeeeducation(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeeeducation_city", "employeeeducation_city", "employeeeducation_city", 100)
 
@@ -1086,8 +1084,6 @@ Partial Public Class uiMstEmployee
     ''' the cell.
     ''' </summary>
     Private Function FormatDgvMstEmployeetrainingexp(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeetrainingexp_place", "employeetrainingexp_place", "employeetrainingexp_place", 100)
 
@@ -1115,8 +1111,6 @@ Partial Public Class uiMstEmployee
     ''' value must be one of their items to display.
     ''' </summary>
     Private Function FormatDgvMstEmployeefamily(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeefamily_job", "employeefamily_job", "employeefamily_job", 100)
 
@@ -1143,8 +1137,6 @@ Partial Public Class uiMstEmployee
     ''' plain text column.
     ''' </summary>
     Private Function FormatDgvMstEmployeeworkexp(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeeworkexp_lastposition", "employeeworkexp_lastposition", "employeeworkexp_lastposition", 100)
 
@@ -1172,8 +1164,6 @@ Partial Public Class uiMstEmployee
     ''' Builds the references grid. Unlike the grids above, it keeps the default header alignment.
     ''' </summary>
     Private Function FormatDgvMstEmployeerelation(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeerelation_phonenumber", "employeerelation_phonenumber", "employeerelation_phonenumber", 100)
 
@@ -1200,8 +1190,6 @@ Partial Public Class uiMstEmployee
     ''' the contract dates are calendar columns.
     ''' </summary>
     Private Function FormatDgvMstEmployeecontract(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeecontract_no", "employeecontract_no", "employeecontract_no", 100)
 
@@ -1229,8 +1217,6 @@ Partial Public Class uiMstEmployee
     ''' picker opens in the cell.
     ''' </summary>
     Private Function FormatDgvMstEmployeemutation(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
 
         CreateDataGridViewColumn(New DataGridViewTextBoxColumn, "employeemutation_description", _
@@ -1283,8 +1269,6 @@ Partial Public Class uiMstEmployee
     ''' here that does not build a throwaway column before clearing.
     ''' </summary>
     Private Function FormatDgvMstEmployeeRekening(ByRef objDgv As DataGridView) As Boolean
-        Dim strFieldName As String = String.Empty
-        Dim strHeaderText As String = String.Empty
 
         objDgv.Columns.Clear()
 
@@ -1662,7 +1646,7 @@ Partial Public Class uiMstEmployee
                 nmfl = photoFile
 
                 saveResult = FormSaveResult.SaveSuccess
-                If True Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The upload runs only after the data was stored. An exception here lands in the
                 ' Catch below, which then reports a save error.
                 If nmfl <> "" Then
@@ -1677,7 +1661,7 @@ Partial Public Class uiMstEmployee
         Else
             saveResult = FormSaveResult.Nochanges
             'supaya hanya ditampilkan sekali
-            If True Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If SHOW_SAVE_CONFIRMATION Then MessageBox.Show("All changes has been saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
         ' FormAfterSave is raised on every path: success, error and no changes. With no changes
@@ -1746,13 +1730,11 @@ Partial Public Class uiMstEmployee
             ' stops at the first row that fails. Rows sent before that stay inside dbTrans.
             da.Update(objTbl)
         Catch OleDbex As OleDbException
-            Dim errOle As OleDbException = OleDbex
             Throw New Exception("Error Saving Data at Me.uiMstEmployee_SaveDetil(tbl_MstEmployeerelation_Changes)" + vbNewLine + _
-            "OLE DB Error: " + errOle.Message)
+            "OLE DB Error: " + OleDbex.Message)
         Catch ex As Exception
-            Dim err As Exception = ex
             Throw New Exception("Error Saving Data at Me.uiMstEmployee_SaveDetil(tbl_MstEmployeerelation_Changes)" + vbNewLine + _
-            err.Message)
+            ex.Message)
         End Try
 
         Return True
@@ -1760,17 +1742,17 @@ Partial Public Class uiMstEmployee
 
     Private Function uiMstEmployee_Print(ByVal preview As Boolean) As Boolean
         Dim prn As New PrnEmployeeReport
-        Dim drv As DataGridViewSelectedRowCollection = Nothing
+        Dim selectedRows As DataGridViewSelectedRowCollection = Nothing
         Dim irv As Integer
         ' With nothing selected, only WarningMessage is set and no document is prepared.
         If DgvMstEmployee.SelectedRows.Count <= 0 Then
             WarningMessage = "Belum ada data yang dipilih"
         Else
-            ' Every pass assigns the same collection, so drv ends up as the whole selection.
+            ' Every pass assigns the same collection, so selectedRows ends up as the whole selection.
             For irv = 0 To DgvMstEmployee.SelectedRows.Count - 1
-                drv = DgvMstEmployee.SelectedRows
+                selectedRows = DgvMstEmployee.SelectedRows
             Next
-            prn.Prepare(Me, drv)
+            prn.Prepare(Me, selectedRows)
             If preview Then
                 prn.PreviewDocuments()
             Else
@@ -1805,11 +1787,11 @@ Partial Public Class uiMstEmployee
     Private Function uiMstEmployee_DeleteRow(ByVal rowIndex As Integer) As Boolean
         ' The id comes from the text box, not from rowIndex, so the box must show the same
         ' employee as the current grid row.
-        Dim genID As String = obj_Employee_id.Text
+        Dim employee_id As String = obj_Employee_id.Text
         Dim rowPos As Integer
 
         Try
-            wsDataset.uiMstEmployee_DeleteRow(genID, UserName)
+            wsDataset.uiMstEmployee_DeleteRow(employee_id, UserName)
 
             ' The service delete runs first, and the local row is removed only when it throws
             ' nothing.
@@ -1956,11 +1938,7 @@ Partial Public Class uiMstEmployee
     ''' selection moves.
     ''' </summary>
     Private Function uiMstEmployee_RefreshPosition() As Boolean
-        Dim piv As Integer
-
-        piv = ftabMain.SelectedIndex
-
-        If piv = 1 Then
+        If ftabMain.SelectedIndex = 1 Then
             uiMstEmployee_OpenRow(DgvMstEmployee.CurrentRow.Index)
         End If
 
@@ -1980,8 +1958,7 @@ Partial Public Class uiMstEmployee
         Dim iTran As OleDbTransaction
         Dim NewID As Object = New Object
 
-        Dim ER As Integer = 0
-        Dim ES As DataRowState
+        Dim MasterDataState As DataRowState
         Dim IsTheSame As Boolean
         Dim IsContinue As Boolean = True
 
@@ -2103,7 +2080,7 @@ Partial Public Class uiMstEmployee
                         Try
                             ' This assumes the master table holds at least one row. If Rows(0)
                             ' throws, the Catch rolls back and the move is blocked.
-                            ES = tbl_MstEmployee_Temp.Rows(0).RowState
+                            MasterDataState = tbl_MstEmployee_Temp.Rows(0).RowState
                             ' The master id is read before any detail table is handled, so new
                             ' detail rows can be linked to it.
                             NewID = tbl_MstEmployee_Temp.Rows(0)("employee_id")
@@ -2200,7 +2177,7 @@ Partial Public Class uiMstEmployee
                             iTran.Commit()
                             IsSaved = FormSaveResult.SaveSuccess
 
-                            If True Then
+                            If SHOW_SAVE_CONFIRMATION Then
                                 MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
                             IsContinue = True
@@ -2614,7 +2591,7 @@ Partial Public Class uiMstEmployee
     End Sub
 
     Private Sub ftabMain_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ftabMain.SelectedIndexChanged
-        Select Case CType(Me.ftabMain, TabControl).SelectedIndex
+        Select Case Me.ftabMain.SelectedIndex
             Case 0 ' Tab LIST
                 Me.tbtnSave.Enabled = False
                 Me.tbtnDel.Enabled = False
@@ -2651,7 +2628,7 @@ Partial Public Class uiMstEmployee
     End Sub
 
     Private Sub ftabMain_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles ftabMain.Selecting
-        Select Case CType(Me.ftabMain, TabControl).SelectedIndex
+        Select Case Me.ftabMain.SelectedIndex
             Case 0 ' Tab LIST
 
             Case 1 ' Tab DETAIL
@@ -2668,7 +2645,7 @@ Partial Public Class uiMstEmployee
         If e.ColumnIndex < 0 Or e.RowIndex < 0 Then Return
         If Not Me.DgvMstEmployee.CurrentRow Is Nothing Then
             ' Changing the tab index raises SelectedIndexChanged, which opens the row.
-            CType(Me.ftabMain, TabControl).SelectedIndex = 1
+            Me.ftabMain.SelectedIndex = 1
         End If
     End Sub
 
@@ -3258,7 +3235,7 @@ Partial Public Class uiMstEmployee
             ' Size is counted in decimal megabytes, so the limit is 1,000,000 bytes rather than
             ' 1,048,576. A 999,999-byte file gives 0.999999 and is uploaded; a 1,000,000-byte file
             ' gives 1.0 and is skipped.
-            Dim FileSize As Double = Convert.ToDouble(objfile.Length / 1000000)
+            Dim FileSize As Double = objfile.Length / 1000000
 
             ' A file at or over the limit falls through without any message, so the user sees
             ' nothing happen.
@@ -3280,7 +3257,7 @@ Partial Public Class uiMstEmployee
                 MessageBox.Show("File upload status: " & objResult, "File Upload")
             End If
         Catch exp As Exception
-            MessageBox.Show(exp.Message.ToString, "Upload Error")
+            MessageBox.Show(exp.Message, "Upload Error")
         End Try
     End Sub
 
@@ -3293,9 +3270,6 @@ Partial Public Class uiMstEmployee
         Dim intLoop As Integer
         Dim drx As DataRow
         Dim dt As New DataTable
-        Dim dtTemp As New DataTable
-        Dim tblbank As DataTable
-        tblbank = clsDataset.CreateTblMstEmployeerekening
 
         intLoop = 1
 
