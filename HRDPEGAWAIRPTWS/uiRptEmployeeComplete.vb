@@ -45,43 +45,43 @@ Public Class uiRptEmployeeComplete
         Dim i As Integer
 
         Dim isNotTitle As Boolean
-        Dim oData As String = ""
-        Dim oTitle As String = ""
+        Dim strClause As String = ""
+        Dim strFilter As String = ""
         Dim oTextBox As New TextBox
 
 
         If Me.chk_category.Checked = True Then
             If objCategory = "NIK" Then
-                oData = clsUtil.RefParser("employee_personalid", txt_category)
-                If oTitle = "" Then
-                    oTitle = " (" & oData & ") "
+                strClause = clsUtil.RefParser("employee_personalid", txt_category)
+                If strFilter = "" Then
+                    strFilter = " (" & strClause & ") "
                 Else
-                    oTitle = oTitle & " AND  (" & oData & ") "
+                    strFilter = strFilter & " AND  (" & strClause & ") "
                 End If
             End If
             If objCategory = "Nama" Then
-                oData = clsUtil.RefParserLike("employee_name", txt_category)
-                If oTitle = "" Then
-                    oTitle = " (" & oData & ") "
+                strClause = clsUtil.RefParserLike("employee_name", txt_category)
+                If strFilter = "" Then
+                    strFilter = " (" & strClause & ") "
                 Else
-                    oTitle = oTitle & " AND  (" & oData & ") "
+                    strFilter = strFilter & " AND  (" & strClause & ") "
                 End If
             End If
 
             If objCategory = "Posisi" Then
-                oData = clsUtil.RefParserLike("position_name", txt_category)
-                If oTitle = "" Then
-                    oTitle = " (" & oData & ") "
+                strClause = clsUtil.RefParserLike("position_name", txt_category)
+                If strFilter = "" Then
+                    strFilter = " (" & strClause & ") "
                 Else
-                    oTitle = oTitle & " AND  (" & oData & ") "
+                    strFilter = strFilter & " AND  (" & strClause & ") "
                 End If
             End If
             If objCategory = "Umur" Then
-                oData = clsUtil.RefParserLike("umur", txt_category)
-                If oTitle = "" Then
-                    oTitle = " (" & oData & ") "
+                strClause = clsUtil.RefParserLike("umur", txt_category)
+                If strFilter = "" Then
+                    strFilter = " (" & strClause & ") "
                 Else
-                    oTitle = oTitle & " AND  (" & oData & ") "
+                    strFilter = strFilter & " AND  (" & strClause & ") "
                 End If
             End If
 
@@ -169,7 +169,7 @@ Public Class uiRptEmployeeComplete
                 And Me.obj_groupcompany.SelectedValue <> "0" _
                 And Me.obj_Division.SelectedValue <> "0" And Me.obj_department.SelectedValue <> "0" _
                 And Me.obj_unit.SelectedValue <> "0" Then
-                criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
+                criteria = strFilter & " and office_id='" & obj_office.SelectedValue & _
                     "' and group_id='" & _
                     obj_group.SelectedValue & "' and groupcompany_id ='" & _
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
@@ -180,7 +180,7 @@ Public Class uiRptEmployeeComplete
                And Me.obj_groupcompany.SelectedValue <> "0" _
                            And Me.obj_Division.SelectedValue <> "0" And Me.obj_department.SelectedValue <> "0" _
                            And Me.obj_unit.SelectedValue = "0" Then
-                criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
+                criteria = strFilter & " and office_id='" & obj_office.SelectedValue & _
                     "' and group_id='" & _
                     obj_group.SelectedValue & "' and groupcompany_id ='" & _
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
@@ -191,7 +191,7 @@ Public Class uiRptEmployeeComplete
                 And Me.obj_groupcompany.SelectedValue <> "0" _
                         And Me.obj_Division.SelectedValue <> "0" And Me.obj_department.SelectedValue = "0" _
                         And Me.obj_unit.SelectedValue = "0" Then
-                criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
+                criteria = strFilter & " and office_id='" & obj_office.SelectedValue & _
                     "' and group_id='" & _
                     obj_group.SelectedValue & "' and groupcompany_id ='" & _
                     obj_groupcompany.SelectedValue & "' and division_id ='" & _
@@ -201,7 +201,7 @@ Public Class uiRptEmployeeComplete
                And Me.obj_groupcompany.SelectedValue <> "0" _
                        And Me.obj_Division.SelectedValue = "0" And Me.obj_department.SelectedValue = "0" _
                        And Me.obj_unit.SelectedValue = "0" Then
-                criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
+                criteria = strFilter & " and office_id='" & obj_office.SelectedValue & _
                    "' and group_id='" & _
                    obj_group.SelectedValue & "' and groupcompany_id ='" & _
                    obj_groupcompany.SelectedValue & "'"
@@ -213,7 +213,7 @@ Public Class uiRptEmployeeComplete
               And Me.obj_groupcompany.SelectedValue = "0" _
                           And Me.obj_Division.SelectedValue = "0" And Me.obj_department.SelectedValue = "0" _
                           And Me.obj_unit.SelectedValue = "0" Then
-                criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
+                criteria = strFilter & " and office_id='" & obj_office.SelectedValue & _
                   "' and group_id='" & _
                   obj_group.SelectedValue & "'"
 
@@ -223,7 +223,7 @@ Public Class uiRptEmployeeComplete
              And Me.obj_groupcompany.SelectedValue = "0" _
                          And Me.obj_Division.SelectedValue = "0" And Me.obj_department.SelectedValue = "0" _
                          And Me.obj_unit.SelectedValue = "0" Then
-                criteria = oTitle & " and office_id='" & obj_office.SelectedValue & _
+                criteria = strFilter & " and office_id='" & obj_office.SelectedValue & _
                   "'"
                 departmentTitle = "All Department"
 
@@ -231,7 +231,7 @@ Public Class uiRptEmployeeComplete
              And Me.obj_groupcompany.SelectedValue = "0" _
                          And Me.obj_Division.SelectedValue = "0" And Me.obj_department.SelectedValue = "0" _
                          And Me.obj_unit.SelectedValue = "0" Then
-                criteria = oTitle
+                criteria = strFilter
 
 
                 departmentTitle = "All Department"
