@@ -293,7 +293,7 @@ Public Class dlgcompany
                 End If
             Next
 
-            col.Add(obj, "iteminventoryunit_id")
+            col.Add(obj, "groupcompany_id")
             retObj = col
 
             Me.myRetObj = retObj

@@ -1003,7 +1003,7 @@ Partial Public Class uiMstOffice
             res = .OpenDialog(Me, Me, "")
             If Not res Is Nothing Then
                 colResult = res
-                tempgroupid = colResult("iteminventoryunit_id")
+                tempgroupid = colResult("groupcompany_id")
             End If
         End With
         dlgMstUnit_Open = tempgroupid
